@@ -1,0 +1,4 @@
+Partial Class CrystalReport1
+    Inherits DevExpress.XtraReports.UI.XtraReport
+
+End Class

@@ -1,0 +1,55 @@
+Partial Class SalesOrder
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents barchkstartwith As DevExpress.XtraBars.BarCheckItem
+    Friend WithEvents barchkcontain As DevExpress.XtraBars.BarCheckItem
+    Friend WithEvents barchkendwith As DevExpress.XtraBars.BarCheckItem
+    Friend WithEvents barchkRoundOff As DevExpress.XtraBars.BarCheckItem
+    Friend WithEvents BarChkWeighing1 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents barbtnbreakoutweight As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarChkWeighing As DevExpress.XtraBars.BarCheckItem
+    Friend WithEvents BarButtonItem13 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents barchkcustomerpole As DevExpress.XtraBars.BarCheckItem
+    Friend WithEvents barbtnLayoutSave As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents barbtnSalesLayout As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RepositoryItemTextEditQty As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
+    Friend WithEvents cmbMaterialSearch As DevExpress.XtraEditors.PopupContainerEdit
+    Friend WithEvents LayoutControlItem8 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents barreturnsales As DevExpress.XtraBars.BarCheckItem
+    Friend WithEvents barchkShowDoubleMRP As DevExpress.XtraBars.BarCheckItem
+    Friend WithEvents barbtnProductvsName As DevExpress.XtraBars.BarCheckItem
+    Friend WithEvents RepositoryItemTextEditSalesRate As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
+    Friend WithEvents txtdicountperc As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
+    Friend WithEvents txtdiscountamt As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
+    Friend WithEvents editorRowTotalTaxEx As DevExpress.XtraVerticalGrid.Rows.EditorRow
+    Friend WithEvents editorRowTotalItem As DevExpress.XtraVerticalGrid.Rows.EditorRow
+    Friend WithEvents GridControlHold As DevExpress.XtraGrid.GridControl
+    Friend WithEvents GridViewhold As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents LayoutControlItem10 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents BillNo As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridColumn5 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents SimpleSeparator8 As DevExpress.XtraLayout.SimpleSeparator
+    Friend WithEvents SimpleSeparator9 As DevExpress.XtraLayout.SimpleSeparator
+    Friend WithEvents SimpleSeparator10 As DevExpress.XtraLayout.SimpleSeparator
+    Friend WithEvents barbtnCounterClose As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents bscounterName As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents bscounterstatus As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents bsusername As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents bscompany As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents bsVersion As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents bslocation As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents BarSubItem8 As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents barbtnExit As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents barbtnchkPrintOffOn As DevExpress.XtraBars.BarCheckItem
+    Friend WithEvents txtbgivenamt As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents txtbbalanceamt As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents SimpleSeparator12 As DevExpress.XtraLayout.SimpleSeparator
+    Friend WithEvents txtbsalesamt As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents SimpleSeparator13 As DevExpress.XtraLayout.SimpleSeparator
+    Friend WithEvents batbtnReceipt As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents barbtncustomerSelection As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents SimpleSeparator14 As DevExpress.XtraLayout.SimpleSeparator
+    Friend WithEvents SimpleSeparator16 As DevExpress.XtraLayout.SimpleSeparator
+    Friend WithEvents BarButtonItem4 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents barchkaccounttype As DevExpress.XtraBars.BarCheckItem
+End Class

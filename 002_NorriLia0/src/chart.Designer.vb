@@ -1,0 +1,4 @@
+Partial Class chart
+    Inherits DevExpress.XtraReports.UI.XtraReport
+
+End Class

@@ -1,0 +1,55 @@
+Partial Class frmGRN3
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents GridViewGRN As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents ColumnBarcode As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColumnBatch As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColumnMaterialName As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColumnQuantity As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents BandedGridColumnFreeQty As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColumnMRP As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColumnPurchaseRate As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColumnPDis As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColumnTaxtype As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColumnPTaxID As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColumnPNet As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColumnPurchaseTotal As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColumnSales As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColumnM_TRID As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents ColumnSchDiscount As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridColumnLID As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridColumnBarcodechk As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents RepositoryItemLookUpEditTax As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
+    Friend WithEvents RepositoryItemTextEditDiscount As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
+    Friend WithEvents RepositoryItemTextEditSchdiscount As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
+    Friend WithEvents RepositoryItemTextEditPR As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
+    Friend WithEvents RepositoryItemTextEditNetRate As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
+    Friend WithEvents RepositoryItemTextEditQty As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
+    Friend WithEvents RepositoryItemTextEditMRP As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
+    Friend WithEvents RepositoryItemTextEditFreeQty As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
+    Friend WithEvents GridColumnTaxPec As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents StandaloneBarDockControl1 As DevExpress.XtraBars.StandaloneBarDockControl
+    Friend WithEvents LayoutControlItem8 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents BarManagerGRN2 As DevExpress.XtraBars.BarManager
+    Friend WithEvents Bar1 As DevExpress.XtraBars.Bar
+    Friend WithEvents barbtnAddnewmaterial As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents barbtnEditMaterial As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents barDockControlTop As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControlBottom As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControlLeft As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents barDockControlRight As DevExpress.XtraBars.BarDockControl
+    Friend WithEvents DockManagerGRN As DevExpress.XtraBars.Docking.DockManager
+    Friend WithEvents DockPanelProper As DevExpress.XtraBars.Docking.DockPanel
+    Friend WithEvents DockPanel1_Container As DevExpress.XtraBars.Docking.ControlContainer
+    Friend WithEvents LayoutControl3 As DevExpress.XtraLayout.LayoutControl
+    Friend WithEvents LayoutControlGroup2 As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents LayoutControlItem7 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem4 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents BarbtnGRNFile As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents barbtnNewGRN As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents barbtnsaveGRN As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents barbtnDeleteGRN As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarSubItem3 As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents BarSubItem4 As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents BarSubItem5 As DevExpress.XtraBars.BarSubItem
+End Class

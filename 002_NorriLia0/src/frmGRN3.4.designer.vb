@@ -1,0 +1,57 @@
+Partial Class frmGRN3
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents barbtnClearGRN As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarSubItem6 As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents barchkschdisamt As DevExpress.XtraBars.BarCheckItem
+    Friend WithEvents Barchkschunity As DevExpress.XtraBars.BarCheckItem
+    Friend WithEvents BarChkDisAmount As DevExpress.XtraBars.BarCheckItem
+    Friend WithEvents BarChkDisUnity As DevExpress.XtraBars.BarCheckItem
+    Friend WithEvents BarSubItem7 As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents barbtnRecentData As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents barbtnGRNFind As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents barbtnPrintview As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents EmptySpaceItem1 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents txttotalpurchase As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LayoutControlItem9 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents GridColumn1 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridColumnBatchCode As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents BarSubItem8 As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents barbtnaddnewrow As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents barbtnDeleteRow As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents bartxtGRN As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents RepositoryItemButtonEditGRN As DevExpress.XtraEditors.Repository.RepositoryItemButtonEdit
+    Friend WithEvents barbtnfindgrn As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RepositoryItemLookUpEditSupplier As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
+    Friend WithEvents DockPanel1 As DevExpress.XtraBars.Docking.DockPanel
+    Friend WithEvents ControlContainer1 As DevExpress.XtraBars.Docking.ControlContainer
+    Friend WithEvents LayoutControlOtherDetails As DevExpress.XtraLayout.LayoutControl
+    Friend WithEvents LayoutControlGroupOtherdetails As DevExpress.XtraLayout.LayoutControlGroup
+    Friend WithEvents txtotheramount As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents cmbheader As DevExpress.XtraEditors.LookUpEdit
+    Friend WithEvents LayoutControlItem10 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents LayoutControlItem11 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents GridColumnProfit As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents RepositoryItemTextEditProfit As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
+    Friend WithEvents BarSubItem2 As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents BarchkProfitAmt As DevExpress.XtraBars.BarCheckItem
+    Friend WithEvents barbtnRefresh As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents GridControlOtherHeader As DevExpress.XtraGrid.GridControl
+    Friend WithEvents GridViewHeader As DevExpress.XtraGrid.Views.Grid.GridView
+    Friend WithEvents GridColumn19 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents RepositoryItemLookUpEditOtherHeader As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
+    Friend WithEvents GridColumn20 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents GridColumn6 As DevExpress.XtraGrid.Columns.GridColumn
+    Friend WithEvents LayoutControlItem12 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents btnsaveheader As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents LayoutControlItem13 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents EmptySpaceItem2 As DevExpress.XtraLayout.EmptySpaceItem
+    Friend WithEvents btndeleteheader As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents LayoutControlItem14 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents btnclearheader As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents LayoutControlItem17 As DevExpress.XtraLayout.LayoutControlItem
+    Friend WithEvents RepositoryItemLookUpEditTAXView As DevExpress.XtraEditors.Repository.RepositoryItemLookUpEdit
+    Friend WithEvents barbtnPropetiesWindo As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents barbtnUpdate As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents panelContainer1 As DevExpress.XtraBars.Docking.DockPanel
+End Class

@@ -1,0 +1,8 @@
+Imports Newtonsoft.Json
+
+''' <summary>
+''' Declares no members.
+''' </summary>
+Public Class PrintCommand
+
+End Class
