@@ -1,0 +1,2 @@
+-- Smallest seed a first run needs.
+SET sql_mode = '';
