@@ -35,6 +35,8 @@ write_registry() {
         echo "<value name=\"Conn\" type=\"string\">$CONN</value>"
         echo "</values>"
     } > "$dir/values.xml"
+    # The (empty) key 001's "Activate" stores the key text under.
+    mkdir -p "$HOME/.mono/registry/CurrentUser/software/osbin/v2"
 }
 
 case "$1" in

@@ -1,0 +1,68 @@
+Imports System.Reflection
+Imports Microsoft.Win32
+
+''' <summary>
+''' What the tests share: the installer's registry values, the connection file beside the
+''' program, and the message boxes a form shows (recorded and closed so the test goes on).
+''' </summary>
+Public Module FormTestKit
+
+    Public ReadOnly ConnectionString As String = If(Environment.GetEnvironmentVariable("POS_TEST_CONN"),
+        "Server=127.0.0.1;Port=3306;Database=posdb;User ID=pos;Password=pos;AllowUserVariables=true;ConvertZeroDateTime=true")
+
+    Public ReadOnly LogDir As String = IO.Path.Combine(IO.Path.GetTempPath(), "pos-tests-log")
+
+    ''' <summary>Sets HKCU\SOFTWARE\POSAPP as the installer does and writes M_CONNECT.dll.</summary>
+    Public Sub Install(webId As String)
+        IO.Directory.CreateDirectory(LogDir)
+        Using key = Registry.CurrentUser.CreateSubKey("SOFTWARE\POSAPP")
+            key.SetValue("LogPath", LogDir)
+            key.SetValue("WebId", If(webId, ""))
+            key.SetValue("Conn", ConnectionString)
+        End Using
+        ' dbClass keeps the file open, so it is written once.
+        For Each folder In {Application.StartupPath, AppDomain.CurrentDomain.BaseDirectory}
+            Dim file = IO.Path.Combine(folder, "M_CONNECT.dll")
+            If Not IO.File.Exists(file) OrElse IO.File.ReadAllText(file).Trim() <> ConnectionString Then
+                IO.File.WriteAllText(file, ConnectionString & Environment.NewLine)
+            End If
+        Next
+    End Sub
+
+    ''' <summary>Runs action and returns the text of each message box it showed, closing them.</summary>
+    Public Function MessagesOf(action As Action) As List(Of String)
+        Dim shown As New List(Of String)
+        Using timer As New Timer With {.Interval = 50}
+            AddHandler timer.Tick,
+                Sub()
+                    For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                        If f.GetType().Name = "MessageBoxForm" Then
+                            Dim field = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                            shown.Add(CStr(field.GetValue(f)))
+                            f.Close()
+                        End If
+                    Next
+                End Sub
+            timer.Start()
+            action()
+        End Using
+        Return shown
+    End Function
+
+    ''' <summary>Shows a form and lets it finish loading.</summary>
+    Public Function Opened(Of T As Form)(form As T) As T
+        form.Show()
+        Application.DoEvents()
+        Return form
+    End Function
+
+    Public Function Query(sql As String) As DataTable
+        Using conn As New MySqlConnector.MySqlConnection(ConnectionString)
+            Dim table As New DataTable
+            Using da As New MySqlConnector.MySqlDataAdapter(sql, conn)
+                da.Fill(table)
+            End Using
+            Return table
+        End Using
+    End Function
+End Module
