@@ -16,7 +16,6 @@ Imports CalculationClass._salesDetail.Sales
 Imports CalculationClass._productList.objFree
 
 
-<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class Sale
     Inherits DevExpress.XtraEditors.XtraForm
 

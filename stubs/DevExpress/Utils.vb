@@ -1,5 +1,6 @@
 ' Stand-in for DevExpress.Utils (appearance, format and option types the parts set in their designers,
 ' image collections, super tooltips and the wait dialog).
+Imports System.Collections.ObjectModel
 Imports System.Drawing.Drawing2D
 
 Namespace DevExpress.Utils

@@ -211,6 +211,8 @@ Namespace DevExpress.XtraBars
         Public Sub Append(items As ToolStripItemCollection, link As BarItemLink, place As LinkPlace)
             If link Is Nothing OrElse link.Item Is Nothing Then Return
             If link.BeginGroup AndAlso items.Count > 0 Then items.Add(New ToolStripSeparator)
+            Dim edit = TryCast(link.Item, BarEditItem)
+            If edit IsNot Nothing Then items.Add(edit.CreateCaptionView(link, place))
             items.Add(link.Item.CreateView(link, place))
         End Sub
 
@@ -245,7 +247,7 @@ Namespace DevExpress.XtraBars
         Private _paintStyle As BarItemPaintStyle
         Private _alignment As BarItemLinkAlignment
         Private _shortcutDisplay As String
-        Private _superTip As Object
+        Private _superTip As SuperToolTip
 
         Public Event ItemClick As ItemClickEventHandler
 
@@ -343,12 +345,11 @@ Namespace DevExpress.XtraBars
             End Set
         End Property
 
-        ''' <summary>A DevExpress.Utils.SuperToolTip; its text becomes the views' tool tip.</summary>
-        Public Property SuperTip As Object
+        Public Property SuperTip As SuperToolTip
             Get
                 Return _superTip
             End Get
-            Set(value As Object)
+            Set(value As SuperToolTip)
                 _superTip = value
                 RefreshViews()
             End Set
@@ -423,16 +424,7 @@ Namespace DevExpress.XtraBars
         End Sub
 
         Private Function TipText() As String
-            If _superTip Is Nothing Then Return Nothing
-            Try
-                Dim parts As New List(Of String)
-                For Each i In _superTip.Items
-                    If Not String.IsNullOrEmpty(i.Text) Then parts.Add(CStr(i.Text).Trim())
-                Next
-                Return String.Join(Environment.NewLine, parts)
-            Catch ex As MissingMemberException
-                Return Nothing
-            End Try
+            Return If(_superTip Is Nothing, Nothing, _superTip.ToString())
         End Function
     End Class
 
@@ -555,8 +547,9 @@ Namespace DevExpress.XtraBars
     End Class
 
     ''' <summary>
-    ''' An editor on a bar: the caption and an editor for the repository item in Edit (a date picker for date
-    ''' editors, a text box otherwise). EditValue is the value typed or picked.
+    ''' An editor on a bar: its caption, then the editor the repository item in Edit makes (a DateEdit for date
+    ''' settings, a ButtonEdit for button settings, ...), which raises the repository item's events. EditValue is
+    ''' the value typed or picked.
     ''' </summary>
     Public Class BarEditItem
         Inherits BarItem
@@ -568,6 +561,7 @@ Namespace DevExpress.XtraBars
 
         Public Event ShownEditor As ItemClickEventHandler
 
+        ''' <summary>The settings of the editor shown on the bar; it makes the editor (CreateEditor) and gets its events.</summary>
         Public Property Edit As XtraEditors.Repository.RepositoryItem
 
         Public Property Width As Integer
@@ -576,9 +570,7 @@ Namespace DevExpress.XtraBars
             End Get
             Set(value As Integer)
                 _width = value
-                For Each ed In _editors
-                    ed.Width = value
-                Next
+                RefreshViews()
             End Set
         End Property
 
@@ -599,64 +591,94 @@ Namespace DevExpress.XtraBars
             End Set
         End Property
 
-        Private ReadOnly Property IsDateEdit As Boolean
-            Get
-                Return Edit IsNot Nothing AndAlso Edit.GetType().Name.Contains("DateEdit")
-            End Get
-        End Property
-
-        Private Sub ShowValue(ed As Control)
-            If TypeOf ed Is DateTimePicker Then
-                Dim p = DirectCast(ed, DateTimePicker)
-                If TypeOf _editValue Is Date Then p.Value = CDate(_editValue)
-            Else
+        ' The editors (TextEdit, ButtonEdit, DateEdit, ...) share no base type; each has EditValue.
+        Private Sub ShowValue(ed As Object)
+            Try
+                ed.EditValue = _editValue
+            Catch ex As MissingMemberException
                 ed.Text = If(_editValue Is Nothing OrElse IsDBNull(_editValue), "", _editValue.ToString())
-            End If
+            End Try
         End Sub
 
+        Private Shared Function ValueOf(ed As Object) As Object
+            Try
+                Return ed.EditValue
+            Catch ex As MissingMemberException
+                Return ed.Text
+            End Try
+        End Function
+
+        ''' <summary>The repository item's editor (a text edit when there is none); what is typed or picked becomes EditValue.</summary>
         Private Function NewEditor(link As BarItemLink) As Control
-            Dim ed As Control
-            If IsDateEdit Then
-                Dim p As New DateTimePicker With {.Format = DateTimePickerFormat.Short}
-                AddHandler p.ValueChanged, Sub() If Not _syncing Then EditValue = p.Value.Date
-                ed = p
+            Dim ed As Control = If(Edit Is Nothing, New XtraEditors.TextEdit(), Edit.CreateEditor())
+            Dim changed = ed.GetType().GetEvent("EditValueChanged")
+            Dim take As EventHandler = Sub() If Not _syncing Then _editValue = ValueOf(ed)
+            If changed IsNot Nothing Then
+                changed.AddEventHandler(ed, take)
             Else
-                Dim t As New TextBox
-                AddHandler t.TextChanged, Sub() If Not _syncing Then EditValue = t.Text
-                ed = t
+                AddHandler ed.TextChanged, take
             End If
-            ed.Width = _width
             AddHandler ed.Enter, Sub()
                                      If Manager IsNot Nothing Then Manager.ActiveEditor = ed
                                      RaiseEvent ShownEditor(Me, New ItemClickEventArgs(Me, link))
                                  End Sub
             _syncing = True
-            ShowValue(ed)
-            _syncing = False
+            Try
+                ShowValue(ed)
+            Finally
+                _syncing = False
+            End Try
             _editors.Add(ed)
             Return ed
         End Function
 
         Friend Overrides Function NewView(link As BarItemLink, place As LinkPlace) As ToolStripItem
-            Dim ed = NewEditor(link)
-            Dim box As New FlowLayoutPanel With {.AutoSize = True, .WrapContents = False, .Margin = Padding.Empty, .BackColor = Color.Transparent}
-            Dim lbl As New Label With {.AutoSize = True, .Anchor = AnchorStyles.Left, .Margin = New Padding(2, 0, 2, 0), .Name = "caption"}
-            box.Controls.Add(lbl)
-            box.Controls.Add(ed)
-            Return New ToolStripControlHost(box)
+            Return New EditorHost(NewEditor(link))
+        End Function
+
+        ''' <summary>The caption before the editor: a label that is one more view of the item.</summary>
+        Friend Function CreateCaptionView(link As BarItemLink, place As LinkPlace) As ToolStripItem
+            Dim v As New ToolStripLabel With {.Tag = New LinkView(link, place)}
+            Views.Add(v)
+            ApplyTo(v)
+            Return v
         End Function
 
         Friend Overrides Sub ApplyTo(v As ToolStripItem)
-            Dim host = TryCast(v, ToolStripControlHost)
-            If host Is Nothing Then
-                MyBase.ApplyTo(v)
-                Return
-            End If
             Dim lv = DirectCast(v.Tag, LinkView)
-            host.Control.Controls("caption").Text = lv.Link.Caption
-            host.Enabled = Enabled
-            host.Visible = Visibility <> BarItemVisibility.Never AndAlso lv.Link.Visible
+            Dim shown = Visibility <> BarItemVisibility.Never AndAlso lv.Link.Visible
+            If TypeOf v Is EditorHost Then
+                Dim host = DirectCast(v, EditorHost)
+                host.Width = _width
+                host.Control.Width = _width
+                v.Enabled = Enabled
+                v.Visible = shown
+            Else
+                v.Text = lv.Link.Caption
+                v.Enabled = Enabled
+                v.Visible = shown AndAlso v.Text <> ""
+            End If
         End Sub
+    End Class
+
+    ''' <summary>
+    ''' Holds a bar edit item's editor on a ToolStrip. It is not finalized: Mono's host would dispose its control
+    ''' from the finalizer thread after the display is gone.
+    ''' </summary>
+    Friend Class EditorHost
+        Inherits ToolStripControlHost
+        Public Sub New(c As Control)
+            MyBase.New(c)
+            AutoSize = False
+            GC.SuppressFinalize(Me)
+        End Sub
+
+        ''' <summary>The bar edit item's Width (Mono's ToolStrip lays hosts out at their preferred size).</summary>
+        Public Shadows Property Width As Integer = 100
+
+        Public Overrides Function GetPreferredSize(constrainingSize As Size) As Size
+            Return New Size(Width, Math.Max(Control.Height, 20))
+        End Function
     End Class
 
     ''' <summary>Look of a bar's ToolStrip.</summary>
@@ -864,13 +886,13 @@ Namespace DevExpress.XtraBars
             Dim c = Control.FromChildHandle(m.HWnd)
             Dim f = If(c Is Nothing, Nothing, c.FindForm())
             If f Is Nothing Then Return False
-            Dim keys = code Or Control.ModifierKeys
+            Dim pressed = code Or Control.ModifierKeys
             Dim live As BarManager()
             SyncLock Managers
                 live = Managers.Select(Function(w) TryCast(w.Target, BarManager)).Where(Function(x) x IsNot Nothing).ToArray()
             End SyncLock
             For Each mgr In live
-                If mgr.Form Is f AndAlso mgr.ProcessShortcut(keys) Then Return True
+                If mgr.Form Is f AndAlso mgr.ProcessShortcut(pressed) Then Return True
             Next
             Return False
         End Function
@@ -898,6 +920,17 @@ Namespace DevExpress.XtraBars
             For Each v In Views.OfType(Of ToolStripDropDownItem)()
                 FillChoices(v)
             Next
+            RefreshViews()
+        End Sub
+
+        Friend Overrides Sub ApplyTo(v As ToolStripItem)
+            MyBase.ApplyTo(v)
+            ' Once filled, the gallery shows the current choice (the skin in use) as its text.
+            Dim cur = If(Current Is Nothing, Nothing, Current())
+            If Not String.IsNullOrEmpty(cur) Then
+                v.Text = cur
+                If v.Image Is Nothing Then v.DisplayStyle = ToolStripItemDisplayStyle.Text
+            End If
         End Sub
 
         Private Sub FillChoices(v As ToolStripDropDownItem)
@@ -908,6 +941,7 @@ Namespace DevExpress.XtraBars
                 Dim mi As New ToolStripMenuItem(name) With {.Checked = name = cur}
                 AddHandler mi.Click, Sub()
                                          If Choose IsNot Nothing Then Choose(name)
+                                         RefreshViews()
                                          RaiseItemClick(Nothing)
                                      End Sub
                 v.DropDownItems.Add(mi)
@@ -928,6 +962,7 @@ Namespace DevExpress.XtraBars.Helpers
             gallery.Choices.AddRange(LookAndFeel.SkinManagerNames.Names)
             gallery.Choose = Sub(n) LookAndFeel.UserLookAndFeel.Default.SkinName = n
             gallery.Current = Function() LookAndFeel.UserLookAndFeel.Default.SkinName
+            AddHandler LookAndFeel.UserLookAndFeel.Default.StyleChanged, Sub() gallery.RefreshChoices()
             gallery.RefreshChoices()
         End Sub
     End Class

@@ -1,9 +1,45 @@
-' Stand-in for DevExpress.XtraEditors: each editor is the nearest WinForms control.
+' Stand-in for DevExpress.XtraEditors: each editor is the nearest WinForms control and keeps a real
+' EditValue (text, number, date, the chosen row's key, the chosen item's value) and raises its events.
 Imports DevExpress.Utils
 Imports DevExpress.XtraEditors.Controls
 Imports DevExpress.XtraEditors.Repository
 
 Namespace DevExpress.XtraEditors
+
+    Public Enum HighlightStyle
+        [Default]
+        Standard
+        Skinned
+    End Enum
+
+    ''' <summary>Something that lends its look to editors (a LayoutControl).</summary>
+    Public Interface IStyleController
+    End Interface
+
+    ''' <summary>What every editor does alike: Enter moving on, tooltips, the Properties events.</summary>
+    Friend Module EditorSupport
+        Friend ReadOnly SharedToolTip As New ToolTip
+
+        ''' <summary>After the KeyDown handlers ran: Enter moves to the next control when the editor asks for it.</summary>
+        Friend Sub AfterKeyDown(editor As Control, properties As RepositoryItem, enterMoveNext As Boolean, e As KeyEventArgs)
+            If properties IsNot Nothing Then properties.RaiseKeyDown(editor, e)
+            If e.Handled OrElse Not enterMoveNext OrElse e.KeyCode <> Keys.Enter OrElse e.Modifiers <> Keys.None Then Return
+            Dim container As Control = editor.FindForm()
+            If container Is Nothing Then container = editor.Parent
+            If container Is Nothing Then Return
+            container.SelectNextControl(editor, True, True, True, True)
+            e.Handled = True
+            e.SuppressKeyPress = True
+        End Sub
+
+        Friend Sub SetTip(c As Control, text As String)
+            SharedToolTip.SetToolTip(c, If(text, ""))
+        End Sub
+
+        Friend Function SameValue(a As Object, b As Object) As Boolean
+            Return Object.Equals(a, b)
+        End Function
+    End Module
 
     Public Class XtraForm
         Inherits Form
@@ -11,11 +47,45 @@ Namespace DevExpress.XtraEditors
             AddHandler Appearance.Changed, Sub() Appearance.ApplyTo(Me)
         End Sub
         Public ReadOnly Property Appearance As New AppearanceObject
+        Public ReadOnly Property LookAndFeel As New Global.DevExpress.LookAndFeel.UserLookAndFeel
+        Public Property AllowFormSkin As Boolean = True
     End Class
 
-    ''' <summary>Something that lends its look to editors (a LayoutControl).</summary>
-    Public Interface IStyleController
-    End Interface
+    ''' <summary>Message boxes: a WinForms MessageBox, whose answer is returned.</summary>
+    Public NotInheritable Class XtraMessageBox
+        Private Sub New()
+        End Sub
+        Public Shared Function Show(text As String) As DialogResult
+            Return MessageBox.Show(text)
+        End Function
+        Public Shared Function Show(text As String, caption As String) As DialogResult
+            Return MessageBox.Show(text, caption)
+        End Function
+        Public Shared Function Show(text As String, caption As String, buttons As MessageBoxButtons) As DialogResult
+            Return MessageBox.Show(text, caption, buttons)
+        End Function
+        Public Shared Function Show(text As String, caption As String, buttons As MessageBoxButtons, icon As MessageBoxIcon) As DialogResult
+            Return MessageBox.Show(text, caption, buttons, icon)
+        End Function
+        Public Shared Function Show(text As String, caption As String, buttons As MessageBoxButtons, icon As MessageBoxIcon, defaultButton As MessageBoxDefaultButton) As DialogResult
+            Return MessageBox.Show(text, caption, buttons, icon, defaultButton)
+        End Function
+        Public Shared Function Show(owner As IWin32Window, text As String) As DialogResult
+            Return MessageBox.Show(owner, text)
+        End Function
+        Public Shared Function Show(owner As IWin32Window, text As String, caption As String) As DialogResult
+            Return MessageBox.Show(owner, text, caption)
+        End Function
+        Public Shared Function Show(owner As IWin32Window, text As String, caption As String, buttons As MessageBoxButtons) As DialogResult
+            Return MessageBox.Show(owner, text, caption, buttons)
+        End Function
+        Public Shared Function Show(owner As IWin32Window, text As String, caption As String, buttons As MessageBoxButtons, icon As MessageBoxIcon) As DialogResult
+            Return MessageBox.Show(owner, text, caption, buttons, icon)
+        End Function
+        Public Shared Function Show(owner As IWin32Window, text As String, caption As String, buttons As MessageBoxButtons, icon As MessageBoxIcon, defaultButton As MessageBoxDefaultButton) As DialogResult
+            Return MessageBox.Show(owner, text, caption, buttons, icon, defaultButton)
+        End Function
+    End Class
 
     Public Class PanelControl
         Inherits Panel
@@ -32,35 +102,96 @@ Namespace DevExpress.XtraEditors
         End Sub
     End Class
 
+    Public Class GroupControl
+        Inherits GroupBox
+        Implements ISupportInitialize
+        Public Sub New()
+            AddHandler Appearance.Changed, Sub() Appearance.ApplyTo(Me)
+        End Sub
+        Public ReadOnly Property Appearance As New AppearanceObject
+        Public ReadOnly Property AppearanceCaption As New AppearanceObject
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
+    End Class
+
+    Public Class XtraScrollableControl
+        Inherits Panel
+        Public Sub New()
+            AutoScroll = True
+        End Sub
+    End Class
+
     Public Class LabelControl
         Inherits Label
         Public Sub New()
             AddHandler Appearance.Changed, Sub() Appearance.ApplyTo(Me)
         End Sub
         Public ReadOnly Property Appearance As New AppearanceObject
+        Public Property StyleController As IStyleController
     End Class
 
     Public Class SimpleButton
         Inherits Button
+
+        Private _toolTip As String = ""
+        Private _superTip As SuperToolTip
+
         Public Sub New()
             AddHandler Appearance.Changed, Sub() Appearance.ApplyTo(Me)
         End Sub
         Public ReadOnly Property Appearance As New AppearanceObject
+        Public Property StyleController As IStyleController
+
+        Public Property ToolTip As String
+            Get
+                Return _toolTip
+            End Get
+            Set(value As String)
+                _toolTip = If(value, "")
+                SetTip(Me, _toolTip)
+            End Set
+        End Property
+
+        Public Property SuperTip As SuperToolTip
+            Get
+                Return _superTip
+            End Get
+            Set(value As SuperToolTip)
+                _superTip = value
+                SetTip(Me, If(value Is Nothing, _toolTip, value.ToString()))
+            End Set
+        End Property
     End Class
 
+    ''' <summary>A text box whose EditValue is what was set, or what was typed (a Decimal under a numeric mask).</summary>
     Public Class TextEdit
         Inherits TextBox
 
         Private ReadOnly _properties As RepositoryItemTextEdit
+        Private _editValue As Object
+        Private _settingText As Integer
+        Private _superTip As SuperToolTip
+
+        Public Event EditValueChanged As EventHandler
 
         Public Sub New()
-            _properties = CreateProperties()
+            Me.New(Nothing)
+        End Sub
+
+        ''' <summary>An editor working with the given settings (a repository item's CreateEditor).</summary>
+        Friend Sub New(properties As RepositoryItem)
+            _properties = TryCast(properties, RepositoryItemTextEdit)
+            If _properties Is Nothing Then _properties = CreateProperties()
+            AddHandler _properties.PropertiesChanged, Sub() ApplyProperties()
         End Sub
 
         Protected Overridable Function CreateProperties() As RepositoryItemTextEdit
             Return New RepositoryItemTextEdit
         End Function
 
+        <DesignerSerializationVisibility(DesignerSerializationVisibility.Content)>
         Public ReadOnly Property Properties As RepositoryItemTextEdit
             Get
                 Return _properties
@@ -68,60 +199,1113 @@ Namespace DevExpress.XtraEditors
         End Property
 
         Public Property StyleController As IStyleController
+        Public Property MenuManager As Object
+        Public Property EnterMoveNextControl As Boolean
+
+        Public Property SuperTip As SuperToolTip
+            Get
+                Return _superTip
+            End Get
+            Set(value As SuperToolTip)
+                _superTip = value
+                SetTip(Me, If(value Is Nothing, "", value.ToString()))
+            End Set
+        End Property
 
         Public Property EditValue As Object
             Get
-                Return Text
+                Return _editValue
             End Get
             Set(value As Object)
-                Text = If(value Is Nothing OrElse IsDBNull(value), "", value.ToString)
+                SetEditValue(value, True)
             End Set
         End Property
+
+        ''' <summary>True when the value is empty (Nothing, DBNull or no text).</summary>
+        Public ReadOnly Property IsEditorEmpty As Boolean
+            Get
+                Return EditorValues.IsEmpty(_editValue) OrElse Text = ""
+            End Get
+        End Property
+
+        Private Sub SetEditValue(value As Object, showText As Boolean)
+            Dim changed = Not SameValue(_editValue, value)
+            _editValue = value
+            If showText Then ShowValue()
+            If changed Then OnEditValueChanged(EventArgs.Empty)
+        End Sub
+
+        ''' <summary>Shows the value as text (through the display format) without changing it.</summary>
+        Protected Sub ShowValue()
+            _settingText += 1
+            Try
+                Dim t = _properties.GetDisplayText(_editValue)
+                If MyBase.Text <> t Then MyBase.Text = t
+            Finally
+                _settingText -= 1
+            End Try
+        End Sub
+
+        Protected Overridable Sub OnEditValueChanged(e As EventArgs)
+            RaiseEvent EditValueChanged(Me, e)
+            _properties.RaiseEditValueChanged(Me, e)
+        End Sub
+
+        Protected Overrides Sub OnTextChanged(e As EventArgs)
+            If _settingText = 0 Then SetEditValue(_properties.ParseEditText(Text), False)
+            MyBase.OnTextChanged(e)
+        End Sub
+
+        Protected Overrides Sub OnKeyPress(e As KeyPressEventArgs)
+            MyBase.OnKeyPress(e)
+            _properties.RaiseKeyPress(Me, e)
+            If e.Handled OrElse Not _properties.IsNumericMask OrElse [ReadOnly] Then Return
+            Dim c = e.KeyChar
+            If Char.IsControl(c) OrElse Char.IsDigit(c) OrElse c = "."c OrElse c = "-"c OrElse c = ","c OrElse c = "%"c Then Return
+            e.Handled = True
+        End Sub
+
+        Protected Overrides Sub OnKeyDown(e As KeyEventArgs)
+            MyBase.OnKeyDown(e)
+            AfterKeyDown(Me, _properties, EnterMoveNextControl AndAlso Not Multiline, e)
+        End Sub
+
+        Protected Overrides Sub OnKeyUp(e As KeyEventArgs)
+            MyBase.OnKeyUp(e)
+            _properties.RaiseKeyUp(Me, e)
+        End Sub
+
+        Protected Overrides Sub OnEnter(e As EventArgs)
+            MyBase.OnEnter(e)
+            _properties.RaiseEnter(Me, e)
+        End Sub
+
+        Protected Overrides Sub OnLeave(e As EventArgs)
+            MyBase.OnLeave(e)
+            _properties.RaiseLeave(Me, e)
+            ' A typed number is shown again in the display format once the editor is left.
+            If _properties.IsNumericMask AndAlso Not EditorValues.IsEmpty(_editValue) AndAlso Not TypeOf _editValue Is String Then ShowValue()
+        End Sub
+
+        ''' <summary>Puts the settings (read-only, password, casing, look, format) on the text box.</summary>
+        Protected Overridable Sub ApplyProperties()
+            MyBase.ReadOnly = _properties.ReadOnly
+            PasswordChar = _properties.PasswordChar
+            CharacterCasing = _properties.CharacterCasing
+            MaxLength = If(_properties.MaxLength > 0, _properties.MaxLength, 32767)
+            MyBase.BorderStyle = If(_properties.BorderStyle = BorderStyles.NoBorder, Windows.Forms.BorderStyle.None, Windows.Forms.BorderStyle.Fixed3D)
+            _properties.Appearance.ApplyTo(Me)
+            If Not EditorValues.IsEmpty(_editValue) AndAlso Not Focused Then ShowValue()
+        End Sub
     End Class
 
     Public Class MemoEdit
         Inherits TextEdit
         Public Sub New()
+            Me.New(Nothing)
+        End Sub
+        Friend Sub New(properties As RepositoryItem)
+            MyBase.New(properties)
             Multiline = True
+            AcceptsReturn = True
             ScrollBars = ScrollBars.Vertical
         End Sub
+        <DesignerSerializationVisibility(DesignerSerializationVisibility.Content)>
         Public Shadows ReadOnly Property Properties As RepositoryItemMemoEdit
             Get
-                Return MyBase.Properties
+                Return DirectCast(MyBase.Properties, RepositoryItemMemoEdit)
             End Get
         End Property
         Protected Overrides Function CreateProperties() As RepositoryItemTextEdit
             Return New RepositoryItemMemoEdit
         End Function
+        Protected Overrides Sub ApplyProperties()
+            MyBase.ApplyProperties()
+            ScrollBars = Properties.ScrollBars
+            WordWrap = Properties.WordWrap
+        End Sub
     End Class
 
-    Public Class ComboBoxEdit
-        Inherits ComboBox
+    ''' <summary>A text box with buttons at its right; a click raises ButtonPressed and ButtonClick.</summary>
+    Public Class ButtonEdit
+        Inherits TextEdit
+
+        Private ReadOnly _shown As New List(Of Button)
+
+        Public Event ButtonClick As ButtonPressedEventHandler
+        Public Event ButtonPressed As ButtonPressedEventHandler
 
         Public Sub New()
-            Properties = New RepositoryItemComboBox(Items)
+            Me.New(Nothing)
+        End Sub
+        Friend Sub New(properties As RepositoryItem)
+            MyBase.New(properties)
         End Sub
 
-        Public ReadOnly Property Properties As RepositoryItemComboBox
+        <DesignerSerializationVisibility(DesignerSerializationVisibility.Content)>
+        Public Shadows ReadOnly Property Properties As RepositoryItemButtonEdit
+            Get
+                Return DirectCast(MyBase.Properties, RepositoryItemButtonEdit)
+            End Get
+        End Property
+        Protected Overrides Function CreateProperties() As RepositoryItemTextEdit
+            Return New RepositoryItemButtonEdit
+        End Function
+
+        ''' <summary>Clicks button (the first one when Nothing), as the user does.</summary>
+        Public Sub PerformClick(button As EditorButton)
+            If button Is Nothing Then button = Properties.Buttons.FirstOrDefault()
+            If button Is Nothing Then Return
+            Dim e As New ButtonPressedEventArgs(button)
+            OnButtonPressed(e)
+            OnButtonClick(e)
+        End Sub
+
+        Protected Overridable Sub OnButtonPressed(e As ButtonPressedEventArgs)
+            RaiseEvent ButtonPressed(Me, e)
+            Properties.RaiseButtonPressed(Me, e)
+        End Sub
+
+        Protected Overridable Sub OnButtonClick(e As ButtonPressedEventArgs)
+            RaiseEvent ButtonClick(Me, e)
+            Properties.RaiseButtonClick(Me, e)
+        End Sub
+
+        Protected Overrides Sub ApplyProperties()
+            MyBase.ApplyProperties()
+            If Properties.TextEditStyle <> TextEditStyles.Standard Then MyBase.ReadOnly = True
+            ShowButtons()
+        End Sub
+
+        Private Sub ShowButtons()
+            For Each b In _shown
+                Controls.Remove(b)
+                b.Dispose()
+            Next
+            _shown.Clear()
+            For Each eb In Properties.Buttons.Where(Function(x) x.Visible).Reverse()
+                Dim b As New Button With {.Text = eb.DisplayText(), .Image = eb.Image, .Enabled = eb.Enabled, .Dock = DockStyle.Right,
+                                          .Width = 20, .FlatStyle = FlatStyle.Flat, .TabStop = False, .Cursor = Cursors.Default}
+                b.FlatAppearance.BorderSize = 0
+                Dim target = eb
+                AddHandler b.Click, Sub() PerformClick(target)
+                _shown.Add(b)
+                Controls.Add(b)
+            Next
+        End Sub
+    End Class
+
+    ''' <summary>A text box whose button drops down a PopupContainerControl (QueryPopUp, Popup, QueryCloseUp, CloseUp, Closed).</summary>
+    Public Class PopupContainerEdit
+        Inherits ButtonEdit
+
+        Private _dropDown As ToolStripDropDown
+        Private _open As Boolean
+
+        Public Event QueryPopUp As CancelEventHandler
+        Public Event Popup As EventHandler
+        Public Event QueryCloseUp As CancelEventHandler
+        Public Event CloseUp As CloseUpEventHandler
+        Public Event Closed As EventHandler
+
+        Public Sub New()
+            Me.New(Nothing)
+        End Sub
+        Friend Sub New(properties As RepositoryItem)
+            MyBase.New(properties)
+        End Sub
+
+        <DesignerSerializationVisibility(DesignerSerializationVisibility.Content)>
+        Public Shadows ReadOnly Property Properties As RepositoryItemPopupContainerEdit
+            Get
+                Return DirectCast(MyBase.Properties, RepositoryItemPopupContainerEdit)
+            End Get
+        End Property
+        Protected Overrides Function CreateProperties() As RepositoryItemTextEdit
+            Return New RepositoryItemPopupContainerEdit
+        End Function
+
+        Public ReadOnly Property IsPopupOpen As Boolean
+            Get
+                Return _open
+            End Get
+        End Property
+
+        Protected Overrides Sub OnButtonClick(e As ButtonPressedEventArgs)
+            MyBase.OnButtonClick(e)
+            If e.Button.Kind = ButtonPredefines.Combo OrElse e.Button.Kind = ButtonPredefines.Down Then
+                If _open Then ClosePopup() Else ShowPopup()
+            End If
+        End Sub
+
+        Protected Overrides Sub OnKeyDown(e As KeyEventArgs)
+            MyBase.OnKeyDown(e)
+            If e.Handled Then Return
+            If e.KeyData = Properties.CloseUpKey.Key OrElse e.KeyData = (Keys.Alt Or Keys.Down) Then
+                If _open Then ClosePopup() Else ShowPopup()
+                e.Handled = True
+            ElseIf e.KeyCode = Keys.Escape AndAlso _open Then
+                ClosePopup()
+            End If
+        End Sub
+
+        ''' <summary>Asks QueryPopUp, then shows the popup control below the editor and raises Popup.</summary>
+        Public Sub ShowPopup()
+            If _open Then Return
+            Dim q As New CancelEventArgs
+            RaiseEvent QueryPopUp(Me, q)
+            Properties.RaiseQueryPopUp(Me, q)
+            If q.Cancel Then Return
+            _open = True
+            Dim pc = Properties.PopupControl
+            If pc IsNot Nothing Then
+                If Properties.PopupFormSize.Width > 0 AndAlso Properties.PopupFormSize.Height > 0 Then pc.Size = Properties.PopupFormSize
+                If _dropDown Is Nothing Then
+                    _dropDown = New ToolStripDropDown With {.AutoClose = True, .Padding = Padding.Empty}
+                    AddHandler _dropDown.Closed, Sub() If _open Then FinishClose()
+                End If
+                _dropDown.Items.Clear()
+                pc.Visible = True
+                Dim host As New ToolStripControlHost(pc) With {.AutoSize = False, .Size = pc.Size, .Margin = Padding.Empty, .Padding = Padding.Empty}
+                _dropDown.Items.Add(host)
+                If IsHandleCreated AndAlso Visible Then _dropDown.Show(Me, New Point(0, Height))
+            End If
+            RaiseEvent Popup(Me, EventArgs.Empty)
+            Properties.RaisePopup(Me, EventArgs.Empty)
+        End Sub
+
+        ''' <summary>Asks QueryCloseUp, then hides the popup and raises CloseUp (which may set the value) and Closed.</summary>
+        Public Sub ClosePopup()
+            If Not _open Then Return
+            Dim q As New CancelEventArgs
+            RaiseEvent QueryCloseUp(Me, q)
+            Properties.RaiseQueryCloseUp(Me, q)
+            If q.Cancel Then Return
+            FinishClose()
+        End Sub
+
+        Public Sub CancelPopup()
+            ClosePopup()
+        End Sub
+
+        Private Sub FinishClose()
+            _open = False
+            If _dropDown IsNot Nothing AndAlso _dropDown.Visible Then _dropDown.Close()
+            Dim e As New CloseUpEventArgs(EditValue, True)
+            RaiseEvent CloseUp(Me, e)
+            Properties.RaiseCloseUp(Me, e)
+            If e.AcceptValue Then EditValue = e.Value
+            RaiseEvent Closed(Me, EventArgs.Empty)
+            Properties.RaiseClosed(Me, EventArgs.Empty)
+        End Sub
+    End Class
+
+    ''' <summary>The panel a PopupContainerEdit drops down; hidden until then.</summary>
+    Public Class PopupContainerControl
+        Inherits Panel
+        Implements ISupportInitialize
+
+        Public Sub New()
+            Visible = False
+            BorderStyle = Windows.Forms.BorderStyle.FixedSingle
+        End Sub
+        Public Property AllowTouchScroll As Boolean
+        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+        End Sub
+        Public Sub EndInit() Implements ISupportInitialize.EndInit
+        End Sub
+    End Class
+
+    ''' <summary>An entry of a LookUpEdit's list: one row of the data source and its display text.</summary>
+    Friend Class LookUpListItem
+        Public Sub New(row As Object, text As String)
+            Me.Row = row
+            Me.Text = text
+        End Sub
+        Public ReadOnly Property Row As Object
+        Public ReadOnly Property Text As String
+        Public Overrides Function ToString() As String
+            Return Text
+        End Function
+    End Class
+
+    ''' <summary>
+    ''' A drop-down list of the rows of Properties.DataSource showing their DisplayMember field. EditValue is
+    ''' the ValueMember field of the chosen row (set it to choose the row with that key); GetColumnValue and
+    ''' GetSelectedDataRow read that row.
+    ''' </summary>
+    Public Class LookUpEdit
+        Inherits ComboBox
+
+        Private ReadOnly _properties As RepositoryItemLookUpEdit
+        Private _editValue As Object
+        Private _internal As Integer
+        Private _listDirty As Boolean = True
+        Private _superTip As SuperToolTip
+
+        Public Event EditValueChanged As EventHandler
+        Public Event QueryPopUp As CancelEventHandler
+        Public Event Popup As EventHandler
+        Public Event QueryCloseUp As CancelEventHandler
+        Public Event CloseUp As CloseUpEventHandler
+        Public Event Closed As EventHandler
+
+        Public Sub New()
+            Me.New(Nothing)
+        End Sub
+        Friend Sub New(properties As RepositoryItem)
+            _properties = TryCast(properties, RepositoryItemLookUpEdit)
+            If _properties Is Nothing Then _properties = New RepositoryItemLookUpEdit
+            DropDownStyle = ComboBoxStyle.DropDown
+            AddHandler _properties.PropertiesChanged, Sub() ApplyProperties()
+            AddHandler _properties.DataChanged, Sub() _listDirty = True
+        End Sub
+
+        <DesignerSerializationVisibility(DesignerSerializationVisibility.Content)>
+        Public ReadOnly Property Properties As RepositoryItemLookUpEdit
+            Get
+                Return _properties
+            End Get
+        End Property
+
+        Public Property StyleController As IStyleController
+        Public Property MenuManager As Object
+        Public Property EnterMoveNextControl As Boolean
+
+        Public Property SuperTip As SuperToolTip
+            Get
+                Return _superTip
+            End Get
+            Set(value As SuperToolTip)
+                _superTip = value
+                SetTip(Me, If(value Is Nothing, "", value.ToString()))
+            End Set
+        End Property
 
         Public Property EditValue As Object
             Get
-                Return Text
+                Return _editValue
             End Get
             Set(value As Object)
-                Text = If(value Is Nothing OrElse IsDBNull(value), "", value.ToString)
+                EnsureList()
+                Dim changed = Not SameValue(_editValue, value)
+                _editValue = value
+                ShowValue()
+                If changed Then OnEditValueChanged(EventArgs.Empty)
             End Set
         End Property
+
+        ''' <summary>The chosen row (a DataRowView for a DataTable), or Nothing.</summary>
+        Public Function GetSelectedDataRow() As Object
+            Return _properties.GetDataSourceRowByKeyValue(_editValue)
+        End Function
+
+        ''' <summary>The field fieldName of the chosen row, or Nothing.</summary>
+        Public Function GetColumnValue(fieldName As String) As Object
+            Return _properties.GetRowValue(GetSelectedDataRow(), fieldName)
+        End Function
+
+        Public Function GetColumnValue(column As LookUpColumnInfo) As Object
+            Return GetColumnValue(column.FieldName)
+        End Function
+
+        Public Overrides Property Text As String
+            Get
+                Return MyBase.Text
+            End Get
+            Set(value As String)
+                If _internal > 0 OrElse value = MyBase.Text Then
+                    MyBase.Text = value
+                    Return
+                End If
+                EnsureList()
+                Dim i = If(String.IsNullOrEmpty(value), -1, FindStringExact(value))
+                If i >= 0 Then
+                    SelectedIndex = i
+                ElseIf String.IsNullOrEmpty(value) Then
+                    EditValue = Nothing
+                ElseIf DropDownStyle <> ComboBoxStyle.DropDownList Then
+                    MyBase.Text = value
+                End If
+            End Set
+        End Property
+
+        Protected Overridable Sub OnEditValueChanged(e As EventArgs)
+            RaiseEvent EditValueChanged(Me, e)
+            _properties.RaiseEditValueChanged(Me, e)
+        End Sub
+
+        Private Sub ApplyProperties()
+            _internal += 1
+            Try
+                DropDownStyle = If(_properties.TextEditStyle = TextEditStyles.Standard, ComboBoxStyle.DropDown, ComboBoxStyle.DropDownList)
+                If _properties.DropDownRows > 0 Then MaxDropDownItems = _properties.DropDownRows
+                _properties.Appearance.ApplyTo(Me)
+            Finally
+                _internal -= 1
+            End Try
+            _listDirty = True
+            EnsureList()
+        End Sub
+
+        ''' <summary>Fills the list from the data source again when its rows or the settings changed.</summary>
+        Public Sub RefreshEditValue()
+            _listDirty = True
+            EnsureList()
+        End Sub
+
+        Private Sub EnsureList()
+            If Not _listDirty Then Return
+            _listDirty = False
+            _internal += 1
+            Try
+                BeginUpdate()
+                Items.Clear()
+                For Each row In _properties.GetRows()
+                    Items.Add(New LookUpListItem(row, _properties.GetRowDisplayText(row)))
+                Next
+                EndUpdate()
+            Finally
+                _internal -= 1
+            End Try
+            ShowValue()
+        End Sub
+
+        ''' <summary>Selects the entry of the row whose key is EditValue (none when there is no such row).</summary>
+        Private Sub ShowValue()
+            _internal += 1
+            Try
+                Dim index = -1
+                If Not EditorValues.IsEmpty(_editValue) Then
+                    For i = 0 To Items.Count - 1
+                        If EditorValues.AreEqual(_properties.GetKeyValue(DirectCast(Items(i), LookUpListItem).Row), _editValue) Then
+                            index = i
+                            Exit For
+                        End If
+                    Next
+                End If
+                If SelectedIndex <> index Then SelectedIndex = index
+                If index < 0 AndAlso MyBase.Text <> "" Then MyBase.Text = ""
+            Finally
+                _internal -= 1
+            End Try
+        End Sub
+
+        Protected Overrides Sub OnSelectedIndexChanged(e As EventArgs)
+            MyBase.OnSelectedIndexChanged(e)
+            If _internal > 0 Then Return
+            Dim item = TryCast(SelectedItem, LookUpListItem)
+            If item Is Nothing Then Return
+            Dim value = _properties.GetKeyValue(item.Row)
+            If SameValue(_editValue, value) Then Return
+            _editValue = value
+            OnEditValueChanged(EventArgs.Empty)
+        End Sub
+
+        Protected Overrides Sub OnTextChanged(e As EventArgs)
+            MyBase.OnTextChanged(e)
+            ' Typing the whole text of an entry chooses it, as the lookup's search does.
+            If _internal > 0 OrElse Not Focused OrElse DropDownStyle = ComboBoxStyle.DropDownList Then Return
+            Dim i = FindStringExact(MyBase.Text)
+            If i >= 0 AndAlso i <> SelectedIndex Then SelectedIndex = i
+        End Sub
+
+        Protected Overrides Sub OnValidating(e As CancelEventArgs)
+            MyBase.OnValidating(e)
+            If DropDownStyle = ComboBoxStyle.DropDownList Then Return
+            Dim i = FindStringExact(MyBase.Text)
+            If i >= 0 Then
+                If i <> SelectedIndex Then SelectedIndex = i
+            ElseIf MyBase.Text = "" Then
+                EditValue = Nothing
+            Else
+                ShowValue()
+            End If
+        End Sub
+
+        Protected Overrides Sub OnKeyDown(e As KeyEventArgs)
+            MyBase.OnKeyDown(e)
+            AfterKeyDown(Me, _properties, EnterMoveNextControl AndAlso Not DroppedDown, e)
+        End Sub
+
+        Protected Overrides Sub OnKeyUp(e As KeyEventArgs)
+            MyBase.OnKeyUp(e)
+            _properties.RaiseKeyUp(Me, e)
+        End Sub
+
+        Protected Overrides Sub OnDropDown(e As EventArgs)
+            EnsureList()
+            MyBase.OnDropDown(e)
+            Dim q As New CancelEventArgs
+            RaiseEvent QueryPopUp(Me, q)
+            _properties.RaiseQueryPopUp(Me, q)
+            If q.Cancel Then
+                BeginInvoke(New MethodInvoker(Sub() DroppedDown = False))
+                Return
+            End If
+            RaiseEvent Popup(Me, EventArgs.Empty)
+            _properties.RaisePopup(Me, EventArgs.Empty)
+        End Sub
+
+        Protected Overrides Sub OnDropDownClosed(e As EventArgs)
+            MyBase.OnDropDownClosed(e)
+            Dim c As New CloseUpEventArgs(_editValue, True)
+            RaiseEvent CloseUp(Me, c)
+            _properties.RaiseCloseUp(Me, c)
+            If c.AcceptValue AndAlso Not SameValue(c.Value, _editValue) Then EditValue = c.Value
+            RaiseEvent Closed(Me, EventArgs.Empty)
+            _properties.RaiseClosed(Me, EventArgs.Empty)
+        End Sub
+
+        Public Sub ShowPopup()
+            If IsHandleCreated Then DroppedDown = True
+        End Sub
+
+        Public Sub ClosePopup()
+            If IsHandleCreated AndAlso DroppedDown Then DroppedDown = False
+        End Sub
+    End Class
+
+    ''' <summary>A drop-down list of Properties.Items; EditValue is the Value of the chosen item.</summary>
+    Public Class ImageComboBoxEdit
+        Inherits ComboBox
+
+        Private ReadOnly _properties As RepositoryItemImageComboBox
+        Private _editValue As Object
+        Private _internal As Integer
+        Private _superTip As SuperToolTip
+
+        Public Event EditValueChanged As EventHandler
+        Public Shadows Event SelectedValueChanged As EventHandler
+
+        Public Sub New()
+            Me.New(Nothing)
+        End Sub
+        Friend Sub New(properties As RepositoryItem)
+            _properties = TryCast(properties, RepositoryItemImageComboBox)
+            If _properties Is Nothing Then _properties = New RepositoryItemImageComboBox
+            DropDownStyle = ComboBoxStyle.DropDownList
+            AddHandler _properties.PropertiesChanged, Sub() ApplyProperties()
+        End Sub
+
+        <DesignerSerializationVisibility(DesignerSerializationVisibility.Content)>
+        Public ReadOnly Property Properties As RepositoryItemImageComboBox
+            Get
+                Return _properties
+            End Get
+        End Property
+
+        Public Property StyleController As IStyleController
+        Public Property MenuManager As Object
+        Public Property EnterMoveNextControl As Boolean
+
+        Public Property SuperTip As SuperToolTip
+            Get
+                Return _superTip
+            End Get
+            Set(value As SuperToolTip)
+                _superTip = value
+                SetTip(Me, If(value Is Nothing, "", value.ToString()))
+            End Set
+        End Property
+
+        Public Property EditValue As Object
+            Get
+                Return _editValue
+            End Get
+            Set(value As Object)
+                Dim changed = Not SameValue(_editValue, value)
+                _editValue = value
+                ShowValue()
+                If changed Then OnEditValueChanged(EventArgs.Empty)
+            End Set
+        End Property
+
+        Protected Overridable Sub OnEditValueChanged(e As EventArgs)
+            RaiseEvent EditValueChanged(Me, e)
+            _properties.RaiseEditValueChanged(Me, e)
+            RaiseEvent SelectedValueChanged(Me, e)
+        End Sub
+
+        Private Sub ApplyProperties()
+            _properties.Appearance.ApplyTo(Me)
+            _internal += 1
+            Try
+                BeginUpdate()
+                Items.Clear()
+                For Each item In _properties.Items
+                    Items.Add(item)
+                Next
+                EndUpdate()
+            Finally
+                _internal -= 1
+            End Try
+            ShowValue()
+        End Sub
+
+        Private Sub ShowValue()
+            _internal += 1
+            Try
+                Dim index = -1
+                If Not EditorValues.IsEmpty(_editValue) Then
+                    For i = 0 To Items.Count - 1
+                        If EditorValues.AreEqual(DirectCast(Items(i), ImageComboBoxItem).Value, _editValue) Then
+                            index = i
+                            Exit For
+                        End If
+                    Next
+                End If
+                If SelectedIndex <> index Then SelectedIndex = index
+            Finally
+                _internal -= 1
+            End Try
+        End Sub
+
+        Protected Overrides Sub OnSelectedIndexChanged(e As EventArgs)
+            MyBase.OnSelectedIndexChanged(e)
+            If _internal > 0 Then Return
+            Dim item = TryCast(SelectedItem, ImageComboBoxItem)
+            Dim value = If(item Is Nothing, Nothing, item.Value)
+            If SameValue(_editValue, value) Then Return
+            _editValue = value
+            OnEditValueChanged(EventArgs.Empty)
+        End Sub
+
+        Protected Overrides Sub OnKeyDown(e As KeyEventArgs)
+            MyBase.OnKeyDown(e)
+            AfterKeyDown(Me, _properties, EnterMoveNextControl AndAlso Not DroppedDown, e)
+        End Sub
+
+        Protected Overrides Sub OnKeyUp(e As KeyEventArgs)
+            MyBase.OnKeyUp(e)
+            _properties.RaiseKeyUp(Me, e)
+        End Sub
+
+        Public Sub ShowPopup()
+            If IsHandleCreated Then DroppedDown = True
+        End Sub
+
+        Public Sub ClosePopup()
+            If IsHandleCreated AndAlso DroppedDown Then DroppedDown = False
+        End Sub
+    End Class
+
+    ''' <summary>A combo box of Properties.Items; EditValue is the chosen item, or the typed text.</summary>
+    Public Class ComboBoxEdit
+        Inherits ComboBox
+
+        Private _editValue As Object
+        Private _internal As Integer
+
+        Public Event EditValueChanged As EventHandler
+
+        Public Sub New()
+            Properties = New RepositoryItemComboBox(Items)
+            AddHandler Properties.PropertiesChanged, Sub() ApplyProperties()
+        End Sub
+
+        <DesignerSerializationVisibility(DesignerSerializationVisibility.Content)>
+        Public ReadOnly Property Properties As RepositoryItemComboBox
+        Public Property StyleController As IStyleController
+        Public Property MenuManager As Object
+        Public Property EnterMoveNextControl As Boolean
+
+        Public Property EditValue As Object
+            Get
+                Return _editValue
+            End Get
+            Set(value As Object)
+                Dim changed = Not SameValue(_editValue, value)
+                _editValue = value
+                _internal += 1
+                Try
+                    Dim index = -1
+                    For i = 0 To Items.Count - 1
+                        If EditorValues.AreEqual(Items(i), value) Then index = i : Exit For
+                    Next
+                    SelectedIndex = index
+                    If index < 0 AndAlso DropDownStyle <> ComboBoxStyle.DropDownList Then
+                        Text = If(EditorValues.IsEmpty(value), "", value.ToString())
+                    End If
+                Finally
+                    _internal -= 1
+                End Try
+                If changed Then OnEditValueChanged(EventArgs.Empty)
+            End Set
+        End Property
+
+        Protected Overridable Sub OnEditValueChanged(e As EventArgs)
+            RaiseEvent EditValueChanged(Me, e)
+            Properties.RaiseEditValueChanged(Me, e)
+        End Sub
+
+        Private Sub ApplyProperties()
+            DropDownStyle = If(Properties.TextEditStyle = TextEditStyles.Standard, ComboBoxStyle.DropDown, ComboBoxStyle.DropDownList)
+            Properties.Appearance.ApplyTo(Me)
+        End Sub
+
+        Private Sub UserChanged()
+            If _internal > 0 Then Return
+            Dim value As Object = If(SelectedIndex >= 0, SelectedItem, CObj(Text))
+            If SameValue(_editValue, value) Then Return
+            _editValue = value
+            OnEditValueChanged(EventArgs.Empty)
+        End Sub
+
+        Protected Overrides Sub OnSelectedIndexChanged(e As EventArgs)
+            MyBase.OnSelectedIndexChanged(e)
+            UserChanged()
+        End Sub
+
+        Protected Overrides Sub OnTextChanged(e As EventArgs)
+            MyBase.OnTextChanged(e)
+            If SelectedIndex < 0 Then UserChanged()
+        End Sub
+
+        Protected Overrides Sub OnKeyDown(e As KeyEventArgs)
+            MyBase.OnKeyDown(e)
+            AfterKeyDown(Me, Properties, EnterMoveNextControl AndAlso Not DroppedDown, e)
+        End Sub
+
+        Public Sub ShowPopup()
+            If IsHandleCreated Then DroppedDown = True
+        End Sub
+
+        Public Sub ClosePopup()
+            If IsHandleCreated AndAlso DroppedDown Then DroppedDown = False
+        End Sub
+    End Class
+
+    ''' <summary>A date picker whose EditValue is a Date, or Nothing (shown blank) until one is set or picked.</summary>
+    Public Class DateEdit
+        Inherits DateTimePicker
+
+        Private ReadOnly _properties As RepositoryItemDateEdit
+        Private _editValue As Object
+        Private _internal As Integer
+
+        Public Event EditValueChanged As EventHandler
+
+        Public Sub New()
+            Me.New(Nothing)
+        End Sub
+        Friend Sub New(properties As RepositoryItem)
+            _properties = TryCast(properties, RepositoryItemDateEdit)
+            If _properties Is Nothing Then _properties = New RepositoryItemDateEdit
+            Format = DateTimePickerFormat.Custom
+            ShowFormat()
+            AddHandler _properties.PropertiesChanged, Sub() ApplyProperties()
+        End Sub
+
+        <DesignerSerializationVisibility(DesignerSerializationVisibility.Content)>
+        Public ReadOnly Property Properties As RepositoryItemDateEdit
+            Get
+                Return _properties
+            End Get
+        End Property
+
+        Public Property StyleController As IStyleController
+        Public Property MenuManager As Object
+        Public Property EnterMoveNextControl As Boolean
+
+        Public Property EditValue As Object
+            Get
+                Return _editValue
+            End Get
+            Set(value As Object)
+                If TypeOf value Is String AndAlso IsDate(value) Then value = CDate(value)
+                Dim changed = Not SameValue(_editValue, value)
+                _editValue = value
+                If TypeOf value Is Date Then
+                    _internal += 1
+                    Try
+                        Dim d = DirectCast(value, Date)
+                        If d < MinDate Then d = MinDate
+                        If d > MaxDate Then d = MaxDate
+                        Me.Value = d
+                    Finally
+                        _internal -= 1
+                    End Try
+                End If
+                ShowFormat()
+                If changed Then OnEditValueChanged(EventArgs.Empty)
+            End Set
+        End Property
+
+        ''' <summary>The date chosen (DateTime.MinValue when none).</summary>
+        Public Property DateTime As Date
+            Get
+                Return If(TypeOf _editValue Is Date, DirectCast(_editValue, Date), Date.MinValue)
+            End Get
+            Set(value As Date)
+                EditValue = value
+            End Set
+        End Property
+
+        Protected Overridable Sub OnEditValueChanged(e As EventArgs)
+            RaiseEvent EditValueChanged(Me, e)
+            _properties.RaiseEditValueChanged(Me, e)
+        End Sub
+
+        Private Sub ApplyProperties()
+            _properties.Appearance.ApplyTo(Me)
+            ShowFormat()
+        End Sub
+
+        Private Function HasTime() As Boolean
+            Dim f = _properties.DateFormat()
+            Return f.Contains("H") OrElse f.Contains("h") OrElse f.Contains("m")
+        End Function
+
+        ''' <summary>Shows the date in the editor's format, or blank when there is none.</summary>
+        Private Sub ShowFormat()
+            Dim f = If(TypeOf _editValue Is Date, _properties.DateFormat(), " ")
+            If f.Length = 1 AndAlso f <> " " Then f = "dd/MM/yyyy"
+            If CustomFormat <> f Then CustomFormat = f
+        End Sub
+
+        Protected Overrides Sub OnValueChanged(e As EventArgs)
+            MyBase.OnValueChanged(e)
+            If _internal > 0 Then Return
+            Dim d = If(HasTime(), Value, Value.Date)
+            If SameValue(_editValue, d) Then Return
+            _editValue = d
+            ShowFormat()
+            OnEditValueChanged(EventArgs.Empty)
+        End Sub
+
+        Protected Overrides Sub OnKeyDown(e As KeyEventArgs)
+            MyBase.OnKeyDown(e)
+            If e.KeyCode = Keys.Delete AndAlso e.Modifiers = Keys.Control AndAlso Not _properties.ReadOnly Then EditValue = Nothing
+            AfterKeyDown(Me, _properties, EnterMoveNextControl, e)
+        End Sub
+
+        Protected Overrides Sub OnKeyUp(e As KeyEventArgs)
+            MyBase.OnKeyUp(e)
+            _properties.RaiseKeyUp(Me, e)
+        End Sub
+    End Class
+
+    ''' <summary>A check box; EditValue is Properties.ValueChecked or ValueUnchecked.</summary>
+    Public Class CheckEdit
+        Inherits CheckBox
+
+        Private ReadOnly _properties As RepositoryItemCheckEdit
+
+        Public Event EditValueChanged As EventHandler
+
+        Public Sub New()
+            Me.New(Nothing)
+        End Sub
+        Friend Sub New(properties As RepositoryItem)
+            _properties = TryCast(properties, RepositoryItemCheckEdit)
+            If _properties Is Nothing Then _properties = New RepositoryItemCheckEdit
+            AddHandler _properties.PropertiesChanged, Sub() ApplyProperties()
+        End Sub
+
+        <DesignerSerializationVisibility(DesignerSerializationVisibility.Content)>
+        Public ReadOnly Property Properties As RepositoryItemCheckEdit
+            Get
+                Return _properties
+            End Get
+        End Property
+
+        Public Property StyleController As IStyleController
+        Public Property MenuManager As Object
+        Public Property EnterMoveNextControl As Boolean
+
+        Public Property EditValue As Object
+            Get
+                Return If(Checked, _properties.ValueChecked, _properties.ValueUnchecked)
+            End Get
+            Set(value As Object)
+                Checked = _properties.IsChecked(value)
+            End Set
+        End Property
+
+        Private Sub ApplyProperties()
+            If Not String.IsNullOrEmpty(_properties.Caption) Then Text = _properties.Caption
+            _properties.Appearance.ApplyTo(Me)
+            AutoCheck = Not _properties.ReadOnly
+        End Sub
+
+        Protected Overrides Sub OnCheckedChanged(e As EventArgs)
+            MyBase.OnCheckedChanged(e)
+            RaiseEvent EditValueChanged(Me, e)
+            _properties.RaiseEditValueChanged(Me, e)
+        End Sub
+
+        Protected Overrides Sub OnKeyDown(e As KeyEventArgs)
+            MyBase.OnKeyDown(e)
+            AfterKeyDown(Me, _properties, EnterMoveNextControl, e)
+        End Sub
+    End Class
+
+    ''' <summary>A set of radio buttons, one per Properties.Items entry; EditValue is the Value of the chosen one.</summary>
+    Public Class RadioGroup
+        Inherits Panel
+
+        Private ReadOnly _properties As New RepositoryItemRadioGroup
+        Private ReadOnly _buttons As New List(Of RadioButton)
+        Private _editValue As Object
+        Private _internal As Integer
+
+        Public Event EditValueChanged As EventHandler
+        Public Event SelectedIndexChanged As EventHandler
+
+        Public Sub New()
+            BorderStyle = Windows.Forms.BorderStyle.FixedSingle
+            AddHandler _properties.PropertiesChanged, Sub() ApplyProperties()
+        End Sub
+
+        <DesignerSerializationVisibility(DesignerSerializationVisibility.Content)>
+        Public ReadOnly Property Properties As RepositoryItemRadioGroup
+            Get
+                Return _properties
+            End Get
+        End Property
+
+        Public Property StyleController As IStyleController
+        Public Property MenuManager As Object
+        Public Property EnterMoveNextControl As Boolean
+
+        Public Property EditValue As Object
+            Get
+                Return _editValue
+            End Get
+            Set(value As Object)
+                Dim changed = Not SameValue(_editValue, value)
+                Dim oldIndex = SelectedIndex
+                _editValue = value
+                ShowValue()
+                If changed Then OnEditValueChanged(EventArgs.Empty)
+                If oldIndex <> SelectedIndex Then RaiseEvent SelectedIndexChanged(Me, EventArgs.Empty)
+            End Set
+        End Property
+
+        ''' <summary>Index of the item whose value is EditValue; -1 when none.</summary>
+        Public Property SelectedIndex As Integer
+            Get
+                Return _properties.Items.GetItemIndexByValue(_editValue)
+            End Get
+            Set(value As Integer)
+                If value < 0 OrElse value >= _properties.Items.Count Then
+                    EditValue = Nothing
+                Else
+                    EditValue = _properties.Items(value).Value
+                End If
+            End Set
+        End Property
+
+        Protected Overridable Sub OnEditValueChanged(e As EventArgs)
+            RaiseEvent EditValueChanged(Me, e)
+            _properties.RaiseEditValueChanged(Me, e)
+        End Sub
+
+        Private Sub ApplyProperties()
+            _properties.Appearance.ApplyTo(Me)
+            For Each b In _buttons
+                Controls.Remove(b)
+                b.Dispose()
+            Next
+            _buttons.Clear()
+            For Each item In _properties.Items
+                Dim b As New RadioButton With {.Text = item.Description, .Enabled = item.Enabled, .AutoCheck = Not _properties.ReadOnly, .Tag = item}
+                AddHandler b.CheckedChanged, AddressOf ButtonCheckedChanged
+                _buttons.Add(b)
+                Controls.Add(b)
+            Next
+            ArrangeButtons()
+            ShowValue()
+        End Sub
+
+        Private Sub ArrangeButtons()
+            Dim n = _buttons.Count
+            If n = 0 Then Return
+            Dim area = ClientRectangle
+            Dim cols = If(_properties.Columns > 0, _properties.Columns,
+                          If(area.Height >= n * 22 AndAlso area.Width < n * 90, 1, n))
+            Dim rows = CInt(Math.Ceiling(n / cols))
+            Dim w = Math.Max(1, (area.Width - 4) \ cols)
+            Dim h = Math.Max(1, (area.Height - 2) \ rows)
+            For i = 0 To n - 1
+                _buttons(i).Bounds = New Rectangle(4 + (i Mod cols) * w, 1 + (i \ cols) * h, w, h)
+            Next
+        End Sub
+
+        Protected Overrides Sub OnResize(eventargs As EventArgs)
+            MyBase.OnResize(eventargs)
+            ArrangeButtons()
+        End Sub
+
+        Private Sub ShowValue()
+            _internal += 1
+            Try
+                Dim index = SelectedIndex
+                For i = 0 To _buttons.Count - 1
+                    _buttons(i).Checked = (i = index)
+                Next
+            Finally
+                _internal -= 1
+            End Try
+        End Sub
+
+        Private Sub ButtonCheckedChanged(sender As Object, e As EventArgs)
+            If _internal > 0 Then Return
+            Dim b = DirectCast(sender, RadioButton)
+            If b.Checked Then EditValue = DirectCast(b.Tag, RadioGroupItem).Value
+        End Sub
+    End Class
+
+    ''' <summary>A number box; EditValue is a Decimal.</summary>
+    Public Class SpinEdit
+        Inherits NumericUpDown
+
+        Public Event EditValueChanged As EventHandler
+
+        Public Sub New()
+            Minimum = -999999999D
+            Maximum = 999999999D
+            AddHandler Properties.PropertiesChanged, Sub() Properties.Appearance.ApplyTo(Me)
+        End Sub
+
+        <DesignerSerializationVisibility(DesignerSerializationVisibility.Content)>
+        Public ReadOnly Property Properties As New RepositoryItemSpinEdit
+        Public Property StyleController As IStyleController
+        Public Property MenuManager As Object
+        Public Property EnterMoveNextControl As Boolean
+
+        Public Property EditValue As Object
+            Get
+                Return Value
+            End Get
+            Set(v As Object)
+                Dim d As Decimal = If(EditorValues.IsEmpty(v), 0D, CDec(v))
+                Value = Math.Min(Maximum, Math.Max(Minimum, d))
+            End Set
+        End Property
+
+        Protected Overrides Sub OnValueChanged(e As EventArgs)
+            MyBase.OnValueChanged(e)
+            RaiseEvent EditValueChanged(Me, e)
+            Properties.RaiseEditValueChanged(Me, e)
+        End Sub
     End Class
 
     Public Class PictureEdit
         Inherits PictureBox
 
+        Public Event EditValueChanged As EventHandler
+
         Public Sub New()
             SizeMode = PictureBoxSizeMode.Zoom
+            AddHandler Properties.PropertiesChanged, Sub() ApplyProperties()
         End Sub
 
+        <DesignerSerializationVisibility(DesignerSerializationVisibility.Content)>
         Public ReadOnly Property Properties As New RepositoryItemPictureEdit
+        Public Property StyleController As IStyleController
+        Public Property MenuManager As Object
 
         Public Property EditValue As Object
             Get
@@ -130,103 +1314,101 @@ Namespace DevExpress.XtraEditors
             Set(value As Object)
                 If TypeOf value Is Image Then
                     Image = value
-                ElseIf TypeOf value Is Byte() Then
+                ElseIf TypeOf value Is Byte() AndAlso DirectCast(value, Byte()).Length > 0 Then
                     Image = Image.FromStream(New IO.MemoryStream(DirectCast(value, Byte())))
                 Else
                     Image = Nothing
                 End If
+                RaiseEvent EditValueChanged(Me, EventArgs.Empty)
+            End Set
+        End Property
+
+        Private Sub ApplyProperties()
+            Select Case Properties.SizeMode
+                Case PictureSizeMode.Clip : SizeMode = PictureBoxSizeMode.Normal
+                Case PictureSizeMode.Zoom, PictureSizeMode.Squeeze : SizeMode = PictureBoxSizeMode.Zoom
+                Case Else : SizeMode = PictureBoxSizeMode.StretchImage
+            End Select
+            MyBase.BorderStyle = If(Properties.BorderStyle = BorderStyles.NoBorder, Windows.Forms.BorderStyle.None, Windows.Forms.BorderStyle.FixedSingle)
+            Properties.Appearance.ApplyTo(Me)
+        End Sub
+    End Class
+
+    Public Class ProgressBarControl
+        Inherits ProgressBar
+
+        Public Sub New()
+            AddHandler Properties.PropertiesChanged, Sub()
+                                                         Minimum = Properties.Minimum
+                                                         Maximum = Math.Max(Properties.Minimum, Properties.Maximum)
+                                                     End Sub
+        End Sub
+
+        <DesignerSerializationVisibility(DesignerSerializationVisibility.Content)>
+        Public ReadOnly Property Properties As New RepositoryItemProgressBar
+        Public Property StyleController As IStyleController
+
+        ''' <summary>The position; a value past the end moves the end.</summary>
+        Public Property EditValue As Object
+            Get
+                Return Value
+            End Get
+            Set(v As Object)
+                Dim n As Integer = If(EditorValues.IsEmpty(v), 0, CInt(v))
+                If n > Maximum Then Maximum = n
+                Value = Math.Max(Minimum, n)
             End Set
         End Property
     End Class
 
-End Namespace
-
-Namespace DevExpress.XtraEditors.Controls
-
-    Public Enum BorderStyles
-        [Default]
-        NoBorder
-        Simple
-        Flat
-        HotFlat
-        UltraFlat
-        Style3D
-        Office2003
-    End Enum
-
-    Public Enum ButtonPredefines
-        Glyph
-        Combo
-        Ellipsis
-        Delete
-        OK
-        Plus
-        Minus
-        Redo
-        Undo
-        Down
-        Up
-        Left
-        Right
-        Search
-        Clear
-    End Enum
-
-    Public Class EditorButton
-        Public Sub New()
-        End Sub
-        Public Sub New(kind As ButtonPredefines)
-            Me.Kind = kind
-        End Sub
-        Public Property Kind As ButtonPredefines
-    End Class
-
-    Public Class EditorButtonCollection
-        Inherits List(Of EditorButton)
-    End Class
-
-End Namespace
-
-Namespace DevExpress.XtraEditors.Repository
-
-    ''' <summary>Editor settings; the designer brackets their changes with BeginInit/EndInit.</summary>
-    Public Class RepositoryItem
-        Inherits Component
+    ''' <summary>A list box of Items (ImageListBoxItem).</summary>
+    Public Class ImageListBoxControl
+        Inherits ListBox
         Implements ISupportInitialize
+
+        Public Sub New()
+            AddHandler Appearance.Changed, Sub() Appearance.ApplyTo(Me)
+            AddHandler Items.CollectionChanged, Sub()
+                                                     Dim index = SelectedIndex
+                                                     MyBase.Items.Clear()
+                                                     For Each i In Items
+                                                         MyBase.Items.Add(i)
+                                                     Next
+                                                     If index < MyBase.Items.Count Then SelectedIndex = index
+                                                 End Sub
+        End Sub
+
+        Public Shadows ReadOnly Property Items As New ImageListBoxItemCollection
+        Public ReadOnly Property Appearance As New AppearanceObject
+        Public Property StyleController As IStyleController
+        Public Property ImageList As Object
+
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub
         Public Sub EndInit() Implements ISupportInitialize.EndInit
         End Sub
     End Class
 
-    Public Class RepositoryItemTextEdit
-        Inherits RepositoryItem
-    End Class
+    Public Class SplitContainerControl
+        Inherits SplitContainer
 
-    Public Class RepositoryItemMemoEdit
-        Inherits RepositoryItemTextEdit
-    End Class
+        Public Property Horizontal As Boolean
+            Get
+                Return Orientation = Orientation.Vertical
+            End Get
+            Set(value As Boolean)
+                Orientation = If(value, Orientation.Vertical, Orientation.Horizontal)
+            End Set
+        End Property
 
-    Public Class RepositoryItemButtonEdit
-        Inherits RepositoryItemTextEdit
-        Public ReadOnly Property Buttons As New Controls.EditorButtonCollection
-    End Class
-
-    Public Class RepositoryItemComboBox
-        Inherits RepositoryItemButtonEdit
-
-        Public Sub New()
-            Me.New(New ComboBox().Items)
-        End Sub
-        Friend Sub New(items As ComboBox.ObjectCollection)
-            Me.Items = items
-        End Sub
-        ''' <summary>The drop-down list; for an editor on a form, the ComboBox's own items.</summary>
-        Public ReadOnly Property Items As ComboBox.ObjectCollection
-    End Class
-
-    Public Class RepositoryItemPictureEdit
-        Inherits RepositoryItem
+        Public Property SplitterPosition As Integer
+            Get
+                Return SplitterDistance
+            End Get
+            Set(value As Integer)
+                If value > 0 Then SplitterDistance = value
+            End Set
+        End Property
     End Class
 
 End Namespace

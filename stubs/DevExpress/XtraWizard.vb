@@ -53,11 +53,17 @@ Namespace DevExpress.XtraWizard
     End Class
     Public Delegate Sub WizardPageChangingEventHandler(sender As Object, e As WizardPageChangingEventArgs)
 
+    Public Class WizardAppearanceCollection
+        Public ReadOnly Property PageTitle As New DevExpress.Utils.AppearanceObject
+    End Class
+
     Public Class WizardControl
         Inherits Panel
         Implements ISupportInitialize
 
         Public ReadOnly Property Pages As New List(Of BaseWizardPage)
+        Public ReadOnly Property Appearance As New WizardAppearanceCollection
+        Public Property Image As Image
         Public ReadOnly BackButton As New Button With {.Text = "< Back"}
         Public ReadOnly NextButton As New Button With {.Text = "Next >"}
         Public ReadOnly CancelButton As New Button With {.Text = "Cancel"}
@@ -72,6 +78,7 @@ Namespace DevExpress.XtraWizard
         Public Event SelectedPageChanging As WizardPageChangingEventHandler
 
         Public Sub New()
+            AddHandler Appearance.PageTitle.Changed, Sub() Appearance.PageTitle.ApplyTo(title)
             buttons.Controls.AddRange(New Control() {CancelButton, NextButton, BackButton})
             Controls.Add(buttons)
             Controls.Add(title)

@@ -1,0 +1,30 @@
+''' <summary>
+''' Hands the text that clsDotMatrixPrinter laid out to the default printer.
+''' </summary>
+Partial Public Class PrintCommand
+
+    Private Shared Sub Send(ByVal name As String)
+        Dim text = IO.File.ReadAllText(clsDotMatrixPrinter.ReportFile(name))
+        _cashdraw.RawPrinter.PrintRaw(MGeneral.POSSettings.DefaultPrinterName, text)
+    End Sub
+
+    Public Sub _biltoprint()
+        Send("DotMatrix_billing")
+    End Sub
+
+    Public Sub _biltoprintQuote()
+        Send("DotMatrix_billingQuote")
+    End Sub
+
+    Public Sub _shiftclosePrint()
+        Send("DotMatrix_shiftclose")
+    End Sub
+
+    Public Sub _PaymentEntryPrint()
+        Send("DotMatrix_payment")
+    End Sub
+
+    Public Sub PrintPurchase()
+        Send("DotMatrix_purchase")
+    End Sub
+End Class

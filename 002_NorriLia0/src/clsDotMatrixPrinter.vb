@@ -1,0 +1,87 @@
+''' <summary>
+''' Lays a bill, quote, shift close, payment or purchase out as plain text for a dot-matrix printer,
+''' in Reports\ under the program's folder, where PrintCommand picks the file up.
+''' </summary>
+Public Class clsDotMatrixPrinter
+    Public Const Width As Integer = 40
+
+    Friend Shared Function ReportFile(ByVal name As String) As String
+        Dim folder = IO.Path.Combine(MGeneral.M_Details._appPath, "Reports")
+        IO.Directory.CreateDirectory(folder)
+        Return IO.Path.Combine(folder, name & ".txt")
+    End Function
+
+    ''' <summary>A table of one row prints as "Name : value" lines, others as columns.</summary>
+    Private Shared Function Layout(ByVal ds As DataSet, ByVal title As String) As String
+        Dim sb As New Text.StringBuilder
+        sb.AppendLine(title.PadLeft((Width + title.Length) \ 2))
+        sb.AppendLine(New String("-"c, Width))
+        For Each table As DataTable In ds.Tables
+            If table.Rows.Count = 1 Then
+                For Each col As DataColumn In table.Columns
+                    sb.AppendLine(col.ColumnName & " : " & Convert.ToString(table.Rows(0)(col)))
+                Next
+            ElseIf table.Rows.Count > 1 Then
+                sb.AppendLine(String.Join(" ", table.Columns.Cast(Of DataColumn).Select(Function(c) c.ColumnName)))
+                For Each row As DataRow In table.Rows
+                    sb.AppendLine(String.Join(" ", row.ItemArray.Select(Function(v) Convert.ToString(v))))
+                Next
+            End If
+            sb.AppendLine(New String("-"c, Width))
+        Next
+        Return sb.ToString()
+    End Function
+
+    Private Shared Function Design(ByVal ds As DataSet, ByVal name As String, ByVal title As String, ByRef ErrorMsg As String) As Boolean
+        Try
+            IO.File.WriteAllText(ReportFile(name), Layout(ds, title))
+            Return True
+        Catch ex As Exception
+            ErrorMsg = ex.Message
+            Return False
+        End Try
+    End Function
+
+    Public Function DotMaxtrixBillDesing(ByVal ds As DataSet, ByVal header As String, ByRef ErrorMsg As String) As Boolean
+        Return Design(ds, "DotMatrix_billing", If(header = "", "BILL", header), ErrorMsg)
+    End Function
+
+    Public Function DotMaxtrixBillDesingQuote(ByVal ds As DataSet, ByVal header As String, ByRef ErrorMsg As String) As Boolean
+        Return Design(ds, "DotMatrix_billingQuote", If(header = "", "QUOTATION", header), ErrorMsg)
+    End Function
+
+    ''' <summary>Mode "F" lays out the copy that is mailed, any other the printed one.</summary>
+    Public Function DotMatrixShiftCloseDesign(ByVal ds As DataSet, ByRef ErrorMsg As String, ByVal Mode As String) As Boolean
+        Return Design(ds, If(Mode = "F", "DotMatrix_shiftcloseMail", "DotMatrix_shiftclose"), "SHIFT CLOSE", ErrorMsg)
+    End Function
+
+    Public Function _PayOutSinglePrint(ByVal ds As DataSet) As Boolean
+        Return Design(ds, "DotMatrix_payment", "PAYMENT", "")
+    End Function
+
+    Public Function DotMatrixPurchaseCloseDesign(ByVal ds As DataSet, ByRef ErrorMsg As String, ByVal Mode As String) As Boolean
+        Return Design(ds, "DotMatrix_purchase", "PURCHASE", ErrorMsg)
+    End Function
+
+    ''' <summary>Writes the laid-out text file of that name in folder as a PDF beside it.</summary>
+    Public Sub pdfConverter(ByVal name As String, ByVal folder As String, ByVal copies As Integer)
+        Dim lines = IO.File.ReadAllLines(IO.Path.Combine(folder, name & ".txt"))
+        Using doc As New PdfSharp.Pdf.PdfDocument
+            Dim font As New PdfSharp.Drawing.XFont("Courier New", 9)
+            Dim page As PdfSharp.Pdf.PdfPage = Nothing
+            Dim gfx As PdfSharp.Drawing.XGraphics = Nothing
+            Dim y As Double = 0
+            For Each line In lines
+                If page Is Nothing OrElse y > page.Height.Point - 40 Then
+                    page = doc.AddPage()
+                    gfx = PdfSharp.Drawing.XGraphics.FromPdfPage(page)
+                    y = 40
+                End If
+                gfx.DrawString(line, font, PdfSharp.Drawing.XBrushes.Black, 40, y)
+                y += 12
+            Next
+            If doc.PageCount = 0 Then doc.AddPage()
+            doc.Save(IO.Path.Combine(folder, name & ".pdf"))
+        End Using
+    End Sub
+End Class
