@@ -93,9 +93,9 @@ Partial Public Class MDIForm
         ' call throws InvalidOperationException. Passing False makes controls draw their text with
         ' GDI through TextRenderer rather than the older GDI+ Graphics path.
         Application.SetCompatibleTextRenderingDefault(False)
-        ' Run shows this form and runs the message loop on the calling thread. It returns only
-        ' when this form closes, so closing MDIForm ends the application even if other forms are
-        ' still open. The form's constructor runs here, after the two settings above.
-        Application.Run(New MDIForm())
+        ' Run shows the login window and runs the message loop on the calling thread. A login
+        ' hides it and shows MDIForm, whose closing ends the application. The form's constructor
+        ' runs here, after the two settings above.
+        Application.Run(LoginScreen)
     End Sub
 End Class

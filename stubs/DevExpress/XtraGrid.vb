@@ -55,7 +55,6 @@ Namespace DevExpress.XtraGrid
                                                    .TextAlign = ContentAlignment.MiddleRight, .BorderStyle = BorderStyle.FixedSingle}
         Private _mainView As BaseView
         Private _dataSource As Object
-        Private _dataMember As String = ""
         Private _initCount As Integer
         Private _watched As IBindingList
 
@@ -96,9 +95,7 @@ Namespace DevExpress.XtraGrid
                                     End Sub
             AddHandler Table.KeyPress, Sub(s, e) OnKeyPress(e)
             AddHandler Table.CurrentCellChanged, Sub(s, e) GridViewNow()?.OnTableCurrentCellChanged()
-            AddHandler Table.SelectionChanged, Sub(s, e) GridViewNow()?.OnTableSelectionChanged()
             AddHandler Table.CellBeginEdit, Sub(s, e) GridViewNow()?.OnTableCellBeginEdit(e)
-            AddHandler Table.CellEndEdit, Sub(s, e) GridViewNow()?.OnTableCellEndEdit(e)
             AddHandler Table.CellValueChanged, Sub(s, e) GridViewNow()?.OnTableCellValueChanged(e)
             AddHandler Table.CellFormatting, Sub(s, e) GridViewNow()?.OnTableCellFormatting(e)
             AddHandler Table.RowValidating, Sub(s, e) GridViewNow()?.OnTableRowValidating(e)
@@ -119,6 +116,11 @@ Namespace DevExpress.XtraGrid
                 Dim r = Table.GetRowDisplayRectangle(rowHandle, False)
                 p = New Point(r.X + Math.Min(r.Width \ 2, 40), r.Y + r.Height \ 2)
                 p.Offset(Table.Location)
+                ' Handlers find the row from where the mouse is (CalcHitInfo of MousePosition): put it there.
+                Try
+                    Cursor.Position = PointToScreen(p)
+                Catch ex As Exception
+                End Try
             End If
             OnMouseDoubleClick(New MouseEventArgs(MouseButtons.Left, 2, p.X, p.Y, 0))
         End Sub
@@ -163,23 +165,6 @@ Namespace DevExpress.XtraGrid
             End Set
         End Property
 
-        Public Property DataMember As String
-            Get
-                Return _dataMember
-            End Get
-            Set(value As String)
-                _dataMember = If(value, "")
-                Bind()
-            End Set
-        End Property
-
-        ''' <summary>The view that is focused; the main view (detail views are not opened).</summary>
-        Public ReadOnly Property FocusedView As BaseView
-            Get
-                Return _mainView
-            End Get
-        End Property
-
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
             _initCount += 1
         End Sub
@@ -206,10 +191,6 @@ Namespace DevExpress.XtraGrid
             ShowPrintPreview()
         End Sub
 
-        Public Sub Print()
-            GridViewNow()?.Print()
-        End Sub
-
         Protected Overrides Sub OnGotFocus(e As EventArgs)
             MyBase.OnGotFocus(e)
             If Table.CanFocus Then Table.Focus()
@@ -224,7 +205,7 @@ Namespace DevExpress.XtraGrid
         Friend Function List() As IList
             If _dataSource Is Nothing Then Return Nothing
             Try
-                Return ListBindingHelper.GetList(_dataSource, _dataMember)
+                Return ListBindingHelper.GetList(_dataSource, "")
             Catch ex As ArgumentException
                 Return Nothing
             End Try
@@ -363,7 +344,6 @@ Namespace DevExpress.XtraGrid
         Public Property SummaryType As SummaryItemType
         Public Property FieldName As String = ""
         Public Property DisplayFormat As String = ""
-        Public Property Tag As Object
         ''' <summary>The value last worked out over the view's rows.</summary>
         Public Property SummaryValue As Object
 
@@ -489,7 +469,6 @@ Namespace DevExpress.XtraGrid.Columns
         Public Property ImageIndex As Integer = -1
         Public Property UnboundType As UnboundColumnType
         Public Property UnboundExpression As String = ""
-        Public Property Tag As Object
 
         Public Property Caption As String
             Get
@@ -570,20 +549,8 @@ Namespace DevExpress.XtraGrid.Columns
             End Set
         End Property
 
-        ''' <summary>The first total of the column (a Sum or Count shown in the footer).</summary>
-        Public ReadOnly Property SummaryItem As GridColumnSummaryItem
-            Get
-                If Summary.Count = 0 Then Summary.Add(New GridColumnSummaryItem With {.FieldName = FieldName})
-                Return TryCast(Summary(0), GridColumnSummaryItem)
-            End Get
-        End Property
-
         Friend Sub Changed(Optional rebuild As Boolean = False)
             View?.OnColumnChanged(Me, rebuild)
-        End Sub
-
-        Public Sub BestFit()
-            View?.BestFitColumn(Me)
         End Sub
 
         Public Overrides Function ToString() As String
@@ -632,13 +599,9 @@ Namespace DevExpress.XtraGrid.Columns
             End Get
         End Property
 
-        Public Function ColumnByFieldName(fieldName As String) As GridColumn
+        Private Function ColumnByFieldName(fieldName As String) As GridColumn
             Return If(Me.FirstOrDefault(Function(c) String.Equals(c.FieldName, fieldName, StringComparison.OrdinalIgnoreCase)),
-                      ColumnByName(fieldName))
-        End Function
-
-        Public Function ColumnByName(name As String) As GridColumn
-            Return Me.FirstOrDefault(Function(c) String.Equals(c.Name, name, StringComparison.OrdinalIgnoreCase))
+                      Me.FirstOrDefault(Function(c) String.Equals(c.Name, fieldName, StringComparison.OrdinalIgnoreCase)))
         End Function
 
         Public Sub AddRange(columns As GridColumn())
@@ -646,14 +609,6 @@ Namespace DevExpress.XtraGrid.Columns
                 Add(c)
             Next
         End Sub
-
-        ''' <summary>Adds a visible column showing fieldName.</summary>
-        Public Function AddField(fieldName As String) As GridColumn
-            Dim c As New GridColumn With {.FieldName = fieldName, .Name = "col" & fieldName}
-            Add(c)
-            c.Visible = True
-            Return c
-        End Function
 
         Protected Overrides Sub InsertItem(index As Integer, item As GridColumn)
             MyBase.InsertItem(index, item)

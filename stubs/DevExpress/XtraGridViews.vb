@@ -20,9 +20,7 @@ Namespace DevExpress.XtraGrid.Views.Base
 
         Public Property Name As String
         Public Property GridControl As GridControl
-        Public Property Tag As Object
         Public Property BorderStyle As XtraEditors.Controls.BorderStyles
-        Public Property ViewCaption As String = ""
 
         ''' <summary>True while the designer is setting the view up (between BeginInit and EndInit).</summary>
         Protected ReadOnly Property IsInitializing As Boolean
@@ -41,12 +39,6 @@ Namespace DevExpress.XtraGrid.Views.Base
         Public Sub Focus()
             If GridControl IsNot Nothing AndAlso GridControl.Table.CanFocus Then GridControl.Table.Focus()
         End Sub
-
-        Public ReadOnly Property IsFocusedView As Boolean
-            Get
-                Return IsShown AndAlso GridControl.Table.Focused
-            End Get
-        End Property
 
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
             _initCount += 1
@@ -68,13 +60,6 @@ Namespace DevExpress.XtraGrid.Views.Base
                 GridControl.Bind()
             End If
         End Sub
-
-        Public Sub BeginUpdate()
-            BeginInit()
-        End Sub
-        Public Sub EndUpdate()
-            EndInit()
-        End Sub
     End Class
 
     ''' <summary>A view made of columns (grid, banded grid, layout or card view).</summary>
@@ -93,8 +78,6 @@ Namespace DevExpress.XtraGrid.Views.Base
         Friend Overridable Sub OnColumnChanged(column As GridColumn, rebuild As Boolean)
         End Sub
         Friend Overridable Sub ApplySort()
-        End Sub
-        Friend Overridable Sub BestFitColumn(column As GridColumn)
         End Sub
     End Class
 
@@ -367,8 +350,9 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Private _autoColumns As Boolean
         Private _dirtyRow As Object
         Private _validating As Boolean
+        ''' <summary>False until the DataGridView shows the rows bound last (it fills them once it is shown).</summary>
+        Private _tableSynced As Boolean
         Private ReadOnly _unbound As New Dictionary(Of Object, Dictionary(Of String, Object))
-        Private ReadOnly _columnErrors As New Dictionary(Of GridColumn, String)
 
         Public Sub New()
             For Each a In Appearance.All()
@@ -434,10 +418,6 @@ Namespace DevExpress.XtraGrid.Views.Grid
             End Get
         End Property
 
-        Public Function IsValidRowHandle(rowHandle As Integer) As Boolean
-            Return rowHandle >= 0 AndAlso rowHandle < RowCount
-        End Function
-
         ''' <summary>The row object (a DataRowView for a DataTable or DataView) of a row handle.</summary>
         Public Function GetRow(rowHandle As Integer) As Object
             Dim r = Rows
@@ -497,10 +477,6 @@ Namespace DevExpress.XtraGrid.Views.Grid
             Dim col = Columns(fieldName)
             If col Is Nothing Then Return FormatInfo.FormatValue(GetRowCellValue(rowHandle, fieldName), "")
             Return GetRowCellDisplayText(rowHandle, col)
-        End Function
-
-        Public Function GetFocusedDisplayText() As String
-            Return GetRowCellDisplayText(FocusedRowHandle, FocusedColumn)
         End Function
 
         ''' <summary>Writes a value into the row's field, as typed as the field is; raises CellValueChanged.</summary>
@@ -743,16 +719,6 @@ Namespace DevExpress.XtraGrid.Views.Grid
             Return If(_focused >= 0 AndAlso _focused < RowCount, {_focused}, New Integer() {})
         End Function
 
-        Public ReadOnly Property SelectedRowsCount As Integer
-            Get
-                Return GetSelectedRows().Length
-            End Get
-        End Property
-
-        Public Sub SelectRow(rowHandle As Integer)
-            If IsShown AndAlso rowHandle >= 0 AndAlso rowHandle < GridControl.Table.Rows.Count Then GridControl.Table.Rows(rowHandle).Selected = True
-        End Sub
-
         ''' <summary>Focuses the row and column and selects that cell.</summary>
         Public Sub SelectCell(rowHandle As Integer, column As GridColumn)
             _focusedColumn = column
@@ -864,14 +830,6 @@ Namespace DevExpress.XtraGrid.Views.Grid
             If GridControl.Table.CurrentCell IsNot Nothing Then GridControl.Table.BeginEdit(True)
         End Sub
 
-        Public Sub HideEditor()
-            CloseOverlay()
-            If IsShown AndAlso GridControl.Table.IsCurrentCellInEditMode Then
-                GridControl.Table.CancelEdit()
-                GridControl.Table.EndEdit()
-            End If
-        End Sub
-
         ''' <summary>The editor open in the focused cell, or Nothing.</summary>
         Public ReadOnly Property ActiveEditor As Control
             Get
@@ -950,19 +908,11 @@ Namespace DevExpress.XtraGrid.Views.Grid
 
         ''' <summary>Shows an error mark on the focused row's cell; empty text clears it.</summary>
         Public Sub SetColumnError(column As GridColumn, errorText As String)
-            If column Is Nothing Then Return
-            _columnErrors(column) = If(errorText, "")
             Dim tc = TableColumnOf(column)
             If IsShown AndAlso tc IsNot Nothing AndAlso _focused >= 0 AndAlso _focused < GridControl.Table.Rows.Count Then
                 GridControl.Table.Rows(_focused).Cells(tc.Index).ErrorText = If(errorText, "")
             End If
         End Sub
-
-        Public Function GetColumnError(column As GridColumn) As String
-            Dim s As String = Nothing
-            If column IsNot Nothing AndAlso _columnErrors.TryGetValue(column, s) Then Return s
-            Return ""
-        End Function
 
         ''' <summary>Reads the rows again and redraws them.</summary>
         Public Sub RefreshData()
@@ -975,14 +925,6 @@ Namespace DevExpress.XtraGrid.Views.Grid
             UpdateFooter()
         End Sub
 
-        Public Sub RefreshRow(rowHandle As Integer)
-            If IsShown AndAlso rowHandle >= 0 AndAlso rowHandle < GridControl.Table.Rows.Count Then GridControl.Table.InvalidateRow(rowHandle)
-        End Sub
-
-        Public Sub LayoutChanged()
-            If IsShown Then ApplyViewOptions()
-        End Sub
-
         Public Sub BestFitColumns()
             If Not IsShown Then Return
             Try
@@ -993,20 +935,8 @@ Namespace DevExpress.XtraGrid.Views.Grid
             End Try
         End Sub
 
-        Friend Overrides Sub BestFitColumn(column As GridColumn)
-            Dim tc = TableColumnOf(column)
-            If tc Is Nothing Then Return
-            Try
-                GridControl.Table.AutoResizeColumn(tc.Index, DataGridViewAutoSizeColumnMode.AllCells)
-            Catch ex As InvalidOperationException
-            End Try
-        End Sub
-
         ''' <summary>Groups are not drawn by the stand-in; rows are always shown expanded.</summary>
         Public Sub ExpandAllGroups()
-        End Sub
-
-        Public Sub CollapseAllGroups()
         End Sub
 
         ''' <summary>Detail views are not opened by the stand-in.</summary>
@@ -1015,9 +945,6 @@ Namespace DevExpress.XtraGrid.Views.Grid
 
         ''' <summary>Maximises the view within its grid; the main view already fills it.</summary>
         Public Sub ZoomView()
-        End Sub
-
-        Public Sub NormalView()
         End Sub
 
 #End Region
@@ -1180,10 +1107,6 @@ Namespace DevExpress.XtraGrid.Views.Grid
             Return info
         End Function
 
-        Public Function CalcHitInfo(x As Integer, y As Integer) As GridHitInfo
-            Return CalcHitInfo(New Point(x, y))
-        End Function
-
         ''' <summary>The visible columns and rows as text, one row a line.</summary>
         Public Function GetText() As String
             Dim cols = Columns.Where(Function(c) c.Visible).OrderBy(Function(c) c.VisibleIndex).ToList()
@@ -1204,15 +1127,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
         End Function
 
         Public Sub ShowPrintPreview()
-            XtraPrinting.TextPreviewForm.ShowPreview(If(ViewCaption <> "", ViewCaption, Name), GetText())
-        End Sub
-
-        Public Sub ShowRibbonPrintPreview()
-            ShowPrintPreview()
-        End Sub
-
-        Public Sub Print()
-            XtraPrinting.TextPrinter.Print(If(Name, ""), GetText())
+            XtraPrinting.TextPreviewForm.ShowPreview(If(Name, ""), GetText())
         End Sub
 
         ''' <summary>Saves the columns' order, visibility, width and sort to an XML file.</summary>
@@ -1285,6 +1200,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
                 BuildTableColumns()
                 ApplyViewOptions()
                 If rows IsNot Nothing Then t.DataSource = rows
+                _tableSynced = t.Rows.Count = If(rows Is Nothing, 0, rows.Count)
                 ApplySortCore()
                 Dim n = RowCount
                 If n = 0 Then
@@ -1377,6 +1293,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
             If a.ForeColor <> Color.Empty Then
                 If selection Then style.SelectionForeColor = a.ForeColor Else style.ForeColor = a.ForeColor
             End If
+            If selection Then Return
             If a.Font IsNot Nothing Then style.Font = a.Font
             Dim al = AlignmentOf(a.TextOptions.HAlignment)
             If al <> DataGridViewContentAlignment.NotSet Then style.Alignment = al
@@ -1534,15 +1451,22 @@ Namespace DevExpress.XtraGrid.Views.Grid
 
         Friend Sub OnTableCurrentCellChanged()
             If _binding Then Return
+            If Not _tableSynced Then
+                ' The table has just filled its rows and put its current cell on the first one: it takes
+                ' the view's focused row instead (after this event, as the current cell can't move inside it).
+                Dim t = GridControl.Table
+                If t.Rows.Count = RowCount Then
+                    _tableSynced = True
+                    If t.IsHandleCreated Then t.BeginInvoke(New MethodInvoker(AddressOf PushFocusToTable))
+                End If
+                Return
+            End If
             CommitEditor()
             Dim cell = GridControl.Table.CurrentCell
             If cell Is Nothing Then Return
             Dim col = ColumnOf(cell.ColumnIndex)
             If col IsNot Nothing Then _focusedColumn = col
             SetFocusedCore(cell.RowIndex)
-        End Sub
-
-        Friend Sub OnTableSelectionChanged()
         End Sub
 
         Friend Sub OnTableCellMouseDown(e As DataGridViewCellMouseEventArgs)
@@ -1626,9 +1550,6 @@ Namespace DevExpress.XtraGrid.Views.Grid
             If Not e.Cancel AndAlso OpenEditor(e.RowIndex, e.ColumnIndex) Then e.Cancel = True
         End Sub
 
-        Friend Sub OnTableCellEndEdit(e As DataGridViewCellEventArgs)
-        End Sub
-
         Friend Sub OnTableCellValueChanged(e As DataGridViewCellEventArgs)
             If _binding OrElse _settingValue OrElse e.RowIndex < 0 Then Return
             Dim col = ColumnOf(e.ColumnIndex)
@@ -1688,7 +1609,13 @@ Namespace DevExpress.XtraGrid.Views.Grid
             End If
         End Sub
 
+        ''' <summary>A column the user resized keeps its width (SaveLayoutToXml saves it).</summary>
         Friend Sub OnTableColumnWidthChanged(e As DataGridViewColumnEventArgs)
+            If _binding OrElse IsInitializing Then Return
+            Dim col = TryCast(e.Column.Tag, GridColumn)
+            If col IsNot Nothing AndAlso GridControl.Table.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.None AndAlso col.Width <> e.Column.Width Then
+                col.Width = e.Column.Width
+            End If
         End Sub
 
 #End Region

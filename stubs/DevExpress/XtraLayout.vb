@@ -156,14 +156,6 @@ Namespace DevExpress.XtraLayout
             ApplyItemVisibility()
         End Sub
 
-        Public Sub BeginUpdate()
-            SuspendLayout()
-        End Sub
-        Public Sub EndUpdate()
-            ResumeLayout()
-            ApplyItemVisibility()
-        End Sub
-
         ''' <summary>Hides the controls of hidden items and of tab pages that are not selected.</summary>
         Friend Sub ApplyItemVisibility()
             For Each i In Items()
@@ -243,6 +235,7 @@ Namespace DevExpress.XtraLayout
         Protected Overrides Sub OnPaint(e As PaintEventArgs)
             MyBase.OnPaint(e)
             PaintLabelItems(e.Graphics)
+            PaintTabHeaders(e.Graphics)
             For Each item In Items().OfType(Of LayoutControlItem)()
                 Dim r = CaptionBounds(item, e.Graphics)
                 If r.IsEmpty Then Continue For
@@ -262,22 +255,31 @@ Namespace DevExpress.XtraLayout
         End Sub
 
         ''' <summary>
-        ''' Where the group's item coordinates sit in the panel, worked out from its items' controls
-        ''' (a control sits 2 pixels inside its item); Nothing when the group has no control to go by.
+        ''' Maps the group's item coordinates onto the panel, worked out from its items' controls (a control
+        ''' sits 2 pixels inside its item; the form may have scaled the controls): x' = ax + sx * x, y' = ay + sy * y.
+        ''' Nothing when the group has no control to go by.
         ''' </summary>
-        Private Function GroupOffset(g As LayoutControlGroup) As Point?
-            Dim xs As New List(Of Integer), ys As New List(Of Integer)
+        Private Function GroupTransform(g As LayoutControlGroup) As Single()
+            Dim xs As New List(Of PointF), ys As New List(Of PointF)
             For Each it In g.Items.OfType(Of LayoutControlItem)()
                 Dim c = it.Control
-                If c Is Nothing OrElse c.Parent IsNot Me Then Continue For
-                If Not it.TextVisible OrElse it.TextLocation = Locations.Top Then xs.Add(c.Left - it.Location.X - 2)
-                If Not it.TextVisible OrElse it.TextLocation <> Locations.Top Then ys.Add(c.Top - it.Location.Y - 2)
+                If c Is Nothing OrElse c.Parent IsNot Me OrElse it.IsHidden Then Continue For
+                If Not it.TextVisible OrElse it.TextLocation = Locations.Top Then xs.Add(New PointF(it.Location.X + 2, c.Left))
+                If Not it.TextVisible OrElse it.TextLocation <> Locations.Top Then ys.Add(New PointF(it.Location.Y + 2, c.Top))
             Next
             If xs.Count = 0 AndAlso ys.Count = 0 Then Return Nothing
-            Dim median = Function(l As List(Of Integer)) l.OrderBy(Function(v) v).ElementAt(l.Count \ 2)
-            Dim x = If(xs.Count > 0, median(xs), median(ys))
-            Dim y = If(ys.Count > 0, median(ys), x)
-            Return New Point(x, y)
+            Dim fit = Function(pts As List(Of PointF)) As Single()
+                          Dim mx = pts.Average(Function(p) p.X), my = pts.Average(Function(p) p.Y)
+                          Dim var = pts.Sum(Function(p) (p.X - mx) * (p.X - mx))
+                          Dim slope = If(var > 0, pts.Sum(Function(p) (p.X - mx) * (p.Y - my)) / var, 1.0F)
+                          If slope < 0.5F OrElse slope > 3.0F Then slope = 1.0F
+                          Return New Single() {my - slope * mx, slope}
+                      End Function
+            Dim fx = If(xs.Count > 0, fit(xs), Nothing)
+            Dim fy = If(ys.Count > 0, fit(ys), Nothing)
+            If fx Is Nothing Then fx = New Single() {fy(0), fy(1)}
+            If fy Is Nothing Then fy = New Single() {fx(0), fx(1)}
+            Return New Single() {fx(0), fx(1), fy(0), fy(1)}
         End Function
 
         ''' <summary>Draws the text of label items where their group puts them.</summary>
@@ -285,13 +287,17 @@ Namespace DevExpress.XtraLayout
             For Each grp In Items().OfType(Of LayoutControlGroup)()
                 Dim labels = grp.Items.OfType(Of SimpleLabelItem)().Where(Function(l) Not l.IsConcealed AndAlso Not String.IsNullOrEmpty(l.Text)).ToList()
                 If labels.Count = 0 Then Continue For
-                Dim off = GroupOffset(grp)
-                If off Is Nothing Then Continue For
+                Dim t = GroupTransform(grp)
+                If t Is Nothing Then Continue For
                 For Each l In labels
-                    Dim r As New Rectangle(l.Location.X + off.Value.X + 2, l.Location.Y + off.Value.Y + 2, Math.Max(0, l.Size.Width - 4), Math.Max(0, l.Size.Height - 4))
+                    Dim x = t(0) + t(1) * (l.Location.X + 2), y = t(2) + t(3) * (l.Location.Y + 2)
+                    Dim r As New Rectangle(CInt(x), CInt(y), CInt(Math.Max(0, l.Size.Width - 4) * t(1)), CInt(Math.Max(0, l.Size.Height - 4) * t(3)))
                     Dim font = If(l.AppearanceItemCaption.Font, Me.Font)
                     Dim color = If(l.AppearanceItemCaption.ForeColor <> Drawing.Color.Empty, l.AppearanceItemCaption.ForeColor, ForeColor)
-                    Dim flags = TextFormatFlags.VerticalCenter Or TextFormatFlags.EndEllipsis Or TextFormatFlags.WordBreak
+                    Dim flags = TextFormatFlags.VerticalCenter Or TextFormatFlags.SingleLine Or TextFormatFlags.NoPadding
+                    ' Fonts here may be wider than the designer's: shrink the text to the item rather than cut it.
+                    Dim w = TextRenderer.MeasureText(g, l.Text, font, Size.Empty, flags).Width
+                    If w > r.Width AndAlso r.Width > 0 Then font = New Font(font.FontFamily, Math.Max(6.0F, font.Size * r.Width / w), font.Style)
                     Select Case l.AppearanceItemCaption.TextOptions.HAlignment
                         Case HorzAlignment.Center
                             flags = flags Or TextFormatFlags.HorizontalCenter
@@ -303,9 +309,46 @@ Namespace DevExpress.XtraLayout
             Next
         End Sub
 
+        ''' <summary>The header of each page of a tabbed group with more than one page, just above the pages.</summary>
+        Private Function TabHeaders(g As Graphics) As List(Of KeyValuePair(Of Rectangle, LayoutControlGroup))
+            Dim result As New List(Of KeyValuePair(Of Rectangle, LayoutControlGroup))
+            For Each tabs In Items().OfType(Of TabbedControlGroup)()
+                If tabs.TabPages.Count < 2 OrElse tabs.IsConcealed Then Continue For
+                Dim t As Single() = Nothing
+                For Each p In {tabs.SelectedTabPage}.Concat(tabs.TabPages)
+                    t = GroupTransform(p)
+                    If t IsNot Nothing Then Exit For
+                Next
+                If t Is Nothing Then Continue For
+                Dim h = Font.Height + 8
+                Dim x = CInt(t(0)), y = CInt(t(2)) - h - 2
+                For Each p In tabs.TabPages
+                    Dim w = TextRenderer.MeasureText(g, If(p.Text, ""), Font).Width + 16
+                    result.Add(New KeyValuePair(Of Rectangle, LayoutControlGroup)(New Rectangle(x, Math.Max(0, y), w, h), p))
+                    x += w + 2
+                Next
+            Next
+            Return result
+        End Function
+
+        Private Sub PaintTabHeaders(g As Graphics)
+            For Each kv In TabHeaders(g)
+                Dim selected = kv.Value.TabOwner IsNot Nothing AndAlso kv.Value.TabOwner.SelectedTabPage Is kv.Value
+                g.FillRectangle(If(selected, SystemBrushes.Window, SystemBrushes.ControlLight), kv.Key)
+                g.DrawRectangle(SystemPens.ControlDark, kv.Key)
+                TextRenderer.DrawText(g, If(kv.Value.Text, ""), Font, kv.Key, ForeColor, TextFormatFlags.HorizontalCenter Or TextFormatFlags.VerticalCenter Or TextFormatFlags.SingleLine)
+            Next
+        End Sub
+
         Protected Overrides Sub OnMouseClick(e As MouseEventArgs)
             MyBase.OnMouseClick(e)
             Using g = CreateGraphics()
+                For Each kv In TabHeaders(g)
+                    If kv.Key.Contains(e.Location) AndAlso kv.Value.TabOwner IsNot Nothing Then
+                        kv.Value.TabOwner.SelectedTabPage = kv.Value
+                        Return
+                    End If
+                Next
                 For Each item In Items().OfType(Of LayoutControlItem)()
                     If CaptionBounds(item, g).Contains(e.Location) Then
                         item.PerformClick()
@@ -347,8 +390,8 @@ Namespace DevExpress.XtraLayout
         Public Property TextLocation As Locations
         Public Property TextAlignMode As TextAlignModeItem
         Public Property ControlAlignment As ContentAlignment
-        Public Property Tag As Object
         Public ReadOnly Property AppearanceItemCaption As New AppearanceObject
+
 
         ''' <summary>The group holding the item.</summary>
         Public Property Parent As LayoutControlGroup
@@ -438,15 +481,19 @@ Namespace DevExpress.XtraLayout
 
         Friend Overrides Sub UpdateControlVisibility()
             If _control Is Nothing Then Return
+            Dim mark As Object = Nothing
             If IsConcealed Then
-                If HiddenByLayout.Add(_control) Then _control.Visible = False
+                If Not HiddenByLayout.TryGetValue(_control, mark) Then
+                    HiddenByLayout.Add(_control, Nothing)
+                    _control.Visible = False
+                End If
             ElseIf HiddenByLayout.Remove(_control) Then
                 _control.Visible = True
             End If
         End Sub
 
         ''' <summary>Controls hidden because their item was (so showing the item again shows them).</summary>
-        Private Shared ReadOnly HiddenByLayout As New HashSet(Of Control)
+        Private Shared ReadOnly HiddenByLayout As New Runtime.CompilerServices.ConditionalWeakTable(Of Control, Object)
     End Class
 
     Public Class EmptySpaceItem
@@ -512,12 +559,6 @@ Namespace DevExpress.XtraLayout
                 i.UpdateControlVisibility()
             Next
         End Sub
-
-        Public Function AddItem(text As String, control As Control) As LayoutControlItem
-            Dim item As New LayoutControlItem With {.Text = text, .Control = control}
-            Items.Add(item)
-            Return item
-        End Function
     End Class
 
     Public Class TabbedGroupPages
@@ -553,7 +594,6 @@ Namespace DevExpress.XtraLayout
         End Sub
 
         Public ReadOnly Property TabPages As TabbedGroupPages
-        Public Event SelectedPageChanged As EventHandler
 
         Public Property SelectedTabPage As LayoutControlGroup
             Get
@@ -564,7 +604,6 @@ Namespace DevExpress.XtraLayout
                 _selected = value
                 UpdateControlVisibility()
                 LayoutOwner?.Invalidate()
-                RaiseEvent SelectedPageChanged(Me, EventArgs.Empty)
             End Set
         End Property
 

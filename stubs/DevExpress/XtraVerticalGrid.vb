@@ -29,11 +29,9 @@ Namespace DevExpress.XtraVerticalGrid
         Inherits ObjectModel.Collection(Of BaseRow)
 
         Private ReadOnly _grid As VGridControl
-        Private ReadOnly _parent As BaseRow
 
-        Friend Sub New(grid As VGridControl, parent As BaseRow)
+        Friend Sub New(grid As VGridControl)
             _grid = grid
-            _parent = parent
         End Sub
 
         Public Sub AddRange(rows As BaseRow())
@@ -44,16 +42,13 @@ Namespace DevExpress.XtraVerticalGrid
 
         Protected Overrides Sub InsertItem(index As Integer, item As BaseRow)
             MyBase.InsertItem(index, item)
-            item.ParentRow = _parent
-            Dim g = If(_grid, _parent?.Grid)
-            item.SetGrid(g)
-            g?.Rebuild()
+            item.SetGrid(_grid)
+            _grid.Rebuild()
         End Sub
 
         Protected Overrides Sub RemoveItem(index As Integer)
             MyBase.RemoveItem(index)
-            Dim g = If(_grid, _parent?.Grid)
-            g?.Rebuild()
+            _grid.Rebuild()
         End Sub
     End Class
 
@@ -77,7 +72,7 @@ Namespace DevExpress.XtraVerticalGrid
         Private _editorRecord As Integer
 
         Public Sub New()
-            Rows = New VGridRows(Me, Nothing)
+            Rows = New VGridRows(Me)
             Table.Dock = DockStyle.Fill
             Table.AllowUserToAddRows = False
             Table.AllowUserToDeleteRows = False
@@ -174,21 +169,6 @@ Namespace DevExpress.XtraVerticalGrid
             End Set
         End Property
 
-        Public Property FocusedRow As BaseRow
-            Get
-                If Table.CurrentCell Is Nothing Then Return Nothing
-                Return TryCast(Table.Rows(Table.CurrentCell.RowIndex).Tag, BaseRow)
-            End Get
-            Set(value As BaseRow)
-                For Each r As DataGridViewRow In Table.Rows
-                    If r.Tag Is value AndAlso r.Visible AndAlso Table.ColumnCount > 1 Then
-                        Table.CurrentCell = r.Cells(1)
-                        Exit For
-                    End If
-                Next
-            End Set
-        End Property
-
         ''' <summary>The record's value of the row: its field of that record when bound, the row's own value when unbound.</summary>
         Public Function GetCellValue(row As BaseRow, recordIndex As Integer) As Object
             If row Is Nothing Then Return Nothing
@@ -198,10 +178,6 @@ Namespace DevExpress.XtraVerticalGrid
             Dim item = _list(recordIndex)
             Dim prop = TypeDescriptor.GetProperties(item).Find(field, True)
             Return If(prop Is Nothing, row.Properties.Value, prop.GetValue(item))
-        End Function
-
-        Public Function GetCellValue(fieldName As String, recordIndex As Integer) As Object
-            Return GetCellValue(GetRowByFieldName(fieldName), recordIndex)
         End Function
 
         Public Sub SetCellValue(row As BaseRow, recordIndex As Integer, value As Object)
@@ -223,36 +199,14 @@ Namespace DevExpress.XtraVerticalGrid
             RaiseEvent CellValueChanged(Me, New Events.CellValueChangedEventArgs(row, recordIndex, value))
         End Sub
 
-        Public Sub SetCellValue(fieldName As String, recordIndex As Integer, value As Object)
-            SetCellValue(GetRowByFieldName(fieldName), recordIndex, value)
-        End Sub
-
         ''' <summary>The value as the row shows it (its format, or its editor's text).</summary>
         Public Function GetCellDisplayText(row As BaseRow, recordIndex As Integer) As String
             If row Is Nothing Then Return ""
             Return DisplayText(row, GetCellValue(row, recordIndex))
         End Function
 
-        Public Function GetRowByFieldName(fieldName As String) As BaseRow
-            Return AllRows().FirstOrDefault(Function(r) String.Equals(r.Properties.FieldName, fieldName, StringComparison.OrdinalIgnoreCase))
-        End Function
-
-        Public Function GetRowByName(name As String) As BaseRow
-            Return AllRows().FirstOrDefault(Function(r) r.Name = name)
-        End Function
-
-        ''' <summary>All rows, children after their parent.</summary>
         Friend Function AllRows() As List(Of BaseRow)
-            Dim all As New List(Of BaseRow)
-            Dim walk As Action(Of IEnumerable(Of BaseRow)) = Nothing
-            walk = Sub(rs)
-                       For Each r In rs
-                           all.Add(r)
-                           walk(r.ChildRows)
-                       Next
-                   End Sub
-            walk(Rows)
-            Return all
+            Return Rows.ToList()
         End Function
 
         Private Function DisplayText(row As BaseRow, value As Object) As String
@@ -272,17 +226,6 @@ Namespace DevExpress.XtraVerticalGrid
         End Sub
         Public Sub EndInit() Implements ISupportInitialize.EndInit
             If _initCount > 0 Then _initCount -= 1
-            Rebuild()
-        End Sub
-
-        Public Sub BeginUpdate()
-            BeginInit()
-        End Sub
-        Public Sub EndUpdate()
-            EndInit()
-        End Sub
-
-        Public Sub RefreshDataSource()
             Rebuild()
         End Sub
 
@@ -330,7 +273,7 @@ Namespace DevExpress.XtraVerticalGrid
                     tr.Tag = r
                     tr.Cells(0).Value = r.Properties.Caption
                     If r.Height > 0 Then tr.Height = r.Height
-                    tr.Visible = r.Visible AndAlso (r.ParentRow Is Nothing OrElse r.ParentRow.Expanded)
+                    tr.Visible = r.Visible
                     If TypeOf r Is CategoryRow Then
                         tr.ReadOnly = True
                         tr.DefaultCellStyle.BackColor = SystemColors.ControlLight
@@ -545,7 +488,6 @@ Namespace DevExpress.XtraVerticalGrid.Rows
         Public Property FieldName As String = ""
         Public ReadOnly Property Format As New FormatInfo
         Public Property RowEdit As RepositoryItem
-        Public Property ImageIndex As Integer = -1
 
         Public Property Caption As String
             Get
@@ -594,17 +536,13 @@ Namespace DevExpress.XtraVerticalGrid.Rows
 
         Protected Sub New()
             Properties = New RowProperties With {.Row = Me}
-            ChildRows = New VGridRows(Nothing, Me)
             AddHandler Appearance.Changed, Sub() Changed()
         End Sub
 
         Public ReadOnly Property Properties As RowProperties
-        Public ReadOnly Property ChildRows As VGridRows
         Public ReadOnly Property Appearance As New AppearanceObject
         Public Property Name As String
-        Public Property Tag As Object
-        Public Property Expanded As Boolean = True
-        Public Property ParentRow As BaseRow
+
 
         Public ReadOnly Property Grid As VGridControl
             Get
@@ -614,9 +552,6 @@ Namespace DevExpress.XtraVerticalGrid.Rows
 
         Friend Sub SetGrid(grid As VGridControl)
             _grid = grid
-            For Each c In ChildRows
-                c.SetGrid(grid)
-            Next
         End Sub
 
         Public Property Visible As Boolean
@@ -661,20 +596,10 @@ Namespace DevExpress.XtraVerticalGrid.Rows
 
     Public Class EditorRow
         Inherits BaseRow
-        Public Sub New()
-        End Sub
-        Public Sub New(fieldName As String)
-            Properties.FieldName = fieldName
-        End Sub
     End Class
 
     Public Class CategoryRow
         Inherits BaseRow
-        Public Sub New()
-        End Sub
-        Public Sub New(caption As String)
-            Properties.Caption = caption
-        End Sub
     End Class
 
 End Namespace
