@@ -48,8 +48,10 @@ case "$1" in
 esac
 start_db
 write_registry
-dotnet build "$PROJ.vbproj" -nologo -v q
 OUT=$(dirname "$PROJ")/bin/Debug/net48
+# The activation tool lives in the shop program's LayOut folder, where its SerSettings.xml is read.
+[ "$1" = 001 ] && OUT=002_NorriLia0/src/bin/Debug/net48/LayOut
+dotnet build "$PROJ.vbproj" -nologo -v q -o "$OUT"
 echo "$CONN" > "$OUT/M_CONNECT.dll"
 cd "$OUT"
 MONO_IOMAP=all exec mono "$(basename "$PROJ").exe"

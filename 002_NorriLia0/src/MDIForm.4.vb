@@ -218,8 +218,8 @@ Partial Public Class MDIForm
 
     Private Sub barbtnPhyiscalStock_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles barbtnPhyiscalStock.ItemClick
         Try
-            frmPhysicalStock.MdiParent = Me
-            frmPhysicalStock.Show()
+            frmPhysicalStock2.MdiParent = Me
+            frmPhysicalStock2.Show()
         Catch ex As Exception
             DevExpress.XtraEditors.XtraMessageBox.Show(ex.Message, MGeneral.Version, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try

@@ -222,8 +222,8 @@ Partial Public Class MDIForm
         Try
             ' These are default form instances. Each click shows the same instance inside this MDI
             ' parent instead of creating a new one.
-            frmProductMasterMini.MdiParent = Me
-            frmProductMasterMini.Show()
+            frmGRN3.MdiParent = Me
+            frmGRN3.Show()
         Catch ex As Exception
 
         End Try

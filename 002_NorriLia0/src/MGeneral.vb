@@ -58,6 +58,17 @@ Module MGeneral
         Yes = 1
     End Enum
 
+    Public Enum Rights
+        No = 0
+        Yes = 1
+    End Enum
+
+    ''' <summary>Whether a bill line may only be deleted with the admin password.</summary>
+    Public Enum Delete
+        No = 0
+        Yes = 1
+    End Enum
+
     Public Enum AdminPassMode
         ItemDelete
         CashDrawer
@@ -102,25 +113,25 @@ Module MGeneral
 
     ''' <summary>POS rights of the logged-in user (dbClass.POSUserRightsReading).</summary>
     Public Structure POSUserRights
-        Public Shared Wholesales As Boolean
-        Public Shared ManualRate As Boolean
-        Public Shared ManualItems As Boolean
-        Public Shared ManualQuantity As Boolean
-        Public Shared ItemsDelete As Boolean
-        Public Shared ItemswiseDiscount As Boolean
-        Public Shared Receipt As Boolean
-        Public Shared CounterExpenses As Boolean
-        Public Shared OpenBill As Boolean
-        Public Shared CreditSales As Boolean
-        Public Shared CreditCardSales As Boolean
-        Public Shared Discount As Boolean
-        Public Shared SalesReturn As Boolean
-        Public Shared SalesUpdate As Boolean
-        Public Shared Sales As Boolean
-        Public Shared NewBillClear As Boolean
-        Public Shared BillCancel As Boolean
-        Public Shared AddNewCustomer As Boolean
-        Public Shared POSsettings As Boolean
+        Public Shared Wholesales As Integer
+        Public Shared ManualRate As Integer
+        Public Shared ManualItems As Integer
+        Public Shared ManualQuantity As Integer
+        Public Shared ItemsDelete As Integer
+        Public Shared ItemswiseDiscount As Integer
+        Public Shared Receipt As Integer
+        Public Shared CounterExpenses As Integer
+        Public Shared OpenBill As Integer
+        Public Shared CreditSales As Integer
+        Public Shared CreditCardSales As Integer
+        Public Shared Discount As Integer
+        Public Shared SalesReturn As Integer
+        Public Shared SalesUpdate As Integer
+        Public Shared Sales As Integer
+        Public Shared NewBillClear As Integer
+        Public Shared BillCancel As Integer
+        Public Shared AddNewCustomer As Integer
+        Public Shared POSsettings As Integer
     End Structure
 
     Public Structure AppSettings

@@ -13,5 +13,7 @@ Partial Class Printing
 
     'Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer
+    Private Sub InitializeComponent()
+    End Sub
 
 End Class

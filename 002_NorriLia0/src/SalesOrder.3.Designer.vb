@@ -670,6 +670,7 @@ Partial Class SalesOrder
         Me.ClientSize = New System.Drawing.Size(1201, 749)
         Me.KeyPreview = True
         Me.Name = "SalesOrder"
+#If False Then ' EndInit list left from an older layout of this form; InitializeComponentPart4 ends the initialisation
         CType(Me.DMGDataset, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.BindingSourceInvoiceDetails, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.rangecontrolDataset, System.ComponentModel.ISupportInitialize).EndInit()
@@ -786,6 +787,7 @@ Partial Class SalesOrder
         CType(Me.SimpleSeparator16, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.SimpleSeparator14, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
+#End If
 
     End Sub
 

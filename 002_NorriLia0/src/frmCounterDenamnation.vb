@@ -16,7 +16,7 @@ Public Class frmCounterDenamnation
     ''' <summary>
     ''' Shadows ShowDialog so the caller sets blo before the modal loop starts. Load reads it.
     ''' </summary>
-    Public Sub ShowDialog(ByVal b As Boolean)
+    Public Sub ShowDialog(Optional ByVal b As Boolean = False)
         blo = b
         MyBase.ShowDialog()
     End Sub

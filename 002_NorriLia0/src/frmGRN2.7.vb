@@ -9,7 +9,7 @@ Imports DevExpress.XtraEditors
 Imports DevExpress.Utils
 
 
-Partial Public Class frmGRN2
+Partial Public Class frmGRN3
     Inherits DevExpress.XtraEditors.XtraForm
 
     Private Structure Gridlayout
@@ -17,6 +17,8 @@ Partial Public Class frmGRN2
         Public Shared Property DiscAmt As Decimal = 0
         Public Shared Property Dis As Integer = 0
         Public Shared Property DisUnity As Integer = 0
+        Public Shared Property SchDis As Integer = 0
+        Public Shared Property SchUnity As Integer = 0
         Public Shared Property Profit As Integer = 0
         Public Shared Property SchDisCal As Boolean = True
         Public Shared Property DisCal As Boolean = True
@@ -27,6 +29,9 @@ Partial Public Class frmGRN2
         Public Shared Property BasicRateTax As Integer = 0
 
     End Structure
+End Class
+
+Partial Public Class frmGRN2
 
     Private Sub barbtnDeleteGRN_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles barbtnDeleteGRN.ItemClick
         Try

@@ -68,19 +68,19 @@ Partial Public Class frmGRN3
 
         ' Each menu item gets its handler once, here. AddHandler run a second time on the same
         ' item makes the handler fire twice per click.
-        AddHandler _MenuRecentData.Click, AddressOf Ressetlayout
-        AddHandler _MenuDisPec.Click, AddressOf DiscountPerchange
-        AddHandler _MenuSchPec.Click, AddressOf SchemePerchange
-        AddHandler _MenuDisSingle.Click, AddressOf Discountchange
-        AddHandler _MenuSchDisSingle.Click, AddressOf Schemechange
-        AddHandler _Menudiscal.Click, AddressOf Discountcal
-        AddHandler _MenuSchDiscal.Click, AddressOf Schemecal
+        AddHandler _MenuRecentData.Click, AddressOf RecentData
+        AddHandler _MenuDisPec.Click, AddressOf DisPec
+        AddHandler _MenuSchPec.Click, AddressOf SchDisPec
+        AddHandler _MenuDisSingle.Click, AddressOf Dissingle
+        AddHandler _MenuSchDisSingle.Click, AddressOf SchDissingle
+        AddHandler _Menudiscal.Click, AddressOf MenuDisCal
+        AddHandler _MenuSchDiscal.Click, AddressOf MenuSchDisCal
         ' Each of these four items is bound to exactly one handler.
-        AddHandler btnAll.Click, AddressOf DiscountCalUn
+        AddHandler btnAll.Click, AddressOf AllrecordSelected
 
-        AddHandler btnUnAll.Click, AddressOf DiscountCalAllUn
-        AddHandler btnSelectAll.Click, AddressOf DiscountCalSelect
-        AddHandler btnSelectUnAll.Click, AddressOf DiscountCalSelectUn
+        AddHandler btnUnAll.Click, AddressOf AllrecordUnSelected
+        AddHandler btnSelectAll.Click, AddressOf SelectedSelectRecord
+        AddHandler btnSelectUnAll.Click, AddressOf SelectedUnSelectRecord
 
         ' Submenu contents are filled once per form instance, so each submenu holds exactly three
         ' check items in this order.

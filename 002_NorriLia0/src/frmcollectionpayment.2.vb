@@ -18,7 +18,7 @@ Partial Public Class frmcollectionpayment
 
     Public Sub New()
         InitializeComponent()
-        AddHandler _Menu.Click, AddressOf bk
+        AddHandler _Menu.Click, AddressOf RecentData
     End Sub
 
     Public Sub RecentData()

@@ -1,0 +1,116 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class POsLogIn
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.LabelControl1 = New DevExpress.XtraEditors.LabelControl()
+        Me.txtUserID = New DevExpress.XtraEditors.TextEdit()
+        Me.LabelControl2 = New DevExpress.XtraEditors.LabelControl()
+        Me.txtPassword = New DevExpress.XtraEditors.TextEdit()
+        Me.btnLogin = New DevExpress.XtraEditors.SimpleButton()
+        Me.btnExit = New DevExpress.XtraEditors.SimpleButton()
+        CType(Me.txtUserID.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtPassword.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'LabelControl1
+        '
+        Me.LabelControl1.Appearance.Font = New System.Drawing.Font("Tahoma", 10.0!)
+        Me.LabelControl1.Appearance.Options.UseFont = True
+        Me.LabelControl1.Location = New System.Drawing.Point(12, 17)
+        Me.LabelControl1.Name = "LabelControl1"
+        Me.LabelControl1.Size = New System.Drawing.Size(110, 20)
+        Me.LabelControl1.Text = "User ID :"
+        '
+        'txtUserID
+        '
+        Me.txtUserID.Properties.Appearance.Font = New System.Drawing.Font("Tahoma", 12.0!)
+        Me.txtUserID.Properties.Appearance.Options.UseFont = True
+        Me.txtUserID.Location = New System.Drawing.Point(128, 12)
+        Me.txtUserID.Name = "txtUserID"
+        Me.txtUserID.Size = New System.Drawing.Size(160, 26)
+        Me.txtUserID.TabIndex = 0
+        '
+        'LabelControl2
+        '
+        Me.LabelControl2.Appearance.Font = New System.Drawing.Font("Tahoma", 10.0!)
+        Me.LabelControl2.Appearance.Options.UseFont = True
+        Me.LabelControl2.Location = New System.Drawing.Point(12, 53)
+        Me.LabelControl2.Name = "LabelControl2"
+        Me.LabelControl2.Size = New System.Drawing.Size(110, 20)
+        Me.LabelControl2.Text = "Password :"
+        '
+        'txtPassword
+        '
+        Me.txtPassword.Properties.Appearance.Font = New System.Drawing.Font("Tahoma", 12.0!)
+        Me.txtPassword.Properties.Appearance.Options.UseFont = True
+        Me.txtPassword.Properties.PasswordChar = Global.Microsoft.VisualBasic.ChrW(42)
+        Me.txtPassword.Location = New System.Drawing.Point(128, 48)
+        Me.txtPassword.Name = "txtPassword"
+        Me.txtPassword.Size = New System.Drawing.Size(160, 26)
+        Me.txtPassword.TabIndex = 1
+        '
+        'btnLogin
+        '
+        Me.btnLogin.Appearance.Font = New System.Drawing.Font("Tahoma", 10.0!)
+        Me.btnLogin.Appearance.Options.UseFont = True
+        Me.btnLogin.Location = New System.Drawing.Point(102, 94)
+        Me.btnLogin.Name = "btnLogin"
+        Me.btnLogin.Size = New System.Drawing.Size(90, 28)
+        Me.btnLogin.TabIndex = 2
+        Me.btnLogin.Text = "Login"
+        '
+        'btnExit
+        '
+        Me.btnExit.Appearance.Font = New System.Drawing.Font("Tahoma", 10.0!)
+        Me.btnExit.Appearance.Options.UseFont = True
+        Me.btnExit.Location = New System.Drawing.Point(198, 94)
+        Me.btnExit.Name = "btnExit"
+        Me.btnExit.Size = New System.Drawing.Size(90, 28)
+        Me.btnExit.TabIndex = 3
+        Me.btnExit.Text = "Exit"
+        '
+        'POsLogIn
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(300, 136)
+        Me.Controls.Add(Me.btnExit)
+        Me.Controls.Add(Me.btnLogin)
+        Me.Controls.Add(Me.txtPassword)
+        Me.Controls.Add(Me.LabelControl2)
+        Me.Controls.Add(Me.txtUserID)
+        Me.Controls.Add(Me.LabelControl1)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
+        Me.KeyPreview = True
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Name = "POsLogIn"
+        Me.Text = "Pos Login"
+        CType(Me.txtPassword.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtUserID.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents LabelControl1 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtUserID As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LabelControl2 As DevExpress.XtraEditors.LabelControl
+    Friend WithEvents txtPassword As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents btnLogin As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents btnExit As DevExpress.XtraEditors.SimpleButton
+End Class
