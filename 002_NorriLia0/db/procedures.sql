@@ -44,4 +44,54 @@ BEGIN
     ORDER BY s.St_ID LIMIT 1;
 END //
 
+-- 002 frmUserRights: the menus (T0) and the staff to grant them to (T1).
+DROP PROCEDURE IF EXISTS MenuRights_select //
+CREATE PROCEDURE MenuRights_select()
+BEGIN
+    SELECT m.RID, m.MenuName, m.Category FROM M_Menu m ORDER BY m.Category, m.RID;
+    SELECT s.St_ID, s.St_StaffName FROM M_Staff s WHERE s.St_Active = 1 ORDER BY s.St_StaffName;
+END //
+
+-- 002 frmUserRights: every menu with this staff member's right (1 granted, 0 not).
+DROP PROCEDURE IF EXISTS UserRightsList_select //
+CREATE PROCEDURE UserRightsList_select(IN St_ID INT)
+BEGIN
+    SELECT m.RID, m.MenuName, m.Category, IFNULL(r.MenuRights, 0) AS MenuRights
+    FROM M_Menu m LEFT JOIN StaffRights r ON r.RID = m.RID AND r.St_ID = St_ID
+    ORDER BY m.Category, m.RID;
+END //
+
+-- 002 frmUserRights: saves "RID:rights:]" entries for one staff member.
+DROP PROCEDURE IF EXISTS Rights_Save //
+CREATE PROCEDURE Rights_Save(IN St_ID INT, IN Customer TEXT)
+BEGIN
+    DECLARE rest TEXT DEFAULT Customer;
+    DECLARE entry VARCHAR(100);
+    WHILE LOCATE(':]', rest) > 0 DO
+        SET entry = SUBSTRING_INDEX(rest, ':]', 1);
+        SET rest = SUBSTRING(rest, LOCATE(':]', rest) + 2);
+        INSERT INTO StaffRights (St_ID, RID, MenuRights)
+        VALUES (St_ID, CAST(SUBSTRING_INDEX(entry, ':', 1) AS SIGNED), CAST(SUBSTRING_INDEX(entry, ':', -1) AS SIGNED))
+        ON DUPLICATE KEY UPDATE MenuRights = VALUES(MenuRights);
+    END WHILE;
+END //
+
+-- 002 MDIForm.RightMenu: the menus granted to a staff member (by St_ID).
+DROP PROCEDURE IF EXISTS LoadMenuRights //
+CREATE PROCEDURE LoadMenuRights(IN St_UserID INT)
+BEGIN
+    SELECT m.MenuName FROM StaffRights r JOIN M_Menu m ON m.RID = r.RID
+    WHERE r.St_ID = St_UserID AND r.MenuRights = 1;
+END //
+
+-- 002 dbClass.POSUserRightsReading: the user's POS rights (T0) and the counter (T1).
+DROP PROCEDURE IF EXISTS POSUSERRights //
+CREATE PROCEDURE POSUSERRights(IN USERID VARCHAR(50), IN CounterID INT)
+BEGIN
+    SELECT m.MenuName, IFNULL(r.MenuRights, 0) AS MenuRights
+    FROM M_Staff s JOIN M_Menu m LEFT JOIN StaffRights r ON r.RID = m.RID AND r.St_ID = s.St_ID
+    WHERE s.St_UserID = USERID OR CAST(s.St_ID AS CHAR) = USERID;
+    SELECT c.CR_ID AS CounterID, c.CounterName FROM CounterRegister c WHERE c.CR_ID = CounterID;
+END //
+
 DELIMITER ;

@@ -30,3 +30,17 @@ CREATE TABLE IF NOT EXISTS M_Staff (
     St_Password VARCHAR(100) NOT NULL,
     St_Active TINYINT(1) NOT NULL DEFAULT 1
 );
+
+-- Menus a staff member can be granted (the main window's items and the POS rights).
+CREATE TABLE IF NOT EXISTS M_Menu (
+    RID INT AUTO_INCREMENT PRIMARY KEY,
+    MenuName VARCHAR(100) NOT NULL UNIQUE,
+    Category VARCHAR(50) NOT NULL
+);
+
+CREATE TABLE IF NOT EXISTS StaffRights (
+    St_ID INT NOT NULL,
+    RID INT NOT NULL,
+    MenuRights TINYINT NOT NULL DEFAULT 0,
+    PRIMARY KEY (St_ID, RID)
+);

@@ -84,6 +84,7 @@ Namespace DevExpress.XtraGrid
             AddHandler Table.MouseDoubleClick, Sub(s, e) OnMouseDoubleClick(e)
             AddHandler Table.MouseDown, Sub(s, e) OnMouseDown(e)
             AddHandler Table.MouseUp, Sub(s, e) OnMouseUp(e)
+            AddHandler Table.MouseClick, Sub(s, e) OnMouseClick(e)
             AddHandler Table.KeyDown, Sub(s, e)
                                           GridViewNow()?.OnTableKeyDown(e)
                                           If Not e.Handled Then OnKeyDown(e)

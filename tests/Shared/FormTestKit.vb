@@ -1,6 +1,9 @@
 Imports System.Reflection
 Imports Microsoft.Win32
 
+' The forms share one UI thread's state (default instances, the registry), so tests run one at a time.
+<Assembly: Xunit.CollectionBehavior(DisableTestParallelization:=True)>
+
 ''' <summary>
 ''' What the tests share: the installer's registry values, the connection file beside the
 ''' program, and the message boxes a form shows (recorded and closed so the test goes on).
@@ -47,6 +50,32 @@ Public Module FormTestKit
             action()
         End Using
         Return shown
+    End Function
+
+    ''' <summary>
+    ''' Runs action; each modal window it opens (other than a message box) is handed to onDialog,
+    ''' and closed unless onDialog already did.
+    ''' </summary>
+    Public Sub WithDialogs(action As Action, onDialog As Action(Of Form))
+        Using timer As New Timer With {.Interval = 50}
+            AddHandler timer.Tick,
+                Sub()
+                    For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                        If f.Modal AndAlso f.GetType().Name <> "MessageBoxForm" AndAlso f.Visible Then
+                            onDialog(f)
+                            If f.Visible Then f.Close()
+                        End If
+                    Next
+                End Sub
+            timer.Start()
+            action()
+        End Using
+    End Sub
+
+    ''' <summary>Calls a form's own (private) handler or method by name.</summary>
+    Public Function Invoke(target As Object, method As String, ParamArray args As Object()) As Object
+        Dim m = target.GetType().GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance)
+        Return m.Invoke(target, args)
     End Function
 
     ''' <summary>Shows a form and lets it finish loading.</summary>

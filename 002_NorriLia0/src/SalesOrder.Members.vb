@@ -1,0 +1,209 @@
+Imports DevExpress.XtraEditors
+
+Partial Public Class SalesOrder
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    ''' <summary>
+    ''' Builds the bill lines (dtPOS) and the free items (dtfree) and binds the lines to the bill
+    ''' grid. NewBillclear sets both to Nothing first, so each bill starts with empty tables. The
+    ''' first 28 columns are filled by position from AddMaterial's Rows.Add, so their order must
+    ''' stay as it is. Sale builds the same columns, because both screens read and write the
+    ''' same hold and recent-data files. Returns False if any step throws.
+    ''' </summary>
+    Private Function Tablecreation() As Boolean
+        Try
+            If dtPOS Is Nothing Then
+                dtPOS = New DataTable
+                dtPOS.TableName = "POS"
+                dtPOS.Columns.Add("M_TRID", GetType(Integer))
+                dtPOS.Columns.Add("MaterialName", GetType(String))
+                dtPOS.Columns.Add("ShortName", GetType(String))
+                dtPOS.Columns.Add("Barcode", GetType(String))
+                dtPOS.Columns.Add("Batch", GetType(String))
+                dtPOS.Columns.Add("STaxID", GetType(Integer))
+                ' STaxAmt holds the tax percentage, which DiscountAddTax takes as TaxPerValue.
+                dtPOS.Columns.Add("STaxAmt", GetType(Decimal)).DefaultValue = 0D
+                dtPOS.Columns.Add("SaleDiscountamt", GetType(Decimal)).DefaultValue = 0D
+                dtPOS.Columns.Add("DiscPer", GetType(Decimal)).DefaultValue = 0D
+                dtPOS.Columns.Add("SalesRate", GetType(Decimal)).DefaultValue = 0D
+                dtPOS.Columns.Add("Quantity", GetType(Decimal)).DefaultValue = 0D
+                dtPOS.Columns.Add("TotalSales", GetType(Decimal)).DefaultValue = 0D
+                dtPOS.Columns.Add("MRP", GetType(Decimal)).DefaultValue = 0D
+                dtPOS.Columns.Add("SalesManID", GetType(Integer))
+                dtPOS.Columns.Add("Unit", GetType(String))
+                dtPOS.Columns.Add("Sal_Status", GetType(String))
+                ' Rate keeps the rate the item was added at, while SalesRate is recalculated.
+                dtPOS.Columns.Add("Rate", GetType(Decimal)).DefaultValue = 0D
+                dtPOS.Columns.Add("S_Quantity", GetType(Decimal)).DefaultValue = 0D
+                dtPOS.Columns.Add("FixedPrice", GetType(Decimal)).DefaultValue = 0D
+                dtPOS.Columns.Add("TaxType", GetType(Integer)).DefaultValue = 0
+                dtPOS.Columns.Add("DisType", GetType(String))
+                dtPOS.Columns.Add("TotalDisValue", GetType(Decimal)).DefaultValue = 0D
+                dtPOS.Columns.Add("TotalTaxValue", GetType(Decimal)).DefaultValue = 0D
+                dtPOS.Columns.Add("SNo", GetType(Integer)).DefaultValue = 0
+                ' AddMaterial writes 0 for the line just added and sets every older line to 1.
+                dtPOS.Columns.Add("Order", GetType(Integer)).DefaultValue = 1
+                ' Salit_ID 0 is a line not yet stored on the bill.
+                dtPOS.Columns.Add("Salit_ID", GetType(Integer)).DefaultValue = 0
+                ' Delete 2 marks a loaded line, which needs the admin password to be deleted.
+                dtPOS.Columns.Add("Delete", GetType(Integer)).DefaultValue = 0
+                dtPOS.Columns.Add("CostPrice", GetType(Decimal)).DefaultValue = 0D
+                ' The columns below are not given by Rows.Add. A_ID numbers the lines in the
+                ' order they were added; the grid sorts on it and SNo follows it.
+                dtPOS.Columns.Add("A_ID", GetType(Integer)).AutoIncrement = True
+                dtPOS.Columns.Add("Rno", GetType(Integer)).DefaultValue = 0
+                dtPOS.Columns.Add("ItemID", GetType(Integer)).DefaultValue = 0
+                dtPOS.Columns.Add("M_GrpCode", GetType(String))
+                dtPOS.Columns.Add("CashCounterID", GetType(Integer)).DefaultValue = MGeneral.CashCounterID
+                ' Computed columns come last so that positional values never reach them. They give
+                ' the other names the code reads for the same values.
+                dtPOS.Columns.Add("AID", GetType(Integer), "A_ID")
+                dtPOS.Columns.Add("SalitID", GetType(Integer), "Salit_ID")
+                dtPOS.Columns.Add("MNo", GetType(Integer), "M_TRID")
+                dtPOS.Columns.Add("OSta", GetType(String), "Sal_Status")
+                GridControlBilling.DataSource = dtPOS
+            End If
+
+            If dtfree Is Nothing Then
+                dtfree = New DataTable
+                dtfree.TableName = "Free"
+                dtfree.Columns.Add("GetM_TRID", GetType(Integer))
+                dtfree.Columns.Add("FLIS", GetType(Integer))
+                dtfree.Columns.Add("Qty", GetType(Decimal)).DefaultValue = 0D
+                dtfree.Columns.Add("M_TRID", GetType(Integer))
+                ' SF_ID 0 is a free item not yet stored on the bill.
+                dtfree.Columns.Add("SF_ID", GetType(Integer)).DefaultValue = 0
+            End If
+            Return True
+        Catch ex As Exception
+            Return False
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' Builds the held-bill tables that HoldbillRead fills from Reports\HoldMaster.xml and
+    ''' Reports\Hold.xml. dtholdM has one row per held bill, added by billHold as (NetAmount,
+    ''' CUSID), with ID numbered from 1 because HoldID 0 means no held bill. dthold holds the lines
+    ''' of every held bill: the bill line columns plus the ID of the bill they belong to.
+    ''' </summary>
+    Private Function CreateTable2Hold(ByRef ErrorMsg As String) As Boolean
+        Try
+            If dtPOS Is Nothing Then Tablecreation()
+            dthold = dtPOS.Clone()
+            dthold.TableName = "Hold"
+            dthold.Columns.Add("ID", GetType(Integer)).DefaultValue = 0
+
+            dtholdM = New DataTable
+            dtholdM.TableName = "HoldMaster"
+            dtholdM.Columns.Add("NetAmount", GetType(Decimal)).DefaultValue = 0D
+            dtholdM.Columns.Add("CUSID", GetType(String))
+            With dtholdM.Columns.Add("ID", GetType(Integer))
+                .AutoIncrement = True
+                .AutoIncrementSeed = 1
+            End With
+            dtholdM.Columns.Add("HoldID", GetType(Integer), "ID")
+            GridControlHold.DataSource = dtholdM
+            Return True
+        Catch ex As Exception
+            ErrorMsg = ex.Message
+            Return False
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' Checks the Round Off item when the POS settings round the bill.
+    ''' </summary>
+    Private Function SetRoundOff(ByRef ErrorMsg As String) As Boolean
+        Try
+            barchkRoundOff.Checked = (MGeneral.POSSettings.RoundOff = RoundingType.Yes)
+            Return True
+        Catch ex As Exception
+            ErrorMsg = ex.Message
+            Return False
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' Puts the lines SalesGrandtotal last wrote to Reports\POSRecentData.xml back on the bill in
+    ''' place of the current lines, and recalculates the totals.
+    ''' </summary>
+    Private Sub RecentData()
+        Try
+            Dim path As String = MGeneral.AppPath & "\Reports\POSRecentData.xml"
+            If Not IO.File.Exists(path) Then
+                AlertControlPOSGift.Show(Me, caption, "No Recent Data Found.", ImageCollectionGift.Images(0))
+                Exit Sub
+            End If
+            dtPOS.Rows.Clear()
+            dtPOS.ReadXml(path)
+            dtPOS.AcceptChanges()
+            If Not SalesGrandtotal(Errstr) Then
+                XtraMessageBox.Show(Errstr, Version, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            End If
+            cmbMaterialSearch.Focus()
+        Catch ex As Exception
+            XtraMessageBox.Show(ex.Message, Version, MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' A line with a negative quantity is a sales return. type is "SS" when the bill has none and
+    ''' "SR" when it has any; amt is the value returned, as a positive amount.
+    ''' </summary>
+    Private Sub ReturnStatus(ByRef amt As Decimal, ByRef type As String)
+        amt = 0
+        type = "SS"
+        For Each dr As DataRow In dtPOS.Rows
+            If MCaluation.ConvertDecimal(dr("Quantity")) < 0 Then
+                amt = amt + Math.Abs(MCaluation.ConvertDecimal(dr("TotalSales")))
+                type = "SR"
+            End If
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Opens the customer display's serial port if it is not open yet.
+    ''' </summary>
+    Private Function CustomerPoleOpen(ByRef ErrorMsg As String) As Boolean
+        Try
+            If Not SerialPortCustomerPole.IsOpen Then
+                ' A display that stops taking data must not hold up the bill.
+                SerialPortCustomerPole.WriteTimeout = 500
+                SerialPortCustomerPole.Open()
+            End If
+            Return True
+        Catch ex As Exception
+            ErrorMsg = ex.Message
+            Return False
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' Clears the two-line display (form feed, 0x0C) and writes each text padded or cut to the
+    ''' display's 20 characters, so the second text starts on the second line.
+    ''' </summary>
+    Private Function SetCustomerPole(ByVal line1 As String, ByVal line2 As String, ByRef ErrorMsg As String) As Boolean
+        Try
+            If Not SerialPortCustomerPole.IsOpen Then
+                ErrorMsg = "The customer pole is not open."
+                Return False
+            End If
+            SerialPortCustomerPole.Write(Chr(12))
+            SerialPortCustomerPole.Write((line1 & Space(20)).Substring(0, 20))
+            SerialPortCustomerPole.Write((line2 & Space(20)).Substring(0, 20))
+            Return True
+        Catch ex As Exception
+            ErrorMsg = ex.Message
+            Return False
+        End Try
+    End Function
+
+    Private Sub CustomerPoleClose(ByRef ErrorMsg As String)
+        Try
+            If SerialPortCustomerPole.IsOpen Then SerialPortCustomerPole.Close()
+        Catch ex As Exception
+            ErrorMsg = ex.Message
+        End Try
+    End Sub
+
+End Class

@@ -1,0 +1,50 @@
+Imports Microsoft.Win32
+Imports NorriLia._0
+
+''' <summary>002's start: licence check, login, main window.</summary>
+Public Class StartTests
+
+    Private Shared Function LoggedIn(user As String, password As String, ByRef shown As List(Of String)) As LoginScreen
+        Install("1")
+        Dim login As New LoginScreen
+        Invoke(login, "LoadMethod", "", Nothing)
+        login.txtUserID.EditValue = user
+        login.txtPassword.EditValue = password
+        shown = MessagesOf(Sub() Invoke(login, "btnLogin_Click", Nothing, EventArgs.Empty))
+        Return login
+    End Function
+
+    <Fact>
+    Public Sub Missing_licence_opens_the_activation_wizard()
+        Install("1")
+        Registry.CurrentUser.DeleteSubKeyTree("SOFTWARE\ralnovia\v2", False)
+        Dim login As New LoginScreen
+        Dim opened As New List(Of String)
+        WithDialogs(Sub() login.chkRegistryKey(), Sub(f)
+                                                        opened.Add(f.GetType().Name)
+                                                        f.Hide()
+                                                    End Sub)
+        Assert.Equal({"frmActivation"}, opened)
+    End Sub
+
+    <Fact>
+    Public Sub Login_shows_the_main_window_with_company_location_and_user()
+        Dim shown As List(Of String) = Nothing
+        Dim login = LoggedIn("admin", "admin", shown)
+        Dim main = My.MyProject.Forms.MDIForm
+        Assert.Empty(shown)
+        Assert.True(main.Visible)
+        Assert.False(login.Visible)
+        Assert.Equal("Company: Sample Store", main.BarStaticItemcompanyName.Caption)
+        Assert.Equal("Location: Main Branch", main.TxtLoactionName.Caption)
+        Assert.Equal("User Login: Administrator", main.barusername.Caption)
+        Assert.True(main.barbtnmaterialmaster.Enabled)
+    End Sub
+
+    <Fact>
+    Public Sub A_wrong_password_is_refused()
+        Dim shown As List(Of String) = Nothing
+        LoggedIn("admin", "wrong", shown)
+        Assert.Equal({"Invalid User ID or Password"}, shown)
+    End Sub
+End Class
