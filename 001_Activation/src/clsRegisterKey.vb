@@ -14,9 +14,9 @@ Public Class clsRegisterKey
     Public Function getHardDiskSerialNo() As String
         Dim id As String = Environment.MachineName
         If IO.File.Exists("/etc/machine-id") Then id = IO.File.ReadAllText("/etc/machine-id").Trim()
-        Dim hash As Integer = 0
+        Dim hash As Long = 0
         For Each ch As Char In id
-            hash = (hash * 31 + AscW(ch)) And &H7FFFFFFF
+            hash = (hash * 31 + AscW(ch)) Mod &H7FFFFFFFL
         Next
         Return hash.ToString("X8")
     End Function
@@ -27,7 +27,7 @@ Public Class clsRegisterKey
 
     ''' <summary>The day the program was installed (its file's date), as yyyyMMdd.</summary>
     Public Function getInstallDate() As String
-        Return IO.File.GetCreationTime(Reflection.Assembly.GetEntryAssembly().Location).ToString("yyyyMMdd")
+        Return IO.File.GetCreationTime(Application.ExecutablePath).ToString("yyyyMMdd")
     End Function
 
     Private Function Mask(ByVal data As Byte()) As Byte()

@@ -188,8 +188,10 @@ Namespace DevExpress.XtraEditors.Repository
             Dim t = If(text, "").Replace("%", "").Trim()
             If t = "" Then Return Nothing
             Dim d As Decimal
-            If Decimal.TryParse(t, Globalization.NumberStyles.Any, Globalization.CultureInfo.CurrentCulture, d) Then Return d
-            Return text
+            If Not Decimal.TryParse(t, Globalization.NumberStyles.Any, Globalization.CultureInfo.CurrentCulture, d) Then Return text
+            ' A percent mask shows the value times 100, so what is typed is a hundredth of the value.
+            If Mask.EditMask.StartsWith("P", StringComparison.OrdinalIgnoreCase) Then d /= 100D
+            Return d
         End Function
     End Class
 
@@ -300,11 +302,7 @@ Namespace DevExpress.XtraEditors.Repository
         ''' <summary>The drop-down list; for an editor on a form, the ComboBox's own items.</summary>
         Public ReadOnly Property Items As ComboBox.ObjectCollection
         Public Overrides Function CreateEditor() As Control
-            Dim editor As New ComboBoxEdit
-            For Each i In Items
-                editor.Properties.Items.Add(i)
-            Next
-            Return editor
+            Return New ComboBoxEdit(Me)
         End Function
     End Class
 
@@ -453,6 +451,19 @@ Namespace DevExpress.XtraEditors.Repository
             If row IsNot Nothing Then Return GetRowDisplayText(row)
             Return ""
         End Function
+
+        ''' <summary>A LookUpEdit over the same rows whose events are raised as this item's.</summary>
+        Public Overrides Function CreateEditor() As Control
+            Dim ed As New LookUpEdit
+            ed.Properties.ValueMember = ValueMember
+            ed.Properties.DisplayMember = DisplayMember
+            ed.Properties.DataSource = DataSource
+            ed.Properties.TextEditStyle = TextEditStyle
+            AddHandler ed.EditValueChanged, Sub(s, e) RaiseEditValueChanged(s, e)
+            AddHandler ed.KeyDown, Sub(s, e) RaiseKeyDown(s, e)
+            AddHandler ed.KeyUp, Sub(s, e) RaiseKeyUp(s, e)
+            Return ed
+        End Function
     End Class
 
     Public Class RepositoryItemLookUpEdit
@@ -562,6 +573,10 @@ Namespace DevExpress.XtraEditors.Repository
         Public ReadOnly Property Items As New RadioGroupItemCollection
         Public Property Columns As Integer
 
+        Public Overrides Function CreateEditor() As Control
+            Return New RadioGroup(Me)
+        End Function
+
         Public Overrides Function GetDisplayText(value As Object) As String
             Dim i = Items.GetItemIndexByValue(value)
             Return If(i >= 0, Items(i).Description, MyBase.GetDisplayText(value))
@@ -574,6 +589,9 @@ Namespace DevExpress.XtraEditors.Repository
         Public Property MaxValue As Decimal
         Public Property Increment As Decimal = 1D
         Public Property IsFloatValue As Boolean = True
+        Public Overrides Function CreateEditor() As Control
+            Return New SpinEdit(Me)
+        End Function
     End Class
 
     Public Class RepositoryItemPictureEdit

@@ -346,7 +346,7 @@ Namespace DevExpress.Utils
             Controls.Add(_label)
             Me.Caption = caption
             Show()
-            Application.DoEvents()
+            Refresh()
         End Sub
 
         Public Property Caption As String

@@ -49,6 +49,21 @@ Namespace DevExpress.XtraEditors
         Public ReadOnly Property Appearance As New AppearanceObject
         Public ReadOnly Property LookAndFeel As New Global.DevExpress.LookAndFeel.UserLookAndFeel
         Public Property AllowFormSkin As Boolean = True
+
+        Private _closing As Boolean
+        ''' <summary>
+        ''' A form that ends the application from its own FormClosing (Application.Exit) is closed
+        ''' again by Exit; that second close doesn't raise FormClosing once more.
+        ''' </summary>
+        Protected Overrides Sub OnFormClosing(e As FormClosingEventArgs)
+            If _closing Then Return
+            _closing = True
+            Try
+                MyBase.OnFormClosing(e)
+            Finally
+                _closing = False
+            End Try
+        End Sub
     End Class
 
     ''' <summary>Message boxes: a WinForms MessageBox, whose answer is returned.</summary>
@@ -894,18 +909,33 @@ Namespace DevExpress.XtraEditors
     Public Class ComboBoxEdit
         Inherits ComboBox
 
+        Private ReadOnly _properties As RepositoryItemComboBox
         Private _editValue As Object
         Private _internal As Integer
 
         Public Event EditValueChanged As EventHandler
 
         Public Sub New()
-            Properties = New RepositoryItemComboBox(Items)
-            AddHandler Properties.PropertiesChanged, Sub() ApplyProperties()
+            _properties = New RepositoryItemComboBox(Items)
+            AddHandler _properties.PropertiesChanged, Sub() ApplyProperties()
+        End Sub
+
+        ''' <summary>An editor working with the settings of a grid column or bar item (its items are copied).</summary>
+        Friend Sub New(properties As RepositoryItemComboBox)
+            _properties = properties
+            For Each i In properties.Items
+                Items.Add(i)
+            Next
+            ApplyProperties()
+            AddHandler _properties.PropertiesChanged, Sub() ApplyProperties()
         End Sub
 
         <DesignerSerializationVisibility(DesignerSerializationVisibility.Content)>
         Public ReadOnly Property Properties As RepositoryItemComboBox
+            Get
+                Return _properties
+            End Get
+        End Property
         Public Property StyleController As IStyleController
         Public Property MenuManager As Object
         Public Property EnterMoveNextControl As Boolean
@@ -1145,7 +1175,7 @@ Namespace DevExpress.XtraEditors
     Public Class RadioGroup
         Inherits Panel
 
-        Private ReadOnly _properties As New RepositoryItemRadioGroup
+        Private ReadOnly _properties As RepositoryItemRadioGroup
         Private ReadOnly _buttons As New List(Of RadioButton)
         Private _editValue As Object
         Private _internal As Integer
@@ -1154,8 +1184,13 @@ Namespace DevExpress.XtraEditors
         Public Event SelectedIndexChanged As EventHandler
 
         Public Sub New()
+            Me.New(Nothing)
+        End Sub
+        Friend Sub New(properties As RepositoryItemRadioGroup)
+            _properties = If(properties, New RepositoryItemRadioGroup)
             BorderStyle = Windows.Forms.BorderStyle.FixedSingle
             AddHandler _properties.PropertiesChanged, Sub() ApplyProperties()
+            If properties IsNot Nothing Then ApplyProperties()
         End Sub
 
         <DesignerSerializationVisibility(DesignerSerializationVisibility.Content)>
@@ -1263,14 +1298,24 @@ Namespace DevExpress.XtraEditors
 
         Public Event EditValueChanged As EventHandler
 
+        Private ReadOnly _properties As RepositoryItemSpinEdit
+
         Public Sub New()
+            Me.New(Nothing)
+        End Sub
+        Friend Sub New(properties As RepositoryItemSpinEdit)
+            _properties = If(properties, New RepositoryItemSpinEdit)
             Minimum = -999999999D
             Maximum = 999999999D
-            AddHandler Properties.PropertiesChanged, Sub() Properties.Appearance.ApplyTo(Me)
+            AddHandler _properties.PropertiesChanged, Sub() _properties.Appearance.ApplyTo(Me)
         End Sub
 
         <DesignerSerializationVisibility(DesignerSerializationVisibility.Content)>
-        Public ReadOnly Property Properties As New RepositoryItemSpinEdit
+        Public ReadOnly Property Properties As RepositoryItemSpinEdit
+            Get
+                Return _properties
+            End Get
+        End Property
         Public Property StyleController As IStyleController
         Public Property MenuManager As Object
         Public Property EnterMoveNextControl As Boolean

@@ -17,13 +17,15 @@ Public Class StartTests
     <Fact>
     Public Sub Missing_licence_opens_the_activation_wizard()
         Install("1")
-        Registry.CurrentUser.DeleteSubKeyTree("SOFTWARE\ralnovia\v2", False)
+        If Registry.CurrentUser.OpenSubKey("SOFTWARE\ralnovia\v2") IsNot Nothing Then Registry.CurrentUser.DeleteSubKeyTree("SOFTWARE\ralnovia\v2")
         Dim login As New LoginScreen
         Dim opened As New List(Of String)
-        WithDialogs(Sub() login.chkRegistryKey(), Sub(f)
-                                                        opened.Add(f.GetType().Name)
-                                                        f.Hide()
-                                                    End Sub)
+        Dim check As Action = Sub() WithDialogs(AddressOf login.chkRegistryKey, Sub(f)
+                                                                                  opened.Add(f.GetType().Name)
+                                                                                  f.Hide()
+                                                                              End Sub)
+        Dim shown = MessagesOf(check)
+        Assert.True(shown.Count = 0, String.Join("|", shown))
         Assert.Equal({"frmActivation"}, opened)
     End Sub
 
@@ -31,7 +33,7 @@ Public Class StartTests
     Public Sub Login_shows_the_main_window_with_company_location_and_user()
         Dim shown As List(Of String) = Nothing
         Dim login = LoggedIn("admin", "admin", shown)
-        Dim main = My.MyProject.Forms.MDIForm
+        Dim main = NorriLia._0.My.MyProject.Forms.MDIForm
         Assert.Empty(shown)
         Assert.True(main.Visible)
         Assert.False(login.Visible)
