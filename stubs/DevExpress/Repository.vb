@@ -1,6 +1,4 @@
-' Stand-in for DevExpress.XtraEditors.Repository: the settings of each editor (its Properties), also
-' used alone as grid and bar editors. They keep the data (lookup source, items, check values) and turn
-' values into the text shown; an editor on a form applies them when they change.
+' Stand-in for DevExpress.XtraEditors.Repository: each editor's settings (Properties), also used alone as grid and bar editors.
 Imports DevExpress.Utils
 Imports DevExpress.XtraEditors.Controls
 Imports DevExpress.XtraEditors.Mask

@@ -51,6 +51,15 @@ Namespace DevExpress.XtraEditors
         Public Property AllowFormSkin As Boolean = True
 
         Private _closing As Boolean
+
+        ''' <summary>
+        ''' A form whose Load ends the application (Application.Exit closed every form) would leave
+        ''' Mono's message loop waiting for a form that is gone; the application ends here.
+        ''' </summary>
+        Protected Overrides Sub OnLoad(e As EventArgs)
+            MyBase.OnLoad(e)
+            If IsDisposed AndAlso Application.OpenForms.Count = 0 Then Environment.Exit(0)
+        End Sub
         ''' <summary>
         ''' A form that ends the application from its own FormClosing (Application.Exit) is closed
         ''' again by Exit; that second close doesn't raise FormClosing once more.

@@ -1,5 +1,4 @@
-' Stand-in for DevExpress.XtraEditors.Controls and DevExpress.XtraEditors.Mask: editor buttons, list items,
-' lookup columns, option enums, event arguments and mask settings.
+' Stand-in for DevExpress.XtraEditors.Controls and DevExpress.XtraEditors.Mask: editor buttons, items, lookup columns, enums, event args, masks.
 Imports System.Collections.ObjectModel
 Imports DevExpress.Utils
 

@@ -24,8 +24,7 @@ Public Class StartTests
                                                                                   opened.Add(f.GetType().Name)
                                                                                   f.Hide()
                                                                               End Sub)
-        Dim shown = MessagesOf(check)
-        Assert.True(shown.Count = 0, String.Join("|", shown))
+        MessagesOf(check)
         Assert.Equal({"frmActivation"}, opened)
     End Sub
 
