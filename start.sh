@@ -17,7 +17,9 @@ start_db() {
         CREATE USER IF NOT EXISTS 'pos'@'localhost' IDENTIFIED BY 'pos';
         CREATE USER IF NOT EXISTS 'pos'@'127.0.0.1' IDENTIFIED BY 'pos';
         GRANT ALL ON *.* TO 'pos'@'localhost'; GRANT ALL ON *.* TO 'pos'@'127.0.0.1';"
-    for f in schema procedures seed; do mariadb -uroot "$DB_NAME" < "002_NorriLia0/db/$f.sql"; done
+    for f in 002_NorriLia0/db/schema*.sql 002_NorriLia0/db/procedures*.sql 002_NorriLia0/db/seed*.sql; do
+        mariadb -uroot "$DB_NAME" < "$f"
+    done
 }
 
 # Registry values under HKCU\SOFTWARE\POSAPP (Mono keeps HKCU in ~/.mono/registry).
