@@ -62,7 +62,7 @@ Partial Public Class MDIForm
     Friend WithEvents barusername As DevExpress.XtraBars.BarStaticItem
 
 #Region "Connection Class"
-    Private eLog As eventlogs
+    Private eLog As New eventlogs
     Private ErrorMsg As String
 #End Region
 
