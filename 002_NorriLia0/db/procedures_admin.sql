@@ -49,4 +49,18 @@ BEGIN
     VALUES (target, IFNULL(backupType, 'F'), backupLocation, NOW());
 END //
 
+-- 002 shift close: mode "Chk" closes the open shift (from the last close until now) and returns
+-- it; another mode returns shift shiftno again. T0 is the shift that ShiftPrint lays out.
+DROP PROCEDURE IF EXISTS sp_dayclose //
+CREATE PROCEDURE sp_dayclose(IN mode VARCHAR(5), IN shiftno INT)
+BEGIN
+    DECLARE opened DATETIME;
+    IF mode = 'Chk' THEN
+        SELECT IFNULL(MAX(d.CloseDate), CURDATE()) INTO opened FROM DayClose d;
+        INSERT INTO DayClose (OpenDate, CloseDate, CounterName) VALUES (opened, NOW(), NULL);
+        SET shiftno = LAST_INSERT_ID();
+    END IF;
+    SELECT d.ShiftNo, d.OpenDate, d.CloseDate FROM DayClose d WHERE d.ShiftNo = shiftno;
+END //
+
 DELIMITER ;

@@ -11,3 +11,11 @@ CREATE TABLE IF NOT EXISTS BackupHistory (
     BackupLocation VARCHAR(500) NULL,
     BackupDate DATETIME NOT NULL
 );
+
+-- Shifts closed by the shift/day close (MDIForm "Shift Close").
+CREATE TABLE IF NOT EXISTS DayClose (
+    ShiftNo INT AUTO_INCREMENT PRIMARY KEY,
+    OpenDate DATETIME NOT NULL,
+    CloseDate DATETIME NOT NULL,
+    CounterName VARCHAR(100) NULL
+);

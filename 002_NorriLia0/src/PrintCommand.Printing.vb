@@ -5,7 +5,7 @@ Partial Public Class PrintCommand
 
     Private Shared Sub Send(ByVal name As String)
         Dim text = IO.File.ReadAllText(clsDotMatrixPrinter.ReportFile(name))
-        _cashdraw.RawPrinter.PrintRaw(MGeneral.POSSettings.DefaultPrinterName, text)
+        DevExpress.XtraPrinting.TextPrinter.Print(name, text, MGeneral.POSSettings.DefaultPrinterName)
     End Sub
 
     Public Sub _biltoprint()

@@ -24,6 +24,20 @@ Public Class AdminTests
     End Sub
 
     <Fact>
+    Public Sub Shift_close_closes_the_shift_prints_and_mails_it()
+        Dim main = MainWindow()
+        Dim before = CLng(Query("SELECT COUNT(*) FROM DayClose").Rows(0)(0))
+        Dim mail = IO.Path.Combine(M_Details._appPath, "Mail")
+        If IO.Directory.Exists(mail) Then IO.Directory.Delete(mail, True)
+        Dim shown = MessagesOf(AddressOf main.barbtnshiftclose.PerformClick, DialogResult.OK)
+        Assert.Equal({"Do you want to close day?"}, shown)
+        Dim shift = Query("SELECT ShiftNo FROM DayClose ORDER BY ShiftNo DESC LIMIT 1").Rows(0)(0)
+        Assert.Equal(before + 1, CLng(Query("SELECT COUNT(*) FROM DayClose").Rows(0)(0)))
+        Assert.Contains("ShiftNo : " & shift, DevExpress.XtraPrinting.TextPrinter.LastPrintedText)
+        Assert.Contains("SHIFT CLOSE", IO.File.ReadAllText(IO.Directory.GetFiles(mail, "*.eml").Single()))
+    End Sub
+
+    <Fact>
     Public Sub Change_password_needs_the_old_one_and_stores_the_new()
         Dim main = MainWindow()
         Dim shown As List(Of String) = Nothing

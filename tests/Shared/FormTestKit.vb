@@ -32,8 +32,8 @@ Public Module FormTestKit
         Next
     End Sub
 
-    ''' <summary>Runs action and returns the text of each message box it showed, closing them.</summary>
-    Public Function MessagesOf(action As Action) As List(Of String)
+    ''' <summary>Runs action and returns the text of each message box it showed, closing them (with answer, if given).</summary>
+    Public Function MessagesOf(action As Action, Optional answer As DialogResult = DialogResult.None) As List(Of String)
         Dim shown As New List(Of String)
         Using timer As New Timer With {.Interval = 50}
             AddHandler timer.Tick,
@@ -42,7 +42,7 @@ Public Module FormTestKit
                         If f.GetType().Name = "MessageBoxForm" Then
                             Dim field = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
                             shown.Add(CStr(field.GetValue(f)))
-                            f.Close()
+                            If answer <> DialogResult.None Then f.DialogResult = answer Else f.Close()
                         End If
                     Next
                 End Sub
