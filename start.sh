@@ -17,8 +17,9 @@ start_db() {
         CREATE USER IF NOT EXISTS 'pos'@'localhost' IDENTIFIED BY 'pos';
         CREATE USER IF NOT EXISTS 'pos'@'127.0.0.1' IDENTIFIED BY 'pos';
         GRANT ALL ON *.* TO 'pos'@'localhost'; GRANT ALL ON *.* TO 'pos'@'127.0.0.1';"
-    for f in 002_NorriLia0/db/schema*.sql 002_NorriLia0/db/procedures*.sql 002_NorriLia0/db/seed*.sql; do
-        mariadb -uroot "$DB_NAME" < "$f"
+    local d=002_NorriLia0/db
+    for f in $d/schema.sql $d/schema_*.sql $d/procedures.sql $d/procedures_*.sql $d/seed.sql $d/seed_*.sql; do
+        if [ -f "$f" ]; then mariadb -uroot "$DB_NAME" < "$f"; fi
     done
 }
 

@@ -44,20 +44,23 @@ BEGIN
     ORDER BY s.St_ID LIMIT 1;
 END //
 
--- 002 frmUserRights: the menus (T0) and the staff to grant them to (T1).
+-- 002 frmUserRights: the menus (T0) and the staff to grant them to (T1, the lookup's ID, Code and
+-- Staff Name; the code is the login).
 DROP PROCEDURE IF EXISTS MenuRights_select //
 CREATE PROCEDURE MenuRights_select()
 BEGIN
     SELECT m.RID, m.MenuName, m.Category FROM M_Menu m ORDER BY m.Category, m.RID;
-    SELECT s.St_ID, s.St_StaffName FROM M_Staff s WHERE s.St_Active = 1 ORDER BY s.St_StaffName;
+    SELECT s.St_ID, s.St_UserID AS St_Code, s.St_StaffName FROM M_Staff s WHERE s.St_Active = 1 ORDER BY s.St_StaffName;
 END //
 
--- 002 frmUserRights: every menu with this staff member's right (1 granted, 0 not).
+-- 002 frmUserRights: every menu with this staff member's right (1 granted, 0 not), for the grid
+-- (RST_ID, MenuName, MenuRights, grouped by MenuCat); no rows when no staff member is chosen.
 DROP PROCEDURE IF EXISTS UserRightsList_select //
 CREATE PROCEDURE UserRightsList_select(IN St_ID INT)
 BEGIN
-    SELECT m.RID, m.MenuName, m.Category, IFNULL(r.MenuRights, 0) AS MenuRights
+    SELECT m.RID, m.RID AS RST_ID, m.MenuName, m.Category AS MenuCat, CAST(IFNULL(r.MenuRights, 0) AS SIGNED) AS MenuRights
     FROM M_Menu m LEFT JOIN StaffRights r ON r.RID = m.RID AND r.St_ID = St_ID
+    WHERE EXISTS (SELECT 1 FROM M_Staff s WHERE s.St_ID = St_ID)
     ORDER BY m.Category, m.RID;
 END //
 

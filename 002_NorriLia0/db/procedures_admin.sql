@@ -50,7 +50,8 @@ BEGIN
 END //
 
 -- 002 shift close: mode "Chk" closes the open shift (from the last close until now) and returns
--- it; another mode returns shift shiftno again. T0 is the shift that ShiftPrint lays out.
+-- it; another mode returns shift shiftno again. T0 is the shift that ShiftPrint lays out, with the
+-- number and total of the bills saved in it.
 DROP PROCEDURE IF EXISTS sp_dayclose //
 CREATE PROCEDURE sp_dayclose(IN mode VARCHAR(5), IN shiftno INT)
 BEGIN
@@ -60,7 +61,10 @@ BEGIN
         INSERT INTO DayClose (OpenDate, CloseDate, CounterName) VALUES (opened, NOW(), NULL);
         SET shiftno = LAST_INSERT_ID();
     END IF;
-    SELECT d.ShiftNo, d.OpenDate, d.CloseDate FROM DayClose d WHERE d.ShiftNo = shiftno;
+    SELECT d.ShiftNo, d.OpenDate, d.CloseDate,
+           (SELECT COUNT(*) FROM SalesMaster m WHERE m.Sal_Status = 'A' AND m.Sal_CreatedOn >= d.OpenDate AND m.Sal_CreatedOn < d.CloseDate) AS BillCount,
+           (SELECT IFNULL(SUM(m.Sal_NetAmt), 0) FROM SalesMaster m WHERE m.Sal_Status = 'A' AND m.Sal_CreatedOn >= d.OpenDate AND m.Sal_CreatedOn < d.CloseDate) AS SalesTotal
+    FROM DayClose d WHERE d.ShiftNo = shiftno;
 END //
 
 DELIMITER ;

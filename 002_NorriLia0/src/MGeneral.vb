@@ -186,7 +186,7 @@ Module MGeneral
 
     Private Function Setting(ByVal dt As DataTable, ByVal caption As String) As String
         Dim row = dt.AsEnumerable().FirstOrDefault(Function(r) r("Caption").ToString() = caption)
-        Return If(row Is Nothing, Nothing, row("Value").ToString())
+        Return If(row Is Nothing OrElse IsDBNull(row("Value")), Nothing, row("Value").ToString())
     End Function
 
     ''' <summary>Sets one Caption/Value row (added when missing) and saves the table's file.</summary>
@@ -310,6 +310,12 @@ Module MGeneral
         barcode = search.Substring(2, 5)
         qty = CDec(Val(search.Substring(7, 5))) / 1000D
     End Sub
+
+    ''' <summary>A view of the table: Mono's DataTableExtensions.AsDataView is "not supported on this platform".</summary>
+    <System.Runtime.CompilerServices.Extension()>
+    Public Function AsDataView(ByVal table As DataTable) As DataView
+        Return New DataView(table)
+    End Function
 
     ''' <summary>An image as PNG bytes for an image column; Nothing gives Nothing.</summary>
     Public Function img2byte(ByVal img As Image, ByRef ErrorMsg As String) As Byte()

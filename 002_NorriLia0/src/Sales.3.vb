@@ -45,8 +45,9 @@ Partial Public Class Sale
                 drow("SNo") = SNo
                 itemName = drow("MaterialName")
                 ' A failed discount/tax calculation aborts the whole total. Rows already processed
-                ' keep their new values.
-                If Not DiscountAddTax(drow("SalesRate"), drow("DiscPer"), drow("STaxAmt"), drow("TaxType"), SalesValue, TaxValue, DiscountValue, ErrorMsg) Then Return False
+                ' keep their new values. Each pass starts from Rate, the rate the item was added at,
+                ' so working the totals out again never takes the discount or adds the tax twice.
+                If Not DiscountAddTax(drow("Rate"), drow("DiscPer"), drow("STaxAmt"), drow("TaxType"), SalesValue, TaxValue, DiscountValue, ErrorMsg) Then Return False
                 ' From here on SalesRate holds the discounted value. For tax types other than 1,
                 ' tax is also included.
                 drow.Item("SalesRate") = SalesValue

@@ -98,6 +98,8 @@ Partial Public Class frmGRN2
                 dtGRNDtl.Columns.Add("PDTL_MACHINEID", GetType(System.Int32)).DefaultValue = "1"
                 dtGRNDtl.Columns.Add("PDTL_STAUTS", GetType(System.String)).DefaultValue = "H"
                 dtGRNDtl.Columns.Add("PDTL_TRID", GetType(System.Int32)).DefaultValue = 0
+                dtGRNDtl.Columns.Add("PDTL_EXCISEAMT", GetType(System.Decimal)).DefaultValue = 0.0
+                dtGRNDtl.Columns.Add("PDTL_TRADEDED", GetType(System.Decimal)).DefaultValue = 0.0
             End If
 
 

@@ -19,11 +19,11 @@ Partial Public Class frmGRN2
     Private Sub GridViewGRN_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles GridViewGRN.KeyDown
         Try
             If e.KeyCode = Keys.Delete Then
+                DeletePurchaseItem()
                 GridViewGRN.DeleteRow(GridViewGRN.FocusedRowHandle)
                 ' Deleted rows stay in the table until accepted, and reading their fields throws.
                 ' Accepting here removes the row before the totals are summed again.
                 dtGRNDtl.AcceptChanges()
-                DeletePurchaseItem()
                 gridviewUpdateTax()
             ElseIf e.KeyCode = Keys.F12 Then
                 txtsearch.Focus()

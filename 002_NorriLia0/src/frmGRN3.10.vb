@@ -186,9 +186,9 @@ Partial Public Class frmGRN3
                 ' purchase. A row with both at zero counts as both and blocks the save. Field(Of
                 ' Decimal) needs both columns typed Decimal and non-null.
                 Dim rowspurchasereturn As EnumerableRowCollection(Of DataRow) = From s In dtGRN
-                            Where s.Field(Of Decimal)("PP_ID") = 0
+                            Where s.Field(Of Decimal)("Quantity") < 0
                 Dim rowspurchase As EnumerableRowCollection(Of DataRow) = From s In dtGRN
-                           Where s.Field(Of Decimal)("PRE_ID") = 0
+                           Where s.Field(Of Decimal)("Quantity") > 0
 
 
                 ' The button caption is the only thing that picks between insert and update.

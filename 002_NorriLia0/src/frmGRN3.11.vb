@@ -68,7 +68,7 @@ Partial Public Class frmGRN3
 
     End Sub
 
-    Private Sub barbtnfindgrn_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles barbtnfindgrn.ItemClick
+    Private Sub barbtnfindgrn_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles barbtnfindgrn.ItemClick, barbtnOpenfileGRN.ItemClick
         Try
             If bartxtGRN.EditValue IsNot Nothing Then
                 Me.GRNSelect(bartxtGRN.EditValue, "")
@@ -319,11 +319,11 @@ Partial Public Class frmGRN3
                 ' procedure runs.
                 Dim dtPurchase As IEnumerable(Of DataRow) = _
   From DR In dtGRN _
-  Where DR.Field(Of Int32)("Quantity") < 0
+  Where DR.Field(Of Decimal)("Quantity") < 0
 
                 Dim dtTotal As IEnumerable(Of DataRow) = _
         From DR In dtGRN _
-        Where DR.Field(Of Int32)("Quantity") > 0
+        Where DR.Field(Of Decimal)("Quantity") > 0
 
 
                 ' A grid that mixes returns and purchases is refused, because each stored

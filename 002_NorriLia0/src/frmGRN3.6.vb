@@ -138,12 +138,12 @@ Partial Public Class frmGRN3
             XtraMessageBox.Show(ex.Message, Version, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
-    Private Sub RepositoryItemTextEditQty_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles RepositoryItemTextEditQty.KeyUp
+    Private Sub RepositoryItemTextEditQty_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles RepositoryItemTextEditQty.KeyUp, RepositoryItemCalcEditQty.KeyUp
         Try
             ' CDec of Nothing yields 0, so a cleared quantity is treated as zero.
             Dim Editvalue As Object = CType(sender, TextEdit).EditValue
             If Not Editvalue Is System.DBNull.Value Then
-                If CalcPurchasePrice(RepositoryItemTextEditQty, CDec(Editvalue), Errstr, "") = False Then XtraMessageBox.Show(Errstr, Version, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                If CalcPurchasePrice(RepositoryItemCalcEditQty, CDec(Editvalue), Errstr, "") = False Then XtraMessageBox.Show(Errstr, Version, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 ' The typed quantity is passed directly, because the Quantity cell still holds the
                 ' value from before the edit.
                 If MarginCalcuation(CDec(GridViewGRN.GetFocusedRowCellValue("MRPRate")), CDec(GridViewGRN.GetFocusedRowCellValue("PRate")), CDec(GridViewGRN.GetFocusedRowCellValue("NetRate")), CDec(GridViewGRN.GetFocusedRowCellValue("TotalPurchase")), CDec(GridViewGRN.GetFocusedRowCellValue("FreeQty")), CDec(Editvalue), Errstr, 0, True) = False Then XtraMessageBox.Show(Errstr, Version, MessageBoxButtons.OK, MessageBoxIcon.Error)

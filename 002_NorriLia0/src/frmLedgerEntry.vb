@@ -165,7 +165,7 @@ Public Class frmLedgerEntry
             sqlParams(5) = New SqlParameter("@USERName", G_UserID)
             'Insert Master Table
 
-            clsdb._ExecuteNonQuery("[journalPayment2]", sqlParams)
+            If clsdb._ExecuteNonQuery("[journalPayment2]", sqlParams, ErrorMsg) = False Then Return False
             ' The database write has already run at this point. A failure here only affects the
             ' screen reset, so the message says the data was saved.
             If Createdatatable(ErrorMsg) = False Then
@@ -228,7 +228,7 @@ Public Class frmLedgerEntry
             sqlParams(6) = New SqlParameter("@Adjustmenttxt", narration)
             'Insert Master Table
 
-            clsdb._ExecuteNonQuery("[journalPayment]", sqlParams)
+            If clsdb._ExecuteNonQuery("[journalPayment]", sqlParams, ErrorMsg) = False Then Return False
             ' The procedure has already run, so a failure here is reported as saved data plus the
             ' rebuild error.
             If Createdatatable(ErrorMsg) = False Then

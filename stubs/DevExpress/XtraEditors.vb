@@ -73,6 +73,20 @@ Namespace DevExpress.XtraEditors
                 _closing = False
             End Try
         End Sub
+
+        ''' <summary>
+        ''' True while the form's Enabled changes. Nothing in the programs sets a form's Enabled: Mono does,
+        ''' on the owner of a modal window, where Windows leaves it as it is.
+        ''' </summary>
+        Friend ChangingEnabled As Boolean
+        Protected Overrides Sub OnEnabledChanged(e As EventArgs)
+            ChangingEnabled = True
+            Try
+                MyBase.OnEnabledChanged(e)
+            Finally
+                ChangingEnabled = False
+            End Try
+        End Sub
     End Class
 
     ''' <summary>Message boxes: a WinForms MessageBox, whose answer is returned.</summary>
@@ -168,6 +182,14 @@ Namespace DevExpress.XtraEditors
         Public ReadOnly Property Appearance As New AppearanceObject
         Public Property StyleController As IStyleController
 
+        ''' <summary>Mono's button draws no caption whose font is taller than the button leaves room for; it is drawn here then.</summary>
+        Protected Overrides Sub OnPaint(e As PaintEventArgs)
+            MyBase.OnPaint(e)
+            If Font.Height <= ClientSize.Height - 9 Then Return
+            TextRenderer.DrawText(e.Graphics, Text, Font, ClientRectangle, If(Enabled, ForeColor, SystemColors.GrayText),
+                                  TextFormatFlags.HorizontalCenter Or TextFormatFlags.VerticalCenter Or TextFormatFlags.NoClipping Or TextFormatFlags.SingleLine)
+        End Sub
+
         Public Property ToolTip As String
             Get
                 Return _toolTip
@@ -199,6 +221,8 @@ Namespace DevExpress.XtraEditors
         Private _superTip As SuperToolTip
 
         Public Event EditValueChanged As EventHandler
+        ''' <summary>Raised when the editor's Enabled changes, not when Mono disables its form for a modal window.</summary>
+        Public Shadows Event EnabledChanged As EventHandler
 
         Public Sub New()
             Me.New(Nothing)
@@ -273,6 +297,12 @@ Namespace DevExpress.XtraEditors
         Protected Overridable Sub OnEditValueChanged(e As EventArgs)
             RaiseEvent EditValueChanged(Me, e)
             _properties.RaiseEditValueChanged(Me, e)
+        End Sub
+
+        Protected Overrides Sub OnEnabledChanged(e As EventArgs)
+            MyBase.OnEnabledChanged(e)
+            Dim form = TryCast(FindForm(), XtraForm)
+            If form Is Nothing OrElse Not form.ChangingEnabled Then RaiseEvent EnabledChanged(Me, e)
         End Sub
 
         Protected Overrides Sub OnTextChanged(e As EventArgs)
@@ -423,7 +453,7 @@ Namespace DevExpress.XtraEditors
     Public Class PopupContainerEdit
         Inherits ButtonEdit
 
-        Private _dropDown As ToolStripDropDown
+        Private _popupHome As Control
         Private _open As Boolean
 
         Public Event QueryPopUp As CancelEventHandler
@@ -484,15 +514,16 @@ Namespace DevExpress.XtraEditors
             Dim pc = Properties.PopupControl
             If pc IsNot Nothing Then
                 If Properties.PopupFormSize.Width > 0 AndAlso Properties.PopupFormSize.Height > 0 Then pc.Size = Properties.PopupFormSize
-                If _dropDown Is Nothing Then
-                    _dropDown = New ToolStripDropDown With {.AutoClose = True, .Padding = Padding.Empty}
-                    AddHandler _dropDown.Closed, Sub() If _open Then FinishClose()
+                ' Laid over the form below the editor: under Mono a drop-down window takes the keyboard
+                ' from the editor after the first key typed.
+                Dim form = FindForm()
+                If form IsNot Nothing AndAlso IsHandleCreated AndAlso Visible AndAlso pc.Parent IsNot form Then
+                    _popupHome = pc.Parent
+                    form.Controls.Add(pc)
                 End If
-                _dropDown.Items.Clear()
+                If form IsNot Nothing AndAlso pc.Parent Is form Then pc.Location = form.PointToClient(PointToScreen(New Point(0, Height)))
                 pc.Visible = True
-                Dim host As New ToolStripControlHost(pc) With {.AutoSize = False, .Size = pc.Size, .Margin = Padding.Empty, .Padding = Padding.Empty}
-                _dropDown.Items.Add(host)
-                If IsHandleCreated AndAlso Visible Then _dropDown.Show(Me, New Point(0, Height))
+                pc.BringToFront()
             End If
             RaiseEvent Popup(Me, EventArgs.Empty)
             Properties.RaisePopup(Me, EventArgs.Empty)
@@ -514,7 +545,12 @@ Namespace DevExpress.XtraEditors
 
         Private Sub FinishClose()
             _open = False
-            If _dropDown IsNot Nothing AndAlso _dropDown.Visible Then _dropDown.Close()
+            Dim pc = Properties.PopupControl
+            If pc IsNot Nothing Then
+                pc.Visible = False
+                If _popupHome IsNot Nothing Then _popupHome.Controls.Add(pc)
+                _popupHome = Nothing
+            End If
             Dim e As New CloseUpEventArgs(EditValue, True)
             RaiseEvent CloseUp(Me, e)
             Properties.RaiseCloseUp(Me, e)
@@ -1354,6 +1390,15 @@ Namespace DevExpress.XtraEditors
         Public Sub New()
             SizeMode = PictureBoxSizeMode.Zoom
             AddHandler Properties.PropertiesChanged, Sub() ApplyProperties()
+            ' The editor's right-click menu: "Load..." picks an image file.
+            ContextMenuStrip = New ContextMenuStrip
+            ContextMenuStrip.Items.Add("Load...", Nothing, Sub() LoadImage())
+        End Sub
+
+        Private Sub LoadImage()
+            Using dlg As New OpenFileDialog With {.Filter = "Images|*.bmp;*.jpg;*.jpeg;*.png;*.gif|All files|*.*"}
+                If dlg.ShowDialog(FindForm()) = DialogResult.OK Then EditValue = IO.File.ReadAllBytes(dlg.FileName)
+            End Using
         End Sub
 
         <DesignerSerializationVisibility(DesignerSerializationVisibility.Content)>

@@ -107,8 +107,15 @@ Namespace DevExpress.XtraGrid
         End Sub
 
         ' What a click, double click or key on a row raises on the grid itself (used by the view's Perform* actions).
-        Friend Sub RaiseClick()
+        Friend Sub RaiseClick(Optional rowHandle As Integer = -1, Optional button As MouseButtons = MouseButtons.Left)
             OnClick(EventArgs.Empty)
+            ' A click on a row is also a MouseClick there (handlers find the row with CalcHitInfo).
+            If rowHandle >= 0 AndAlso rowHandle < Table.Rows.Count AndAlso IsHandleCreated Then
+                Dim r = Table.GetRowDisplayRectangle(rowHandle, False)
+                Dim p = New Point(r.X + Math.Min(r.Width \ 2, 40), r.Y + r.Height \ 2)
+                p.Offset(Table.Location)
+                OnMouseClick(New MouseEventArgs(button, 1, p.X, p.Y, 0))
+            End If
         End Sub
         Friend Sub RaiseDoubleClick(rowHandle As Integer)
             OnDoubleClick(EventArgs.Empty)
@@ -200,6 +207,8 @@ Namespace DevExpress.XtraGrid
         Protected Overrides Sub OnFontChanged(e As EventArgs)
             MyBase.OnFontChanged(e)
             Table.Font = Font
+            ' Mono draws no cell text taller than the row leaves room for.
+            Table.RowTemplate.Height = Math.Max(Table.RowTemplate.Height, Font.Height + 9)
         End Sub
 
         ''' <summary>The rows handed in, as the list the table shows.</summary>

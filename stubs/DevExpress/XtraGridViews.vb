@@ -1625,7 +1625,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
         ''' <summary>Clicks a row: focuses it, then raises the grid's Click, the view's Click and RowClick.</summary>
         Public Sub PerformRowClick(rowHandle As Integer, Optional button As MouseButtons = MouseButtons.Left)
             FocusedRowHandle = rowHandle
-            If IsShown Then GridControl.RaiseClick()
+            If IsShown Then GridControl.RaiseClick(rowHandle, button)
             RaiseEvent Click(Me, EventArgs.Empty)
             Dim info As New GridHitInfo With {.RowHandle = rowHandle, .InRow = True, .InRowCell = True, .Column = FocusedColumn}
             RaiseEvent RowClick(Me, New RowClickEventArgs(New MouseEventArgs(button, 1, 0, 0, 0), rowHandle, info))

@@ -184,7 +184,10 @@ Namespace DevExpress.XtraLayout
             doc.Save(path)
         End Sub
 
-        ''' <summary>Applies a layout saved by SaveLayoutToXml; other or missing files leave the layout as it is.</summary>
+        ''' <summary>
+        ''' Applies a layout saved by SaveLayoutToXml; other or missing files leave the layout as it is.
+        ''' An item may also give its place (X, Y) and its control's bounds (Left, Top, Width, Height).
+        ''' </summary>
         Public Sub RestoreLayoutFromXml(path As String)
             If Not IO.File.Exists(path) Then Return
             Dim doc As New Xml.XmlDocument
@@ -198,6 +201,9 @@ Namespace DevExpress.XtraLayout
                 Dim item = all.FirstOrDefault(Function(x) x.Name = e.GetAttribute("Name"))
                 If item Is Nothing Then Continue For
                 If e.GetAttribute("Hidden") = "true" Then HiddenItems.Add(item) Else HiddenItems.Remove(item)
+                If e.HasAttribute("X") Then item.Location = New Point(CInt(e.GetAttribute("X")), CInt(e.GetAttribute("Y")))
+                Dim c = TryCast(item, LayoutControlItem)?.Control
+                If c IsNot Nothing AndAlso e.HasAttribute("Left") Then c.Bounds = New Rectangle(CInt(e.GetAttribute("Left")), CInt(e.GetAttribute("Top")), CInt(e.GetAttribute("Width")), CInt(e.GetAttribute("Height")))
             Next
         End Sub
 

@@ -141,14 +141,18 @@ Public Class MasterTests
     End Sub
 
     <Fact>
-    Public Sub Route_update_without_a_picked_row_is_refused()
+    Public Sub Route_update_with_the_name_emptied_is_refused()
         Install("1")
+        Query("DELETE FROM M_Route WHERE R_Routename LIKE 'Test Route%'")
+        Query("INSERT INTO M_Route (R_Routename, R_status) VALUES ('Test Route Kept', 'A')")
+        Dim id = Scalar("SELECT R_ID FROM M_Route WHERE R_Routename = 'Test Route Kept'")
         Dim f = Opened(Forms.frmRoute)
-        f.txtColorname.Text = "Test Route Unpicked"
-        f.cmbStatus.EditValue = "A"
-        Assert.Equal({"Please Select the Route Name"}, AlertsOf(AddressOf f.UpdateToolStripMenuItem.PerformClick))
-        Assert.Null(Scalar("SELECT R_ID FROM M_Route WHERE R_Routename = 'Test Route Unpicked'"))
+        f.GridView1.PerformDoubleClick(RowOf(f.GridView1, "R_ID", id))
+        f.txtColorname.Text = ""
+        Assert.Equal({"Please Enter the Route Name"}, AlertsOf(AddressOf f.Button_Save.PerformClick))
+        Assert.Equal("Test Route Kept", Scalar("SELECT R_Routename FROM M_Route WHERE R_ID = " & id))
         f.Close()
+        Query("DELETE FROM M_Route WHERE R_ID = " & id)
     End Sub
 
     <Fact>
