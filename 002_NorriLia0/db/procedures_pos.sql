@@ -190,6 +190,7 @@ BEGIN
     DECLARE vCOID INT DEFAULT IFNULL(COID, 1);
     DECLARE vBillNo VARCHAR(50) DEFAULT NULLIF(TRIM(Sal_BillNo), '');
     DECLARE vSalID INT;
+    DECLARE vLock INT;
     DECLARE vRno INT DEFAULT 0;
     DECLARE rest TEXT DEFAULT IFNULL(Customer, '');
     DECLARE entry TEXT;
@@ -198,6 +199,9 @@ BEGIN
         SIGNAL SQLSTATE '45000' SET MESSAGE_TEXT = 'No items on the Bill Please Check it.';
     END IF;
     START TRANSACTION;
+    -- Bills of other counters wait here, so that no two take the same number (or lock stock rows
+    -- in opposite orders).
+    SELECT b.BS_ID INTO vLock FROM BillNoSetting b WHERE b.BS_ID = BillNo_Row('SALES', vLID, vCOID) FOR UPDATE;
     IF vBillNo IS NULL OR EXISTS (SELECT 1 FROM SalesMaster m WHERE m.Sal_BillNo = vBillNo AND m.COID = vCOID) THEN
         SET vBillNo = Sales_NextBillNo(vLID, vCOID);
     END IF;
@@ -258,6 +262,7 @@ BEGIN
     DECLARE vItem INT;
     DECLARE vTRID INT;
     DECLARE vOldQty DECIMAL(18,3);
+    DECLARE vLock INT;
     DECLARE rest TEXT DEFAULT IFNULL(Customer, '');
     DECLARE entry TEXT;
     DECLARE EXIT HANDLER FOR SQLEXCEPTION BEGIN ROLLBACK; RESIGNAL; END;
@@ -269,6 +274,7 @@ BEGIN
         SIGNAL SQLSTATE '45000' SET MESSAGE_TEXT = 'No items on the Bill Please Check it.';
     END IF;
     START TRANSACTION;
+    SELECT b.BS_ID INTO vLock FROM BillNoSetting b WHERE b.BS_ID = BillNo_Row('SALES', vLID, vCOID) FOR UPDATE;
     SELECT IFNULL(MAX(i.Rno), 0) INTO vRno FROM SalesItems i WHERE i.Sal_ID = vSalID;
     WHILE LOCATE(':]', rest) > 0 DO
         SET entry = SUBSTRING(rest, 1, LOCATE(':]', rest) - 1);

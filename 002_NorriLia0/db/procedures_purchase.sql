@@ -481,13 +481,14 @@ BEGIN
 END //
 
 -- 002 frmGRN3 Open PO: an order's lines as GRN lines (T0, the grid's columns, at the order's
--- purchase rate and the material's tax) and the order (T1, with its supplier).
+-- purchase rate and the material's tax; the screen sets LID to its location) and the order (T1,
+-- with its supplier).
 DROP PROCEDURE IF EXISTS GRNSelect_PO //
 CREATE PROCEDURE GRNSelect_PO(IN POID INT)
 BEGIN
     SELECT d.M_TRID, v.MaterialName, v.MBarcode AS Barcode, v.BatchCode AS Batch, v.MRPRate, d.PRate, 0 AS PDis, 0 AS SchDis,
            IFNULL(d.THID, v.Tax_ID) AS THID, IFNULL(t.Taxpec, 0) AS PTaxpec, v.TaxType, v.SalesRate, d.Quantity, d.FreeQty,
-           0 AS PE_ID, o.PO_ID AS OrderID, v.Margin AS LastMargin
+           0 AS PE_ID, o.PO_ID AS OrderID, v.Margin AS LastMargin, 0 AS LID
     FROM PurchaseOrderDetail d JOIN PurchaseOrder o ON o.PO_ID = d.PO_ID JOIN V_Material v ON v.M_TRID = d.M_TRID
     LEFT JOIN M_TaxHeader t ON t.THID = IFNULL(d.THID, v.Tax_ID)
     WHERE d.PO_ID = POID ORDER BY d.POD_ID;
@@ -501,7 +502,7 @@ CREATE PROCEDURE PDAGRNMasterSelect(IN PDAID INT, IN LID INT)
 BEGIN
     SELECT d.M_TRID, v.MaterialName, v.MBarcode AS Barcode, v.BatchCode AS Batch, v.MRPRate, v.PurchaseRate AS PRate,
            0 AS PDis, 0 AS SchDis, v.Tax_ID AS THID, v.Tax AS PTaxpec, v.TaxType, v.SalesRate, d.Quantity, 0 AS FreeQty,
-           0 AS PE_ID, g.PDAID AS OrderID, v.Margin AS LastMargin
+           0 AS PE_ID, g.PDAID AS OrderID, v.Margin AS LastMargin, g.LID
     FROM PDAGRNDetail d JOIN PDAGRN g ON g.PDAID = d.PDAID JOIN V_Material v ON v.M_TRID = d.M_TRID
     WHERE d.PDAID = PDAID AND g.LID = LID ORDER BY d.PDAD_ID;
     SELECT g.PDAID, g.LID, g.S_ID, g.ScanDate FROM PDAGRN g WHERE g.PDAID = PDAID AND g.LID = LID;
@@ -520,9 +521,12 @@ BEGIN
       AND (COID IS NULL OR p.COID = COID);
     SELECT p.PM_ID, p.GRNNo, p.GRNDate, p.BillNo, p.PurchaseDate, IFNULL(s.C_CompanyName, '') AS C_CompanyName,
            IFNULL(NULLIF(TRIM(s.S_SupplierName), ''), s.C_CompanyName) AS S_SupplierName, p.TotAmount AS TotalAmt,
-           IF(p.PM_Type = 'R', 'Purchase Return', 'Purchase') AS PurchaseType, IFNULL(l.LocationName, '') AS LocationName
+           IF(p.PM_Type = 'R', 'Purchase Return', 'Purchase') AS PurchaseType, IFNULL(l.LocationName, '') AS LocationName,
+           IF(p.PM_Type = 'R', 'Purchase Return', 'Purchase') AS StatusPR, p.GivenTotal AS BillAmount,
+           (SELECT COUNT(*) FROM PurchaseOtherExp o WHERE o.PM_ID = p.PM_ID) AS OtherCount,
+           IFNULL(st.St_StaffName, '') AS St_StaffName, IFNULL(st.St_UserID, '') AS St_UserID
     FROM PurchaseMaster p JOIN tmpPurchaseRpt r ON r.PM_ID = p.PM_ID
-    LEFT JOIN M_Supplier s ON s.S_ID = p.S_ID LEFT JOIN M_Location l ON l.LID = p.LID
+    LEFT JOIN M_Supplier s ON s.S_ID = p.S_ID LEFT JOIN M_Location l ON l.LID = p.LID LEFT JOIN M_Staff st ON st.St_ID = p.USID
     ORDER BY p.GRNDate, p.PM_ID;
     SELECT e.PM_ID, e.PE_ID, v.MBarcode, v.BatchCode, v.MaterialName, v.MaterialCategory, v.DesignName, v.C_Colorname, v.BrandName,
            e.PRate AS PurchasePrice, e.PTaxpec AS Tax, e.PDis AS DiscountPer, e.NetRate AS PurchaseNetPrice,

@@ -7,6 +7,7 @@ Partial Class MDIForm
     Friend WithEvents RibbonPageGroup6 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
     Friend WithEvents btnPOSSetting As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents barbtnpos As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents barbtnSalesOrder As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents RibbonPageGroup7 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
     Friend WithEvents BarbtnTaxmaster As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents barbtnheadermaster As DevExpress.XtraBars.BarButtonItem

@@ -34,6 +34,7 @@ Partial Public Class MDIForm
             Me.barbtnPurchaseDetailsreport.Enabled = False
             Me.btnPOSSetting.Enabled = False
             Me.barbtnpos.Enabled = False
+            Me.barbtnSalesOrder.Enabled = False
             Me.barbtnSalesMasterRpt.Enabled = False
             Me.barbtnsalesreport.Enabled = False
             Me.barbtnSalessummary.Enabled = False
@@ -125,6 +126,7 @@ Partial Public Class MDIForm
                         Me.btnPOSSetting.Enabled = True
                     Case "pos"
                         Me.barbtnpos.Enabled = True
+                        Me.barbtnSalesOrder.Enabled = True
                     Case "sales master report"
                         Me.barbtnSalesMasterRpt.Enabled = True
                     Case "sales report"
@@ -188,6 +190,11 @@ Partial Public Class MDIForm
         ' rather than inside this one. Show does not block, so the main window stays usable.
         POsLogIn.Show()
         'open pos login
+    End Sub
+
+    Private Sub barbtnSalesOrder_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles barbtnSalesOrder.ItemClick
+        ' The quotation screen opens on its own, as the POS sale screen does.
+        SalesOrder.Show()
     End Sub
 
     Private Sub barbtncalcSettings_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles barbtncalcSettings.ItemClick

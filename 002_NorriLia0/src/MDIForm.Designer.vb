@@ -48,6 +48,7 @@ Partial Class MDIForm
         Me.BarbtnBillcounter = New DevExpress.XtraBars.BarButtonItem()
         Me.btnPOSSetting = New DevExpress.XtraBars.BarButtonItem()
         Me.barbtnpos = New DevExpress.XtraBars.BarButtonItem()
+        Me.barbtnSalesOrder = New DevExpress.XtraBars.BarButtonItem()
         Me.BarbtnTaxmaster = New DevExpress.XtraBars.BarButtonItem()
         Me.barbtnheadermaster = New DevExpress.XtraBars.BarButtonItem()
         Me.barbtnLedgerEntry = New DevExpress.XtraBars.BarButtonItem()
@@ -206,10 +207,10 @@ Partial Class MDIForm
         '
         '
         Me.RibbonControl.ExpandCollapseItem.Id = 0
-        Me.RibbonControl.Items.AddRange(New DevExpress.XtraBars.BarItem() {Me.RibbonControl.ExpandCollapseItem, Me.BarStaticItemcompanyName, Me.TxtLoactionName, Me.txtSoftwareversion, Me.txttimer, Me.BarStaticItem5, Me.BarStaticItem6, Me.bbtnmypos, Me.BarButtonItem1, Me.barbtnemployeeprofile, Me.barbtnemployeerights, Me.bbtnMenuRights, Me.BarButtonItem4, Me.BarButtonItem5, Me.RibbonGalleryBarItem1, Me.barbtnmaterialmaster, Me.barbtnunitmaster, Me.bbtnSuppiler, Me.barbtnCustomerProfile, Me.btnBarCompanyProfile, Me.barbtnlocationMaster, Me.BarLinkContainerItem1, Me.barbtnbrand, Me.barbtncategory, Me.barbtnPurchaseorder, Me.BarButtonItem14, Me.BarButtonItem15, Me.BarLinkContainerItem3, Me.bbtnPurchase, Me.barbtnPurchaseMasterrepot, Me.barbtnbillnosettings, Me.barbtnStockTransfer, Me.BarButtonItem19, Me.BarButtonItem20, Me.bbtntaxmaster, Me.BarbtnBillcounter, Me.btnPOSSetting, Me.barbtnpos, Me.BarbtnTaxmaster, Me.barbtnheadermaster, Me.barbtnLedgerEntry, Me.barbtnLedgerReport, Me.barbtnDaybook, Me.bbtnCountry, Me.bbtnstate, Me.bbtnlocation, Me.barbtncustomerpoint, Me.barbtncalcSettings, Me.barbtnPhyiscalStock, Me.barbtnPaymentReceipt, Me.btnJournalReport, Me.barbtntrailbalance, Me.barbtnMigrate, Me.barbtnshiftclose, Me.barbtnDualScreen, Me.barbtnBackup, Me.barbtnResend, Me.barbtnGRN, Me.barbtnSalesMasterRpt, Me.barbtnsalesreport, Me.barbtnSalessummary, Me.BarbtnProfit, Me.barpaymodereport, Me.barbtnoveralldayend, Me.BarButtonItem2, Me.barbtnCutomerbill, Me.BarbtnStockRpt, Me.barbtnOverallStock, Me.barbtnPurchaseDetailsreport, Me.barbtnageingstock, Me.barbtncreadisales, Me.BarButtonItem6, Me.BarBtnMaterialLabel, Me.BarbtnBarcodeDesigner, Me.barusername})
+        Me.RibbonControl.Items.AddRange(New DevExpress.XtraBars.BarItem() {Me.RibbonControl.ExpandCollapseItem, Me.BarStaticItemcompanyName, Me.TxtLoactionName, Me.txtSoftwareversion, Me.txttimer, Me.BarStaticItem5, Me.BarStaticItem6, Me.bbtnmypos, Me.BarButtonItem1, Me.barbtnemployeeprofile, Me.barbtnemployeerights, Me.bbtnMenuRights, Me.BarButtonItem4, Me.BarButtonItem5, Me.RibbonGalleryBarItem1, Me.barbtnmaterialmaster, Me.barbtnunitmaster, Me.bbtnSuppiler, Me.barbtnCustomerProfile, Me.btnBarCompanyProfile, Me.barbtnlocationMaster, Me.BarLinkContainerItem1, Me.barbtnbrand, Me.barbtncategory, Me.barbtnPurchaseorder, Me.BarButtonItem14, Me.BarButtonItem15, Me.BarLinkContainerItem3, Me.bbtnPurchase, Me.barbtnPurchaseMasterrepot, Me.barbtnbillnosettings, Me.barbtnStockTransfer, Me.BarButtonItem19, Me.BarButtonItem20, Me.bbtntaxmaster, Me.BarbtnBillcounter, Me.btnPOSSetting, Me.barbtnpos, Me.barbtnSalesOrder, Me.BarbtnTaxmaster, Me.barbtnheadermaster, Me.barbtnLedgerEntry, Me.barbtnLedgerReport, Me.barbtnDaybook, Me.bbtnCountry, Me.bbtnstate, Me.bbtnlocation, Me.barbtncustomerpoint, Me.barbtncalcSettings, Me.barbtnPhyiscalStock, Me.barbtnPaymentReceipt, Me.btnJournalReport, Me.barbtntrailbalance, Me.barbtnMigrate, Me.barbtnshiftclose, Me.barbtnDualScreen, Me.barbtnBackup, Me.barbtnResend, Me.barbtnGRN, Me.barbtnSalesMasterRpt, Me.barbtnsalesreport, Me.barbtnSalessummary, Me.BarbtnProfit, Me.barpaymodereport, Me.barbtnoveralldayend, Me.BarButtonItem2, Me.barbtnCutomerbill, Me.BarbtnStockRpt, Me.barbtnOverallStock, Me.barbtnPurchaseDetailsreport, Me.barbtnageingstock, Me.barbtncreadisales, Me.BarButtonItem6, Me.BarBtnMaterialLabel, Me.BarbtnBarcodeDesigner, Me.barusername})
         Me.RibbonControl.Location = New System.Drawing.Point(0, 0)
         Me.RibbonControl.Margin = New System.Windows.Forms.Padding(3, 4, 3, 4)
-        Me.RibbonControl.MaxItemId = 95
+        Me.RibbonControl.MaxItemId = 96
         Me.RibbonControl.Name = "RibbonControl"
         Me.RibbonControl.Pages.AddRange(New DevExpress.XtraBars.Ribbon.RibbonPage() {Me.RibbonPage1, Me.RibbonPage2, Me.RibbonPage3, Me.RibbonPage4, Me.RibbonPage5})
         Me.RibbonControl.Size = New System.Drawing.Size(1533, 144)
@@ -501,6 +502,12 @@ Partial Class MDIForm
         Me.barbtnpos.Id = 56
         Me.barbtnpos.LargeGlyph = My.Resources.Resources.mypos
         Me.barbtnpos.Name = "barbtnpos"
+        '
+        'barbtnSalesOrder
+        '
+        Me.barbtnSalesOrder.Caption = "Sales Order"
+        Me.barbtnSalesOrder.Id = 95
+        Me.barbtnSalesOrder.Name = "barbtnSalesOrder"
         '
         'BarbtnTaxmaster
         '
@@ -894,6 +901,7 @@ Partial Class MDIForm
         'RibbonPageGroup7
         '
         Me.RibbonPageGroup7.ItemLinks.Add(Me.barbtnpos)
+        Me.RibbonPageGroup7.ItemLinks.Add(Me.barbtnSalesOrder)
         Me.RibbonPageGroup7.ItemLinks.Add(Me.barbtnSalesMasterRpt)
         Me.RibbonPageGroup7.ItemLinks.Add(Me.barbtnsalesreport)
         Me.RibbonPageGroup7.ItemLinks.Add(Me.barbtnSalessummary)

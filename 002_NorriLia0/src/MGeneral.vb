@@ -249,6 +249,10 @@ Module MGeneral
             v = Setting(s, "HomeDeliveryPaymode") : If v IsNot Nothing Then POSSettings.HomeDeliveryPaymode = CInt(v)
             v = Setting(s, "CounterID") : If v IsNot Nothing AndAlso v <> "" Then POSSettings.CounterID = CInt(v)
             v = Setting(s, "PrintOnOff") : If v IsNot Nothing Then POSSettings.PrintOnOff = CInt(v)
+            v = Setting(s, "ProductCodeVSName") : If v IsNot Nothing Then POSSettings.ProductCodeVSName = CInt(v)
+            v = Setting(s, "RoundOff") : If v IsNot Nothing Then POSSettings.RoundOff = CInt(v)
+            v = Setting(s, "ShowDoubleMRP") : If v IsNot Nothing Then POSSettings.ShowDoubleMRP = CInt(v)
+            v = Setting(s, "AccountType") : If v IsNot Nothing Then POSSettings.AccountType = CInt(v)
             Return True
         Catch ex As Exception
             ErrorMsg = ex.Message
@@ -315,6 +319,12 @@ Module MGeneral
     <System.Runtime.CompilerServices.Extension()>
     Public Function AsDataView(ByVal table As DataTable) As DataView
         Return New DataView(table)
+    End Function
+
+    ''' <summary>A view of the rows a query kept (a copy of them), for the same reason.</summary>
+    <System.Runtime.CompilerServices.Extension()>
+    Public Function AsDataView(ByVal rows As EnumerableRowCollection(Of DataRow)) As DataView
+        Return New DataView(rows.CopyToDataTable())
     End Function
 
     ''' <summary>An image as PNG bytes for an image column; Nothing gives Nothing.</summary>

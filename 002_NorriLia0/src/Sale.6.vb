@@ -45,7 +45,9 @@ Partial Public Class Sale
                     Exit Do
                 Loop
             End If
-            NewBillclear("er")
+            ' Holding a bill again drops only its old lines (blo False); the bill on the screen is
+            ' what is held next, so the screen is cleared only when the held bill itself goes.
+            If blo = True Then NewBillclear("er")
             Return True
         Catch ex As Exception
             ErrorMsg = ex.Message
@@ -289,7 +291,7 @@ Partial Public Class Sale
             ' On failure the name and mobile fields keep their old values.
             If clsdb.GetHeaderClosingBal(ErrorMsg, CLosingbalance, G_HeaderID, 1) = False Then Return False
             txtbalance.Text = CLosingbalance
-            Dim row As System.Data.EnumerableRowCollection(Of System.Data.DataRow) = From p In _dtsf Where p.Field(Of Int32)("No") = G_HeaderID
+            Dim row As System.Data.EnumerableRowCollection(Of System.Data.DataRow) = From p In _dtsf Where p.Field(Of String)("Code") = G_HeaderID
             If row.Any = True Then
                 txtcustomerName.Text = row(0)("Name")
                 txtmobileno.Text = row(0)("MobileNo")
@@ -346,8 +348,8 @@ Partial Public Class Sale
     Private Sub cmbcustomerCode_EditValueChanged_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbcustomerCode.EditValueChanged
         Dim lastvisitOn As Date
         Try
-            ' The lookup matches _dtsf's integer "No" column against the combo's value.
-            Dim rows As System.Data.EnumerableRowCollection(Of System.Data.DataRow) = From p In _dtsf Where p.Field(Of Int32)("No") = cmbcustomerCode.EditValue
+            ' The lookup matches _dtsf's "Code" column, the combo's value member, against the combo's value.
+            Dim rows As System.Data.EnumerableRowCollection(Of System.Data.DataRow) = From p In _dtsf Where p.Field(Of String)("Code") = cmbcustomerCode.EditValue
             If rows.Any = True Then
                 txtcustomerName.Text = rows(0)("Name")
                 txtmobileno.Text = rows(0)("MobileNo")

@@ -283,13 +283,9 @@ Partial Public Class Sale
                         If SalesGrandtotal(ErrMsg) = False Then
 
                         End If
-                        ' Under the "SS" sales method the save button reads as an update of the
-                        ' loaded bill.
-                        If MGeneral._GlobalSettings._SalesMethod = "SS" Then
-                            btnSave.Caption = "Update F12"
-                        Else
-                            btnSave.Caption = "Cash F12"
-                        End If
+                        ' The quotation's lines are no stored bill for Sales_Update to find, so the
+                        ' save makes a new bill of them.
+                        btnSave.Caption = "Cash F12"
                         cmbMaterialSearch.Focus()
                     Else
                         AlertControlPOSGift.Show(Me, caption, "No Record Found.", ImageCollectionGift.Images(0))

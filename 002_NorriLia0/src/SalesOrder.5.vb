@@ -517,7 +517,7 @@ Partial Public Class SalesOrder
             Dim valueint As Integer = 0
 
             Dim query1 = From row In POSSettingsdt _
-                   Where row("Field") = "SearchMode" _
+                   Where row("Caption") = "SearchMode" _
                 Select row
 
             ' When the SearchMode setting is missing, valueint stays 0 and the starts-with mode is

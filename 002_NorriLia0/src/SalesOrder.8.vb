@@ -69,9 +69,9 @@ Partial Public Class SalesOrder
                 ' M_TRID 0.
                 item_no &= dr("M_TRID") & ":" & dr("Quantity") & ":" & dr("MRP") & ":" & dr("SalesRate") & ":" & dr("TotalDisValue") & ":" & dr("DiscPer") & ":" & dr("STaxAmt") & ":" & dr("STaxID") & ":" & dr("TotalSales") & ":" & dr("Sal_Status") & ":" & dr("SalesManID") & ":" & deletestatus & ":" & dr("Salit_ID") & ":" & Ca_Name & ":]"
                 salitId = dr("Salit_ID")
-                ' Deletes only the first dtpos1 row whose M_TRID equals this line's Salit_ID.
+                ' Deletes the first dtpos1 row whose Salit_ID equals this line's Salit_ID.
                 ' Whatever remains in dtpos1 after the loop is sent below with status D.
-                Dim rq = From r In dtpos1 Where r("M_TRID") = salitId
+                Dim rq = From r In dtpos1 Where r("Salit_ID") = salitId
                 If rq.Any() Then
                     rq.First().Delete()
                     ' Delete only marks the row. AcceptChanges detaches it, so the later loop over

@@ -386,7 +386,7 @@ Partial Public Class frmGRN3
                 End If
 
                 Dim rows As EnumerableRowCollection(Of DataRow) = From s In dtGRN
-                         Where s.Field(Of Decimal)("PE_ID") = i
+                         Where s Is GridViewGRN.GetDataRow(GridViewGRN.FocusedRowHandle)
                 If rows.Any Then
                     ' Delete followed by AcceptChanges removes the row from dtGRN outright, so no
                     ' later save sees it as a pending deletion.

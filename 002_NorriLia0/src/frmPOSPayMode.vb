@@ -77,6 +77,8 @@ Public Class frmPOSPayMode
             ' the bill. Any shortfall or overpayment stops here.
             If txtbalanceamt.EditValue = 0 Then
                 GridControlPaymode.Update()
+                ' The amount a row click put on the focused row is posted before the table is copied.
+                GridViewPOSPaymode.UpdateCurrentRow()
                 MCaluation.dtpaymode.Rows.Clear()
                 ' The shared paymode table is replaced by a copy of the grid table, so later grid
                 ' edits do not reach it.

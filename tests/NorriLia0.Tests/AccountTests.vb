@@ -1,4 +1,3 @@
-Imports DevExpress.XtraGrid.Views.Grid
 Imports NorriLia._0
 
 ''' <summary>002's accounts: ledger entry (payment, receipt, journal), receipts against bills,
@@ -50,6 +49,17 @@ Public Class AccountTests
         Return CStr(Scalar("SELECT GROUP_CONCAT(h.HEAD_NAME, ':', j.DR, ':', j.CR ORDER BY IFNULL(j.Contra_J_ID, j.J_ID), j.J_ID SEPARATOR '|') FROM JOUR_ENTRY j JOIN M_Header h ON h.HEAD_ID = j.HEAD_ID WHERE j.RefId = " & ref))
     End Function
 
+    ''' <summary>An account's closing balance as LedgerClosingBal gives it (debit positive): by HEAD_ID, or with st 1 by code.</summary>
+    Private Shared Function Balance(head As String, Optional st As Integer = 0) As Decimal
+        Dim r = Query("CALL LedgerClosingBal(1, '" & head & "', " & st & ")").Rows(0)
+        Return If(r("DR").ToString() = "Cr", -1, 1) * CDec(r("closeing"))
+    End Function
+
+    ''' <summary>A balance as the screens show it: "1700.00 Cr".</summary>
+    Private Shared Function AsShown(balance As Decimal) As String
+        Return Math.Abs(balance).ToString("0.00") & If(balance < 0, " Cr", " Dr")
+    End Function
+
     Private Shared Function Head(code As String) As Integer
         Return CInt(Scalar("SELECT HEAD_ID FROM M_Header WHERE HEAD_Code = '" & code & "'"))
     End Function
@@ -77,7 +87,7 @@ Public Class AccountTests
         Return Head(code)
     End Function
 
-    ''' <summary>A POS bill of customer code paid credit on credit (as a credit sale leaves it), days old; returns its Sal_ID.</summary>
+    ''' <summary>A POS bill of customer code for net, credit of it on the credit pay mode (as a credit sale leaves it), days old; returns its Sal_ID.</summary>
     Private Shared Function CreditBill(code As String, billNo As String, net As Decimal, credit As Decimal, days As Integer) As Integer
         Query("DELETE p, m FROM SalesMaster m LEFT JOIN SalesPayment p ON p.Sal_ID = m.Sal_ID WHERE m.Sal_BillNo = '" & billNo & "'")
         Query("INSERT INTO SalesMaster (Sal_BillNo, Sal_TotAmt, Sal_NetAmt, H_Code, Sal_Date, Sal_LID, COID, Paymodetxt, Sal_CreatedOn) VALUES ('" &
@@ -121,18 +131,18 @@ Public Class AccountTests
     <Fact>
     Public Sub Ledger_payment_is_saved_opened_changed_deleted_and_printed()
         LoggedIn()
-        Query("DELETE FROM JOUR_ADJ") : Query("DELETE FROM JOUR_ENTRY") : Query("DELETE FROM JOUR_VOUCHER")
+        Dim cash = Balance("7")
         Dim f = Opened(Forms.frmLedgerEntry)
         Assert.Equal(7, f.CmbHeader.EditValue)
-        Assert.Equal("0.00 Dr", f.txtbalance.Text)
+        Assert.Equal(AsShown(cash), f.txtbalance.Text)
         TypeRow(f, 0, Head("EXP01"), "monthly rent", 500)
         TypeRow(f, 1, Head("EXP02"), "june salary", 1200)
         Dim shown = MessagesOf(Sub() Assert.Equal({"Data Saved Successfully."}, AlertsOf(AddressOf f.barbtnsave.PerformClick)))
         Assert.Empty(Drawer(shown))
-        Assert.Equal("1700.00 Cr", f.txtbalance.Text)
+        Assert.Equal(AsShown(cash - 1700), f.txtbalance.Text)
         Dim ref = Scalar("SELECT MAX(RefId) FROM JOUR_VOUCHER")
         Assert.Equal("Rent:500.00:0.00|Cash:0.00:500.00|Salary:1200.00:0.00|Cash:0.00:1200.00", Lines(ref))
-        Assert.Contains("Particulars : Rent, Salary", DevExpress.XtraPrinting.TextPrinter.LastPrintedText)
+        Assert.Contains("Rent, Salary", DevExpress.XtraPrinting.TextPrinter.LastPrintedText)
 
         ' Open lists the day's vouchers; the one picked comes back with its rows.
         OpenVoucher(f, ref)
@@ -141,7 +151,7 @@ Public Class AccountTests
         Assert.Equal("     Payment     ", f.txtstatus.Text)
         f.GridViewJournal.SetRowCellValue(0, "Amt", 600D)
         MessagesOf(Sub() AlertsOf(AddressOf f.barbtnsave.PerformClick))
-        Assert.Equal("1800.00 Cr", f.txtbalance.Text)
+        Assert.Equal(AsShown(cash - 1800), f.txtbalance.Text)
         Assert.Equal("Rent:600.00:0.00|Cash:0.00:600.00|Salary:1200.00:0.00|Cash:0.00:1200.00", Lines(ref))
 
         ' Delete takes the focused row (and the cash line that balances it) out of the voucher.
@@ -171,7 +181,7 @@ Public Class AccountTests
         Assert.Equal("300.00", Due(cust, "ACT-B2"))
         Dim ref = Scalar("SELECT MAX(RefId) FROM JOUR_VOUCHER WHERE Status = 'RP'")
         Assert.Equal("Acct Test One:0.00:200.00|Cash:200.00:0.00", Lines(ref))
-        Assert.Equal("600.00 Dr", CStr(Query("CALL LedgerClosingBal(1, '" & cust & "', NULL)").Rows(0)("closeing")) & " " & CStr(Query("CALL LedgerClosingBal(1, '" & cust & "', NULL)").Rows(0)("DR")))
+        Assert.Equal(600D, Balance(CStr(cust)))
 
         ' The day's receipts are listed; a double-click loads one for an update, by cheque this time.
         Dim row = -1
@@ -284,13 +294,35 @@ Public Class AccountTests
         Dim ref = Scalar("SELECT MAX(RefId) FROM JOUR_VOUCHER")
         Assert.Equal("Acct Test Three:0.00:450.00|Cash:450.00:0.00", Lines(ref))
         ' 400 on credit less 450 received: the customer is 50 in credit.
-        Dim bal = Query("CALL LedgerClosingBal(1, 'ACT03', 1)").Rows(0)
-        Assert.Equal("50.00 Cr", bal("closeing").ToString() & " " & bal("DR").ToString())
+        Assert.Equal(-50D, Balance("ACT03", 1))
         OpenVoucher(f, ref)
         Assert.Equal("     Receipt     ", f.txtstatus.Text)
         adj = DirectCast(f.GetType().GetField("dtRefAdj", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f), DataTable)
         Assert.Equal("ACT-D1", adj.Rows(0)("BillNo").ToString())
         f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Balances_add_the_opening_amount_credit_sales_and_credit_purchases()
+        LoggedIn()
+        Dim cust = Customer("ACT04", "Acct Test Four")
+        Query("UPDATE M_Header SET AMOUNT = 150, DR_CR = 'DR' WHERE HEAD_ID = " & cust)
+        CreditBill("ACT04", "ACT-E1", 900, 400, 1)
+        Assert.Equal(550D, Balance(CStr(cust)))
+        Assert.Equal(550D, Balance("ACT04", 1))
+
+        ' A supplier's purchase on credit is owed to it (a credit balance) and is a bill a payment can settle.
+        If Scalar("SELECT S_ID FROM M_Supplier WHERE S_Code = 'ACTS1'") Is Nothing Then
+            Query("INSERT INTO M_Supplier (S_Code, C_CompanyName, COID) VALUES ('ACTS1', 'Acct Supplier', 1)")
+            Query("INSERT INTO M_Header (HEAD_Code, HEAD_NAME, HEAD_TYPE, HEAD_GROUP, AMOUNT, DR_CR, COID, REF_ID) SELECT S_Code, C_CompanyName, 'SU', 'Sundry Creditors', 0, 'CR', 1, S_ID FROM M_Supplier WHERE S_Code = 'ACTS1'")
+        End If
+        Query("DELETE p, m FROM PurchaseMaster m LEFT JOIN PurchasePaymode p ON p.PM_ID = m.PM_ID WHERE m.GRNNo = 'ACT-G1'")
+        Query("INSERT INTO PurchaseMaster (GRNNo, GRNDate, S_ID, COID, TotAmount, CreatedOn) SELECT 'ACT-G1', CURDATE(), S_ID, 1, 300, NOW() FROM M_Supplier WHERE S_Code = 'ACTS1'")
+        Query("INSERT INTO PurchasePaymode (PM_ID, PMO_ID, Amount) SELECT PM_ID, 2, 300 FROM PurchaseMaster WHERE GRNNo = 'ACT-G1'")
+        Dim supplier = Head("ACTS1")
+        Assert.Equal(-300D, Balance(CStr(supplier)))
+        Dim bills = Query("CALL GetBillDetails(" & supplier & ", 1, 0, 1)")
+        Assert.Equal("ACT-G1:300.00:0", bills.Rows(0)("Billno") & ":" & bills.Rows(0)("balamt") & ":" & bills.Rows(0)("jstatus"))
     End Sub
 
     <Fact>

@@ -99,7 +99,7 @@ Public Class MaterialTests
         Assert.Equal({"TEST MAT SOAP", "TEST MAT SOAP", code}, {f.txtitemname.Text, f.txtprintname.Text, f.txtmaterialcode.Text})
         Assert.Equal(2, f.cmbCategory.EditValue)
         f.txtsellinRate.EditValue = 10D
-        Assert.Equal({"The TEST MAT SOAP is Updated Successfully"}, AlertsOf(Sub() shown = MessagesOf(AddressOf f.btnsave.PerformClick)))
+        Assert.Equal({"The TEST MAT SOAP is Updated Successfully"}, AlertsOf(AddressOf f.btnsave.PerformClick))
         Assert.Equal(10D, CDec(Scalar("SELECT SalesRate FROM M_MaterialTR WHERE MBarcode = 'TM1001'")))
         f.Close()
 

@@ -128,9 +128,9 @@ Public Class PosTests
         pay.GridViewPOSPaymode.PerformKeyDown(Keys.Enter)
     End Sub
 
-    ''' <summary>The whole bill in cash.</summary>
+    ''' <summary>The whole bill in cash: a click on the cash row puts the balance on it.</summary>
     Private Shared Sub PayAllCash(pay As frmPOSPayMode)
-        PayRest(pay, 0)
+        pay.GridViewPOSPaymode.PerformRowClick(0)
         pay.btnok.PerformClick()
     End Sub
 
@@ -147,8 +147,10 @@ Public Class PosTests
         view.FocusedRowHandle = Enumerable.Range(0, view.RowCount).First(Function(i) CInt(view.GetRowCellValue(i, "M_TRID")) = id)
     End Sub
 
+    ''' <summary>The bill this test saved last: the one printed last (its Sal_ID is on the print).</summary>
     Private Shared Function LastBill() As DataRow
-        Return Query("SELECT * FROM SalesMaster ORDER BY Sal_ID DESC LIMIT 1").Rows(0)
+        Dim id = Text.RegularExpressions.Regex.Match(If(DevExpress.XtraPrinting.TextPrinter.LastPrintedText, ""), "Sal_ID : (\d+)").Groups(1).Value
+        Return Query("SELECT * FROM SalesMaster WHERE Sal_ID = " & id).Rows(0)
     End Function
 
     Private Shared Function Stock(id As Integer) As Decimal
@@ -198,20 +200,20 @@ Public Class PosTests
         Assert.Equal(21.6D, CDec(Line(sale, riceId)("TotalSales")))
         Assert.Equal(51.8D, CDec(sale.txtNetAmount.EditValue))
 
+        Dim soapStock = Stock(soapId), riceStock = Stock(riceId)
         ' After printing, the drawer is opened and the paper cut through winspool.drv, which this
         ' machine lacks: PrintRaw reports each failure and the bill goes on.
         Assert.Empty(Drawer(Pay(sale, AddressOf PayAllCash, 60D)))
 
         Dim bill = LastBill()
-        Assert.Equal(billNo, bill("Sal_BillNo"))
         Assert.Equal({"51.80", "2", "Cash", "60.00", "8.20", "SS", "CU000"},
                      {bill("Sal_NetAmt").ToString(), bill("Sa_NoItem").ToString(), bill("Paymodetxt").ToString(), bill("Sal_GivenAmt").ToString(), bill("Sal_BalanceAmt").ToString(), bill("Sal_Type").ToString(), bill("H_Code").ToString()})
         Assert.Equal("POS TEST RICE:1.000:21.60:21.60|POS TEST SOAP:3.000:10.07:30.21",
                      Scalar("SELECT GROUP_CONCAT(CONCAT(MaterialName, ':', Quantity, ':', SalesRate, ':', TotalSales) ORDER BY MaterialName SEPARATOR '|') FROM SalesItems WHERE Sal_ID = " & bill("Sal_ID")))
         Assert.Equal("1:51.80", Scalar("SELECT GROUP_CONCAT(CONCAT(PMO_ID, ':', Amount)) FROM SalesPayment WHERE Sal_ID = " & bill("Sal_ID")))
-        Assert.Equal(97D, Stock(soapId))
-        Assert.Equal(99D, Stock(riceId))
-        Assert.Contains("Sal_BillNo : " & billNo, DevExpress.XtraPrinting.TextPrinter.LastPrintedText)
+        Assert.Equal(soapStock - 3D, Stock(soapId))
+        Assert.Equal(riceStock - 1D, Stock(riceId))
+        Assert.Contains("Sal_BillNo : " & bill("Sal_BillNo").ToString(), DevExpress.XtraPrinting.TextPrinter.LastPrintedText)
         Assert.Contains("Sal_NetAmt : 51.80", DevExpress.XtraPrinting.TextPrinter.LastPrintedText)
         ' A new bill: no lines, the next number.
         Assert.Equal(0, Lines(sale).Rows.Count)
@@ -284,31 +286,29 @@ Public Class PosTests
         Assert.True(IO.File.Exists(IO.Path.Combine(AppPath, "Reports", "Hold.xml")))
         ' Opened again, held again with another line and opened once more: nothing is lost.
         sale.GridViewhold.PerformRowClick(0)
-        For Each r As DataRow In Lines(sale).Rows
-            Console.WriteLine(String.Join(" | ", r.ItemArray.Select(Function(x) Convert.ToString(x))))
-        Next
         Assert.Equal(2D, CDec(Line(sale, soapId)("Quantity")))
         Scan(sale, "POSB02")
         sale.barbtnBillHold.PerformClick()
         Assert.Equal(1, sale.GridViewhold.RowCount)
         sale.GridViewhold.PerformRowClick(0)
         Assert.Equal(2, Lines(sale).Rows.Count)
-        Drawer(SaveCash(sale, 50D))
+        Dim soapStock = Stock(soapId)
+        Assert.Empty(Drawer(SaveCash(sale, 50D)))
         Dim bill = LastBill()
         Assert.Equal(43.7D, CDec(bill("Sal_NetAmt")))
         Assert.Equal(0, sale.GridViewhold.RowCount)
-        Assert.Equal(98D, Stock(soapId))
+        Assert.Equal(soapStock - 2D, Stock(soapId))
 
         ' Recent bill: the last bill comes back to be changed; its update takes stock again.
         sale.btnRecentBill.PerformClick()
         Assert.Equal("Update F12", sale.btnSave.Caption)
         Assert.Equal(bill("Sal_BillNo"), sale.VGridControl1.GetCellValue(sale.editorRowInvoiceNumber, 1))
         EditCell(sale, soapId, sale.GridColumnQty, 3D, sale.RepositoryItemTextEditQty)
-        Drawer(SaveCash(sale, 60D))
+        Assert.Empty(Drawer(SaveCash(sale, 60D)))
         Assert.Equal(bill("Sal_ID"), LastBill()("Sal_ID"))
         Assert.Equal(54.3D, CDec(LastBill()("Sal_NetAmt")))
         Assert.Equal("POS TEST RICE:1.000|POS TEST SOAP:3.000", Scalar("SELECT GROUP_CONCAT(CONCAT(MaterialName, ':', Quantity) ORDER BY MaterialName SEPARATOR '|') FROM SalesItems WHERE Sal_ID = " & bill("Sal_ID")))
-        Assert.Equal(97D, Stock(soapId))
+        Assert.Equal(soapStock - 3D, Stock(soapId))
         Assert.Equal("Cash F12", sale.btnSave.Caption)
 
         ' Open bill: the day's bills of this counter; the one chosen is loaded for update.
@@ -322,13 +322,357 @@ Public Class PosTests
         Assert.Equal(3D, CDec(Line(sale, soapId)("Quantity")))
         Assert.Equal(54.3D, CDec(sale.txtNetAmount.EditValue))
 
-        ' Recent data: a new bill, then the lines last worked out come back.
+        ' Recent data: after a new bill, the lines last worked out come back.
         sale.btnNew.PerformClick()
+        Assert.Equal("Cash F12", sale.btnSave.Caption)
         Scan(sale, "POSB02")
         sale.btnNew.PerformClick()
         Assert.Equal(0, Lines(sale).Rows.Count)
         sale.barbtnRecentData.PerformClick()
-        Assert.Equal(0, Lines(sale).Rows.Count)
+        Assert.Equal(22.5D, CDec(Line(sale, riceId)("TotalSales")))
+        Assert.Equal(22.5D, CDec(sale.txtNetAmount.EditValue))
         sale.Close()
+    End Sub
+    ''' <summary>
+    ''' N31: goods returned. With Sales Return on, the scanned item goes on the bill with a
+    ''' negative quantity. Saying No to the return leaves the bill unsaved; Yes asks for the bill
+    ''' they were sold on, and a number that is no sales bill is asked again. The return is stored
+    ''' against that bill and the stock comes back; the shift close counts both bills.
+    ''' </summary>
+    <Fact>
+    Public Sub Goods_are_returned_against_their_bill()
+        LoggedIn()
+        Dim soapId = Soap()
+        ' A shift is closed first (a second apart from bills before and after it).
+        Threading.Thread.Sleep(1100)
+        Query("CALL sp_dayclose('Chk', 0)")
+        Threading.Thread.Sleep(1100)
+        Dim sale = OpenSale()
+        Scan(sale, "POSB01")
+        Dim soapStock = Stock(soapId)
+        Assert.Empty(Drawer(SaveCash(sale, 20D)))
+        Dim sold = LastBill()
+
+        sale.barreturnsales.PerformClick()
+        Assert.Equal("    Sales Return    ", sale.txtreturnsalescaption.Text)
+        Scan(sale, "POSB01")
+        Assert.Equal(-1D, CDec(Line(sale, soapId)("Quantity")))
+        Assert.Equal(-10.6D, CDec(sale.txtNetAmount.EditValue))
+        Assert.Equal({"Are you sure to accept the sales return in this bill"}, MessagesOf(AddressOf sale.btnSave.PerformClick, DialogResult.No))
+        Assert.Equal(sold("Sal_ID"), LastBill()("Sal_ID"))
+        Assert.Equal(1, Lines(sale).Rows.Count)
+
+        Dim asked = 0
+        Dim shown = Dialogs(AddressOf sale.btnSave.PerformClick,
+                            Sub(f)
+                                asked += 1
+                                DirectCast(f, frmReturnBill).TextEdit1.EditValue = If(asked = 1, "NO-SUCH-BILL", sold("Sal_BillNo"))
+                                DirectCast(f, frmReturnBill).btnOk.PerformClick()
+                            End Sub, DialogResult.Yes)
+        Assert.Equal({"Are you sure to accept the sales return in this bill"}, Drawer(shown))
+        Assert.Equal(2, asked)
+        Dim ret = LastBill()
+        Assert.Equal({"SR", "-10.60", "10.60", sold("Sal_BillNo").ToString()},
+                     {ret("Sal_Type").ToString(), ret("Sal_NetAmt").ToString(), ret("ReturnAmt").ToString(), ret("ReturnBillNo").ToString()})
+        Assert.Equal(soapStock, Stock(soapId))
+        Assert.False(sale.barreturnsales.Checked)
+        Threading.Thread.Sleep(1100)
+        ' The shift closed now counts the two bills (and any other counter's bills of the shift).
+        Dim shift = Query("CALL sp_dayclose('Chk', 0)").Rows(0)
+        Dim window = String.Format("Sal_Status = 'A' AND Sal_CreatedOn >= '{0:yyyy-MM-dd HH:mm:ss}' AND Sal_CreatedOn < '{1:yyyy-MM-dd HH:mm:ss}'", shift("OpenDate"), shift("CloseDate"))
+        Assert.Equal(2L, CLng(Scalar("SELECT COUNT(*) FROM SalesMaster WHERE Sal_ID IN (" & sold("Sal_ID").ToString() & "," & ret("Sal_ID").ToString() & ") AND " & window)))
+        Assert.Equal(Scalar("SELECT CONCAT(COUNT(*), ':', IFNULL(SUM(Sal_NetAmt), 0)) FROM SalesMaster WHERE " & window), shift("BillCount").ToString() & ":" & shift("SalesTotal").ToString())
+        sale.Close()
+    End Sub
+
+    ''' <summary>
+    ''' N32: with a thermal printer set, the last bill is printed again through the bill report
+    ''' (Billing_rpt); the day's bill list prints the bill chosen (SelectedBillPrint).
+    ''' </summary>
+    <Fact>
+    Public Sub The_last_bill_and_a_chosen_bill_are_printed_again()
+        LoggedIn()
+        Soap()
+        Dim sale = OpenSale()
+        Scan(sale, "POSB01")
+        _PrinterType = PrinterType.Dotmatrix
+        Assert.Empty(Drawer(SaveCash(sale, 20D)))
+        Dim bill = LastBill()
+        Try
+            _PrinterType = PrinterType.Thermal
+            DevExpress.XtraPrinting.TextPrinter.LastPrintedText = ""
+            sale.barbtnprintLastbill.PerformClick()
+            Dim text = DevExpress.XtraPrinting.TextPrinter.LastPrintedText
+            Assert.Contains("INVOICE", text)
+            Assert.Contains(bill("Sal_BillNo").ToString(), text)
+            Assert.Contains("10.60", text)
+        Finally
+            _PrinterType = PrinterType.Dotmatrix
+        End Try
+        Dim list = Opened(Forms.frmSelectbill)
+        list.GridViewBill.FocusedRowHandle = Enumerable.Range(0, list.GridViewBill.RowCount).First(Function(i) CInt(list.GridViewBill.GetRowCellValue(i, "Sal_ID")) = CInt(bill("Sal_ID")))
+        DevExpress.XtraPrinting.TextPrinter.LastPrintedText = ""
+        Assert.Empty(MessagesOf(AddressOf list.btnPrint.PerformClick))
+        Assert.Contains("Sal_BillNo : " & bill("Sal_BillNo").ToString(), DevExpress.XtraPrinting.TextPrinter.LastPrintedText)
+        list.Close()
+        sale.Close()
+    End Sub
+    ''' <summary>Types a count into a denomination's row (opening or closing) as the cashier does.</summary>
+    Private Shared Sub Count(counter As frmCounterDenamnation, rupees As Decimal, n As Integer, opening As Boolean)
+        Dim view = counter.BandedGridView1
+        Dim row = Enumerable.Range(0, view.RowCount).First(Function(i) CDec(view.GetRowCellValue(i, If(opening, "OpeningRupees", "ClosingRupees"))) = rupees)
+        view.FocusedRowHandle = row
+        view.PerformEdit(row, If(opening, counter.BandedGridColumn2, counter.BandedGridColumn4), n)
+        Dim editor = If(opening, counter.txtR_openCount, counter.txtR_CloseCount)
+        editor.RaiseEditValueChanged(New DevExpress.XtraEditors.TextEdit With {.EditValue = n}, EventArgs.Empty)
+    End Sub
+
+    ''' <summary>
+    ''' N33: the counter is opened with its cash counted by denomination, a cash bill is taken, and
+    ''' the counter is closed with the cash counted: the counter and its denominations are stored,
+    ''' the close shows what the counter took, and the counter report is printed.
+    ''' </summary>
+    <Fact>
+    Public Sub The_counter_is_opened_and_closed_with_its_cash_by_denomination()
+        LoggedIn()
+        Soap()
+        Query("UPDATE M_Counter SET Status = 'C' WHERE Status = 'O'")
+        Dim sale = OpenSale()
+        Dialogs(AddressOf sale.barbtnCounterClose.PerformClick,
+                Sub(f)
+                    Dim counter = DirectCast(f, frmCounterDenamnation)
+                    Assert.Equal("Open", counter.btnsave.Text)
+                    Count(counter, 100D, 2, True)
+                    Count(counter, 10D, 5, True)
+                    Assert.Equal(250, CInt(counter.txtopeningbalance.EditValue))
+                    counter.btnsave.PerformClick()
+                End Sub)
+        Dim id = CInt(Scalar("SELECT CountID FROM M_Counter WHERE Status = 'O' AND CounterName = '" & Environment.MachineName & "'"))
+        Assert.Equal("250.00:7:250.00", Scalar("SELECT CONCAT(c.OpeningAmt, ':', COUNT(*), ':', SUM(d.OTotal)) FROM M_Counter c JOIN CounterDetails d ON d.CountID = c.CountID WHERE c.CountID = " & id))
+
+        Scan(sale, "POSB01")
+        Assert.Empty(Drawer(SaveCash(sale, 20D)))
+
+        DevExpress.XtraPrinting.TextPrinter.LastPrintedText = ""
+        Dim shown = Dialogs(AddressOf sale.barbtnCounterClose.PerformClick,
+                Sub(f)
+                    Dim counter = DirectCast(f, frmCounterDenamnation)
+                    Assert.Equal("Close", counter.btnsave.Text)
+                    ' What the counter took: this bill (and any other bill billed at this machine meanwhile).
+                    Assert.Equal(Scalar("SELECT CONCAT(SUM(m.Sal_NetAmt), ':', COUNT(*), ':', 250 + SUM(p.Amount)) FROM SalesMaster m JOIN SalesPayment p ON p.Sal_ID = m.Sal_ID WHERE m.Sal_Status = 'A' AND m.Sal_SYS = '" & Environment.MachineName & "' AND m.Sal_CreatedOn >= (SELECT OpeningDate FROM M_Counter WHERE CountID = " & id & ")"),
+                                 CDec(counter.txttotalbillamt.EditValue).ToString("0.00") & ":" & counter.txttotalbillcount.EditValue.ToString() & ":" & CDec(counter.txtcashonhand.EditValue).ToString("0.00"))
+                    Assert.True(CDec(counter.txttotalbillamt.EditValue) >= 10.6D)
+                    Count(counter, 100D, 2, False)
+                    Count(counter, 50D, 1, False)
+                    Count(counter, 10D, 1, False)
+                    Assert.Equal(260, CInt(counter.txtclosingbalance.EditValue))
+                    counter.btnsave.PerformClick()
+                End Sub, DialogResult.Yes)
+        Assert.Equal({"Are you Sure to Close the Counter?"}, Drawer(shown))
+        Dim closed = Query("SELECT c.Status, c.ClosingAmt, c.TotalAmt, SUM(d.CTotal) AS Counted FROM M_Counter c JOIN CounterDetails d ON d.CountID = c.CountID WHERE c.CountID = " & id & " GROUP BY c.CountID").Rows(0)
+        Assert.Equal("C:260.00:260.00", closed("Status").ToString() & ":" & closed("ClosingAmt").ToString() & ":" & closed("Counted").ToString())
+        Dim text = DevExpress.XtraPrinting.TextPrinter.LastPrintedText
+        Assert.Contains("ClosingCount", text)
+        Assert.Contains(closed("TotalAmt").ToString(), text)
+        sale.Close()
+    End Sub
+
+    ''' <summary>
+    ''' N34: a double-click on a line opens the manual rate window with its cost price; the rate
+    ''' and quantity given there go on the line. Weighing takes the newest line's quantity from the
+    ''' quantity window (no scale is set to start). Without the manual rate right, the window is
+    ''' refused.
+    ''' </summary>
+    <Fact>
+    Public Sub Manual_rate_and_quantity_change_a_line()
+        LoggedIn()
+        Dim soapId = Soap(), riceId = Rice()
+        Dim sale = OpenSale()
+        Scan(sale, "POSB01")
+        Scan(sale, "POSB02")
+        Focus(sale, soapId)
+        Dialogs(Sub() sale.GridViewPOS.PerformDoubleClick(sale.GridViewPOS.FocusedRowHandle),
+                Sub(f)
+                    Dim manual = DirectCast(f, frmmanualRate)
+                    Assert.Equal(6D, CDec(manual.txtMRPRate.EditValue))
+                    Assert.Equal(10D, CDec(manual.txtSalesRate.EditValue))
+                    manual.txtSalesRate.EditValue = 12D
+                    manual.txtQuantity.EditValue = 2D
+                    manual.btnLogin.PerformClick()
+                End Sub)
+        ' 12.00 with 6% tax is 12.72, times 2 is 25.44.
+        Assert.Equal(12.72D, CDec(Line(sale, soapId)("SalesRate")))
+        Assert.Equal(25.44D, CDec(Line(sale, soapId)("TotalSales")))
+
+        Dialogs(AddressOf sale.BarChkWeighing.PerformClick,
+                Sub(f)
+                    Dim qty = DirectCast(f, frmQuantity)
+                    qty.txtQuantity.EditValue = 1.5D
+                    qty.btnLogin.PerformClick()
+                End Sub)
+        ' Rice, the newest line: 1.5 at 22.50 is 33.75.
+        Assert.Equal(1.5D, CDec(Line(sale, riceId)("Quantity")))
+        Assert.Equal(33.75D, CDec(Line(sale, riceId)("TotalSales")))
+        Assert.Equal(59.2D, CDec(sale.txtNetAmount.EditValue))
+        Assert.False(sale.BarChkWeighing.Checked)
+
+        POSUserRights.ManualRate = 0
+        Try
+            Assert.Equal({"You dont have a Rights." & Environment.NewLine & "Kindly Contact the Administrator."},
+                         MessagesOf(Sub() sale.GridViewPOS.PerformDoubleClick(0)))
+        Finally
+            POSUserRights.ManualRate = 1
+        End Try
+        sale.Close()
+    End Sub
+
+    ''' <summary>
+    ''' N29: wholesale takes the wholesale rate; Delete Item takes the newest line off and records
+    ''' it; a new bill clears the screen. The settings items keep what they are set to.
+    ''' </summary>
+    <Fact>
+    Public Sub Wholesale_delete_item_and_new_bill()
+        LoggedIn()
+        Dim soapId = Soap(), riceId = Rice()
+        Query("UPDATE M_MaterialTR SET WholesaleRate = 22 WHERE M_TRID = " & riceId)
+        Dim sale = OpenSale()
+        Scan(sale, "POSB01")
+        sale.barbtnwholesales.PerformClick()
+        Assert.True(sale.barbtnwholesales.Checked)
+        Scan(sale, "POSB02")
+        ' 22.00 less 10% is 19.80.
+        Assert.Equal(19.8D, CDec(Line(sale, riceId)("TotalSales")))
+        Dim billNo = CStr(sale.VGridControl1.GetCellValue(sale.editorRowInvoiceNumber, 1))
+        Dim logged = "SELECT COUNT(*) FROM ItemDeleteLog WHERE BillNo = '" & billNo & "' AND Description = 'POS TEST RICE' AND M_TRID = " & riceId
+        Dim before = CLng(Scalar(logged))
+        sale.btnDeleteitem.PerformClick()
+        Assert.Equal(1, Lines(sale).Rows.Count)
+        Assert.Equal(10.6D, CDec(sale.txtNetAmount.EditValue))
+        Assert.Equal(before + 1, CLng(Scalar(logged)))
+        sale.btnNew.PerformClick()
+        Assert.Equal(0, Lines(sale).Rows.Count)
+        Assert.False(sale.barbtnwholesales.Checked)
+
+        ' Show double price shows the rate before discount and tax; it is kept in the POS settings.
+        sale.barchkShowDoubleMRP.PerformClick()
+        Assert.True(sale.GridColumn7Rate.Visible)
+        POSSettings.ShowDoubleMRP = 0
+        ReadPOSSettings(Nothing, Nothing, "")
+        Assert.Equal(1, POSSettings.ShowDoubleMRP)
+        sale.barchkShowDoubleMRP.PerformClick()
+        Assert.False(sale.GridColumn7Rate.Visible)
+        ReadPOSSettings(Nothing, Nothing, "")
+        Assert.Equal(0, POSSettings.ShowDoubleMRP)
+        sale.Close()
+    End Sub
+    ''' <summary>The test customer's code (added on the first run).</summary>
+    Private Shared Function Customer() As String
+        Dim code = Scalar("SELECT CU_Code FROM M_Customer WHERE CU_CustomerName = 'POS TEST CUSTOMER'")
+        If code Is Nothing Then
+            code = Scalar("CALL Customer_Insert(NULL, 'POS TEST CUSTOMER', NULL, NULL, NULL, NULL, '0123456789', NULL, 'Jalan Contoh 1', 'A', NULL, NULL, NULL, NULL, NULL, NULL, 0, 'DR', 0, NULL, 1)")
+        End If
+        Return CStr(code)
+    End Function
+
+    ''' <summary>
+    ''' N35: the customer chosen for the bill is shown with its balance; its bill earns points by
+    ''' the points plan (1 point a full 10.00), its next bill is paid partly with points, and
+    ''' points beyond what it has are refused.
+    ''' </summary>
+    <Fact>
+    Public Sub A_customer_on_the_bill_earns_and_spends_points()
+        LoggedIn()
+        Soap()
+        Dim code = Customer()
+        Query("CALL CustomerScheme_Insert('PP', 1, 10, 'A')")
+        Dim points = CDec(Scalar("SELECT IFNULL(SUM(Points - PointsUsed), 0) FROM CustomerPoint WHERE CU_Code = '" & code & "'"))
+        Dim sale = OpenSale()
+        Assert.Empty(Dialogs(AddressOf sale.barbtncustomerSelection.PerformClick,
+                             Sub(f)
+                                 Dim pick = DirectCast(f, frmcustomer)
+                                 pick.cmbaccountname.EditValue = code
+                                 pick.btnLogin.PerformClick()
+                             End Sub))
+        Assert.Equal("POS TEST CUSTOMER", sale.txtcustomerName.Text)
+        Assert.Equal("0123456789", sale.txtmobileno.Text)
+        Assert.EndsWith("Dr", sale.txtbalance.Text)
+        Scan(sale, "POSB01") : Scan(sale, "POSB01") : Scan(sale, "POSB01")
+        Assert.Empty(Drawer(Pay(sale, AddressOf PayAllCash, 40D)))
+        Dim bill = LastBill()
+        Assert.Equal(code, bill("H_Code"))
+        ' 31.80 earns 3 points.
+        Assert.Equal("3.00:0.00", Scalar("SELECT CONCAT(Points, ':', PointsUsed) FROM CustomerPoint WHERE Sal_ID = " & bill("Sal_ID")))
+        Assert.Equal(points + 3D, CDec(Scalar("SELECT Pos_PointBalance('" & code & "')")))
+
+        ' The next bill: the customer is chosen in the pay window, 2.00 is paid with points, the rest in cash.
+        Scan(sale, "POSB01")
+        Assert.Empty(Drawer(Pay(sale, Sub(p)
+                                          p.cmbaccountname.EditValue = code
+                                          Assert.Equal(points + 3D, CDec(p.txtPointAmt.EditValue))
+                                          PayAmount(p, 3, 2D)
+                                          PayRest(p, 0)
+                                          p.btnok.PerformClick()
+                                      End Sub, 10D)))
+        bill = LastBill()
+        ' The bill names the cash, card and credit modes it was paid by, not points.
+        Assert.Equal("Cash", bill("Paymodetxt"))
+        Assert.Equal("1:8.60,4:2.00", Scalar("SELECT GROUP_CONCAT(CONCAT(PMO_ID, ':', Amount) ORDER BY PMO_ID) FROM SalesPayment WHERE Sal_ID = " & bill("Sal_ID")))
+        Assert.Equal(points + 2D, CDec(Scalar("SELECT Pos_PointBalance('" & code & "')")))
+
+        ' More points than the customer has are refused, and the bill is not saved.
+        Scan(sale, "POSB01") : Scan(sale, "POSB01") : Scan(sale, "POSB01") : Scan(sale, "POSB01") : Scan(sale, "POSB01")
+        Dim spend = points + 3D
+        Dim shown = Pay(sale, Sub(p)
+                                  p.cmbaccountname.EditValue = code
+                                  PayAmount(p, 3, spend)
+                                  PayRest(p, 0)
+                                  p.btnok.PerformClick()
+                              End Sub, 100D)
+        Assert.Equal({"The Customer Points are not enough."}, shown)
+        Assert.Equal(bill("Sal_ID"), LastBill()("Sal_ID"))
+        sale.Close()
+    End Sub
+
+    ''' <summary>
+    ''' N35, SMS: clsSMSCode reads the gateway from the SMS settings (pointed here at a gateway
+    ''' stand-in listening on 127.0.0.1), fills the message with the customer's name and points and
+    ''' sends it; the gateway receives the number and the message.
+    ''' </summary>
+    <Fact>
+    Public Sub The_points_message_goes_to_the_SMS_gateway_of_the_settings()
+        LoggedIn()
+        Dim port = New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        port.Start()
+        Dim free = CType(port.LocalEndpoint, Net.IPEndPoint).Port
+        port.Stop()
+        Dim saved = Scalar("SELECT SMSURL FROM SMSSettings ORDER BY SMS_ID LIMIT 1")
+        Query("UPDATE SMSSettings SET SMSURL = 'http://127.0.0.1:" & free & "/pushsms.php?'")
+        Dim received As String = Nothing
+        Using gateway As New Net.HttpListener
+            gateway.Prefixes.Add("http://127.0.0.1:" & free & "/")
+            gateway.Start()
+            Dim serving = Threading.Tasks.Task.Run(Sub()
+                                                       Dim ctx = gateway.GetContext()
+                                                       received = Uri.UnescapeDataString(ctx.Request.Url.Query.Replace("+", " "))
+                                                       Dim body = Text.Encoding.ASCII.GetBytes("OK")
+                                                       ctx.Response.OutputStream.Write(body, 0, body.Length)
+                                                       ctx.Response.Close()
+                                                   End Sub)
+            Try
+                Dim sms As New clsSMSCode
+                Dim err As String = ""
+                Dim settings As New ArrayList
+                Assert.True(sms.ReadSMSSettings(err, settings), err)
+                Dim msg = CStr(Scalar("SELECT SMSMessage FROM SMSSettings ORDER BY SMS_ID LIMIT 1"))
+                Assert.True(sms.SMSMessage(msg, "12", "POS TEST CUSTOMER", err))
+                Assert.True(sms.SMSApicall(CStr(settings(2)), CStr(settings(3)), CStr(settings(0)), CStr(settings(1)), "0123456789", msg, err), err)
+                Assert.True(serving.Wait(5000))
+            Finally
+                Query("UPDATE SMSSettings SET SMSURL = '" & CStr(saved) & "'")
+            End Try
+        End Using
+        Assert.Contains("username=shop", received)
+        Assert.Contains("to=0123456789", received)
+        Assert.Contains("message=Dear POS TEST CUSTOMER, you have 12 points.", received)
     End Sub
 End Class

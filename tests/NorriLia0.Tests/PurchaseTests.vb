@@ -22,6 +22,7 @@ Public Class PurchaseTests
         G_COID = 1 : G_LID = 1 : G_StID = 1 : G_UserID = "admin"
         Query("DELETE p, e, o, m FROM PurchaseMaster p JOIN M_Supplier s ON s.S_ID = p.S_ID LEFT JOIN PurchaseEntry e ON e.PM_ID = p.PM_ID " &
               "LEFT JOIN PurchaseOtherExp o ON o.PM_ID = p.PM_ID LEFT JOIN PurchasePaymode m ON m.PM_ID = p.PM_ID WHERE s.S_Code = 'TPS01'")
+        Query("DELETE o, d FROM PurchaseOrder o JOIN M_Supplier s ON s.S_ID = o.S_ID LEFT JOIN PurchaseOrderDetail d ON d.PO_ID = o.PO_ID WHERE s.S_Code = 'TPS01'")
         Query("DELETE s, t, m FROM M_Material m LEFT JOIN M_MaterialTR t ON t.M_ID = m.M_ID LEFT JOIN M_Stock s ON s.M_TRID = t.M_TRID WHERE m.MaterialName LIKE 'TEST PUR%'")
         Query("DELETE FROM M_Supplier WHERE S_Code = 'TPS01'; DELETE FROM M_Location WHERE LocationName = 'TEST PUR STORE'; " &
               "INSERT INTO M_Supplier (S_Code, C_CompanyName, S_SupplierName, COID) VALUES ('TPS01', 'TEST PUR SUPPLIER', 'TEST PUR SUPPLIER', 1); " &
@@ -232,7 +233,10 @@ Public Class PurchaseTests
     ''' <summary>frmGRN3: fills the focused line as a user types it, cell by cell.</summary>
     Private Shared Sub Line3(f As frmGRN3, barcode As String, thid As Integer, taxType As Integer, qty As Decimal, free As Decimal, rate As Decimal, dis As Decimal, sch As Decimal)
         Type(f.GridViewGRN, f.ColumnBarcode, barcode)
-        Type(f.GridViewGRN, f.ColumnPTaxID, thid)
+        ' The tax is picked without its lookup's EditValueChanged: the handler casts the lookup to a
+        ' TextEdit, which DevExpress's LookUpEdit is and the stand-in's (a ComboBox) is not. The
+        ' keys typed next work the line out with the tax chosen.
+        f.GridViewGRN.SetFocusedRowCellValue(f.ColumnPTaxID, thid)
         Type(f.GridViewGRN, f.ColumnTaxtype, taxType)
         Type(f.GridViewGRN, f.ColumnQuantity, qty)
         Type(f.GridViewGRN, f.BandedGridColumnFreeQty, free)
@@ -369,6 +373,94 @@ Public Class PurchaseTests
         Assert.Equal({"Successfully Saved."}, AlertsOf(Sub() MessagesOf(AddressOf f.barbtnsaveGRN.PerformClick, DialogResult.Yes)))
         Assert.Equal(New Object() {"R", 60D}, Query("SELECT PM_Type, TotAmount FROM PurchaseMaster WHERE GRNNo = '" & grnNo & "'").Rows(0).ItemArray)
         Assert.Equal(7D, Stock("TP1002"))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Open_PO_takes_an_orders_lines_into_a_new_GRN_for_its_supplier()
+        LoggedIn()
+        Query("INSERT INTO PurchaseOrder (PONo, PODate, S_ID) VALUES ('PO-1', CURDATE(), " & SupplierID() & "); " &
+              "INSERT INTO PurchaseOrderDetail (PO_ID, M_TRID, Quantity, PRate) VALUES (LAST_INSERT_ID(), " & IdOf("TP1001") & ", 6, 90), (LAST_INSERT_ID(), " & IdOf("TP1002") & ", 4, 20)")
+        Dim po = CStr(Scalar("SELECT MAX(PO_ID) FROM PurchaseOrder"))
+        Dim f = Opened(New frmGRN3)
+        Layout(f)
+        Dim handled As New List(Of Form), supplier As Object = Nothing
+        ' The order number typed in the input box; a number no order has is refused.
+        Dim typeNo = Sub(no As String) WithDialogs(AddressOf f.barbtnOpenPO.PerformClick,
+            Sub(d)
+                If handled.Contains(d) Then Return
+                handled.Add(d)
+                If TypeOf d Is frmGRNEntry Then
+                    supplier = DirectCast(d, frmGRNEntry).cmbsupplier.EditValue
+                    GRNEntry(supplier, "PB-PO1", 640D)(d)
+                Else
+                    d.Controls.OfType(Of TextBox).First().Text = no
+                    d.Controls.OfType(Of Button).First(Function(b) b.Text = "OK").PerformClick()
+                End If
+            End Sub)
+        Assert.Equal({"Kindly Enter the PO No Correctly."}, MessagesOf(Sub() typeNo("999999")))
+        Assert.Empty(MessagesOf(Sub() typeNo(po)))
+        Assert.Equal(SupplierID(), CInt(supplier))
+        Assert.Equal({6D, 4D}, {Cell(f, "TP1001", "Quantity"), Cell(f, "TP1002", "Quantity")})
+        ' 6 x 90 taxed 10% = 594, and 4 x 20 = 80 untaxed.
+        Assert.Equal(674D, CDec(f.txttotalpurchase.EditValue))
+        Dim grnNo = f.VGridControlGRNDetails.GetCellValue(f.EditorRowGRNNo, 0)
+        AlertsOf(Sub() MessagesOf(AddressOf f.barbtnsaveGRN.PerformClick, DialogResult.Yes))
+        Assert.Equal(CInt(po), CInt(Scalar("SELECT PO_ID FROM PurchaseMaster WHERE GRNNo = '" & grnNo & "'")))
+        Assert.Equal({6D, 4D}, {Stock("TP1001"), Stock("TP1002")})
+        f.Close()
+    End Sub
+
+    ' ---------------------------------------------------------------- N39, N40
+
+    <Fact>
+    Public Sub Stock_transfer_moves_the_ticked_quantities_to_the_other_location()
+        LoggedIn()
+        Query("INSERT INTO M_Location (COID, LocationName) VALUES (1, 'TEST PUR STORE'); " &
+              "INSERT INTO M_Stock (M_TRID, LID, S_Quantity) VALUES (" & IdOf("TP1001") & ", 1, 10), (" & IdOf("TP1002") & ", 1, 6)")
+        Dim store = CInt(Scalar("SELECT LID FROM M_Location WHERE LocationName = 'TEST PUR STORE'"))
+        Dim f = Opened(Forms.frmStockTransfer)
+        Assert.Equal({"Kindly Select the From Location"}, AlertsOf(Sub() MessagesOf(AddressOf f.btnNext.PerformClick)))
+
+        f.cmbLocationfrom.EditValue = 1
+        f.btnsearchfrm.PerformClick()
+        For Each barcode In {"TP1001", "TP1002"}
+            Dim row = RowOf(f.GridView1, "MBarcode", barcode)
+            Assert.True(f.GridView1.PerformEdit(row, f.GridView1.Columns("chk"), 1))
+            Assert.True(f.GridView1.PerformEdit(row, f.GridView1.Columns("Qty"), If(barcode = "TP1001", 4D, 6D)))
+        Next
+        f.cmblocationto.EditValue = store
+        Dim shown As List(Of String) = Nothing
+        Assert.Equal({"Transferred Sucessfully."}, AlertsOf(Sub() shown = MessagesOf(AddressOf f.btnNext.PerformClick, DialogResult.Yes)))
+        Assert.Equal({"Are you Sure to Transfer the Stock?"}, shown)
+        Assert.Equal({6D, 0D, 4D, 6D}, {Stock("TP1001"), Stock("TP1002"), Stock("TP1001", store), Stock("TP1002", store)})
+        ' The destination's list shows what arrived.
+        Assert.Equal(4D, CDec(f.GridView2.GetRowCellValue(RowOf(f.GridView2, "MBarcode", "TP1001"), "S_Quantity")))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub Physical_stock_sets_the_counted_quantities()
+        LoggedIn()
+        IO.Directory.CreateDirectory(IO.Path.Combine(AppPath, "Reports"))
+        Query("INSERT INTO M_Stock (M_TRID, LID, S_Quantity) VALUES (" & IdOf("TP1001") & ", 1, 10)")
+        Dim f = Opened(Forms.frmPhysicalStock2)
+        ' Two soaps and a tea scanned; a barcode not on file is refused.
+        Dim shown = MessagesOf(Sub()
+                                   For Each barcode In {"TP1001", "TP1002", "TP1001", "TP9999"}
+                                       f.cmbMaterialSearch.Text = barcode
+                                       Press(f.cmbMaterialSearch, Keys.Enter)
+                                   Next
+                               End Sub)
+        Assert.Equal({"Material is not Exists" & Environment.NewLine & "Please Check it."}, shown)
+        Assert.Equal(2, f.GridViewPOS.RowCount)
+        Assert.Equal(2D, CDec(f.GridViewPOS.GetRowCellValue(RowOf(f.GridViewPOS, "Barcode", "TP1001"), "Quantity")))
+        ' The tea counted as 7.
+        Assert.True(f.GridViewPOS.PerformEdit(RowOf(f.GridViewPOS, "Barcode", "TP1002"), f.GridColumnQty, 7D))
+        Assert.Equal({"Successfully Saved."}, AlertsOf(Sub() MessagesOf(AddressOf f.btnSave.PerformClick, DialogResult.Yes)))
+        Assert.Equal({2D, 7D}, {Stock("TP1001"), Stock("TP1002")})
+        Assert.Equal(10D, CDec(Scalar("SELECT OldQty FROM PhysicalStock WHERE M_TRID = " & IdOf("TP1001") & " ORDER BY PS_ID DESC LIMIT 1")))
+        Assert.Equal(0, f.GridViewPOS.RowCount)
         f.Close()
     End Sub
 
