@@ -42,6 +42,9 @@ Public Class frmPOSPayMode
             Me.Text = _txt
             txtBillAmount.EditValue = Billamt
             txtbalanceamt.EditValue = Billamt
+            ' The window is shown again for the next bill: nothing is paid yet, so the first amount
+            ' put on a row always changes the total and the balance follows.
+            txttotalamount.EditValue = 0
             MGeneral.AccountName = String.Empty
             _dataSet = New DataSet
             ' The result tables are used by position: 0 holds the paymode rows, 1 the accounts, 2

@@ -32,6 +32,7 @@ Public Class PosTests
     Private Shared Sub LoggedIn()
         Install("1")
         G_COID = 1 : G_LID = 1 : G_StID = 1 : G_UserID = "admin" : G_UserName = "Administrator"
+        exeStatus = 0
         ReadPOSSettings(Nothing, Nothing, "")
         dtpaymodecreation("")
         Dim db As New dbClass
@@ -409,12 +410,18 @@ Public Class PosTests
         Finally
             _PrinterType = PrinterType.Dotmatrix
         End Try
+        ' The main menu's reprint: the day's bill list, Find, then Print on the bill chosen.
         Dim list = Opened(Forms.frmSelectbill)
-        list.GridViewBill.FocusedRowHandle = Enumerable.Range(0, list.GridViewBill.RowCount).First(Function(i) CInt(list.GridViewBill.GetRowCellValue(i, "Sal_ID")) = CInt(bill("Sal_ID")))
-        DevExpress.XtraPrinting.TextPrinter.LastPrintedText = ""
-        Assert.Empty(MessagesOf(AddressOf list.btnPrint.PerformClick))
-        Assert.Contains("Sal_BillNo : " & bill("Sal_BillNo").ToString(), DevExpress.XtraPrinting.TextPrinter.LastPrintedText)
-        list.Close()
+        Try
+            list.dateBill.EditValue = Date.Today
+            list.btnFind.PerformClick()
+            list.GridViewBill.FocusedRowHandle = Enumerable.Range(0, list.GridViewBill.RowCount).First(Function(i) CInt(list.GridViewBill.GetRowCellValue(i, "Sal_ID")) = CInt(bill("Sal_ID")))
+            DevExpress.XtraPrinting.TextPrinter.LastPrintedText = ""
+            Assert.Empty(MessagesOf(AddressOf list.btnPrint.PerformClick))
+            Assert.Contains("Sal_BillNo : " & bill("Sal_BillNo").ToString(), DevExpress.XtraPrinting.TextPrinter.LastPrintedText)
+        Finally
+            list.Close()
+        End Try
         sale.Close()
     End Sub
     ''' <summary>Types a count into a denomination's row (opening or closing) as the cashier does.</summary>
@@ -528,7 +535,8 @@ Public Class PosTests
 
     ''' <summary>
     ''' N29: wholesale takes the wholesale rate; Delete Item takes the newest line off and records
-    ''' it; a new bill clears the screen. The settings items keep what they are set to.
+    ''' it; a cash discount is given as a percentage; a new bill clears the screen. The settings
+    ''' items (product code vs name, sales type, show double price) act and keep what they are set to.
     ''' </summary>
     <Fact>
     Public Sub Wholesale_delete_item_and_new_bill()
@@ -549,9 +557,35 @@ Public Class PosTests
         Assert.Equal(1, Lines(sale).Rows.Count)
         Assert.Equal(10.6D, CDec(sale.txtNetAmount.EditValue))
         Assert.Equal(before + 1, CLng(Scalar(logged)))
+        ' A cash discount typed as a percentage: 10% of 10.60 is 1.06; 9.54 rounds to 9.55.
+        sale.txtdicountperc.RaiseEditValueChanged(New DevExpress.XtraEditors.TextEdit With {.EditValue = 10D}, EventArgs.Empty)
+        Assert.Equal("1.06", sale.VGridControl1.GetCellValue(sale.editorRowCashDiscAmt, 9))
+        Assert.Equal(9.55D, CDec(sale.txtNetAmount.EditValue))
         sale.btnNew.PerformClick()
         Assert.Equal(0, Lines(sale).Rows.Count)
         Assert.False(sale.barbtnwholesales.Checked)
+
+        ' Product code vs name: a typed code is looked up by the short (print) name.
+        sale.barbtnProductvsName.PerformClick()
+        Try
+            Assert.Equal(1, POSSettings.ProductCodeVSName)
+            Assert.Empty(Scan(sale, "POS TEST SOAP"))
+            Assert.Equal(1D, CDec(Line(sale, soapId)("Quantity")))
+        Finally
+            sale.barbtnProductvsName.PerformClick()
+        End Try
+        Assert.Equal(0, POSSettings.ProductCodeVSName)
+        sale.btnNew.PerformClick()
+
+        ' Sales type: checked is "Sales 2" (account type 0), unchecked "Sales 1" (type 1).
+        Dim wasChecked = sale.barchkaccounttype.Checked
+        sale.barchkaccounttype.PerformClick()
+        Try
+            Assert.Equal(If(wasChecked, "   Sales 1     ", "    Sales 2    "), sale.lblsalesacct.Text)
+            Assert.Equal(If(wasChecked, 1, 0), POSSettings.AccountType)
+        Finally
+            sale.barchkaccounttype.PerformClick()
+        End Try
 
         ' Show double price shows the rate before discount and tax; it is kept in the POS settings.
         sale.barchkShowDoubleMRP.PerformClick()
@@ -577,7 +611,7 @@ Public Class PosTests
     ''' <summary>
     ''' N35: the customer chosen for the bill is shown with its balance; its bill earns points by
     ''' the points plan (1 point a full 10.00), its next bill is paid partly with points, and
-    ''' points beyond what it has are refused.
+    ''' points beyond what it has are refused (the bill is then paid in cash).
     ''' </summary>
     <Fact>
     Public Sub A_customer_on_the_bill_earns_and_spends_points()
@@ -630,6 +664,12 @@ Public Class PosTests
                               End Sub, 100D)
         Assert.Equal({"The Customer Points are not enough."}, shown)
         Assert.Equal(bill("Sal_ID"), LastBill()("Sal_ID"))
+        ' Paid again in cash, in the same pay window: saved, with its points.
+        Assert.Empty(Drawer(Pay(sale, Sub(p)
+                                          p.cmbaccountname.EditValue = code
+                                          PayAllCash(p)
+                                      End Sub, 60D)))
+        Assert.Equal("53.00:5.00:0.00", Scalar("SELECT CONCAT(m.Sal_NetAmt, ':', c.Points, ':', c.PointsUsed) FROM SalesMaster m JOIN CustomerPoint c ON c.Sal_ID = m.Sal_ID WHERE m.Sal_ID = " & LastBill()("Sal_ID")))
         sale.Close()
     End Sub
 

@@ -88,10 +88,6 @@ Public Class PurchaseTests
         editor.GetType().GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(editor, {New KeyEventArgs(key)})
     End Sub
 
-    Private Shared Function Field(Of T)(target As Object, name As String) As T
-        Return DirectCast(target.GetType().GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(target), T)
-    End Function
-
     ''' <summary>A dialog handler that acts once, however often the dialog's messages let the timer tick again.</summary>
     Private Shared Function Once(act As Action(Of Form)) As Action(Of Form)
         Dim done = False
@@ -349,6 +345,17 @@ Public Class PurchaseTests
         CObj(per).EditValue = 0.05D
         f.RepositoryItemTextEditdisper.RaiseKeyUp(per, New KeyEventArgs(Keys.D5))
         Assert.Equal({50D, 950D}, {CDec(f.VGridControlGRNDetails.GetCellValue(f.rowdiscamt, 0)), CDec(f.VGridControlGRNDetails.GetCellValue(f.EditorRowBillAmount, 0))})
+        ' Get Material Schema: the discount and scheme the soap was last bought at from this supplier.
+        Query("INSERT INTO PurchaseMaster (GRNNo, S_ID, COID, CreatedOn) VALUES ('TPGRN-OLD', " & SupplierID() & ", 1, NOW()); " &
+              "INSERT INTO PurchaseEntry (PM_ID, M_TRID, LID, Quantity, PRate, PDis, SchDis) VALUES (LAST_INSERT_ID(), " & IdOf("TP1001") & ", 1, 0, 100, 10, 5)")
+        Type(f.GridViewGRN, f.ColumnPDis, 0D)
+        Type(f.GridViewGRN, f.ColumnSchDiscount, 0D)
+        Assert.Equal(1100D, total())
+        f.barbtnGetMaterialSchema.PerformClick()
+        Assert.Equal({10D, 5D, 940.5D}, {Cell(f, "TP1001", "PDis"), Cell(f, "TP1001", "SchDis"), total()})
+        ' A dozen price: 1320 for 12 makes the rate 110, so (110 - 5) x 0.9 x 1.1 = 103.95 a unit.
+        Type(f.GridViewGRN, f.GridColumn2, "1320/12")
+        Assert.Equal({110D, 1039.5D}, {Cell(f, "TP1001", "PRate"), total()})
         MessagesOf(AddressOf f.Close, DialogResult.Yes)
     End Sub
 
@@ -373,6 +380,14 @@ Public Class PurchaseTests
         Assert.Equal({"Successfully Saved."}, AlertsOf(Sub() MessagesOf(AddressOf f.barbtnsaveGRN.PerformClick, DialogResult.Yes)))
         Assert.Equal(New Object() {"R", 60D}, Query("SELECT PM_Type, TotAmount FROM PurchaseMaster WHERE GRNNo = '" & grnNo & "'").Rows(0).ItemArray)
         Assert.Equal(7D, Stock("TP1002"))
+
+        ' Opened again and changed to 2 returned through File, Update.
+        f.bartxtGRN.EditValue = grnNo
+        f.barbtnfindgrn.PerformClick()
+        f.GridViewGRN.FocusedRowHandle = 0
+        Type(f.GridViewGRN, f.ColumnQuantity, -2D)
+        Assert.Equal({"Successfully Updated."}, AlertsOf(Sub() MessagesOf(AddressOf f.barbtnUpdate.PerformClick, DialogResult.Yes)))
+        Assert.Equal(8D, Stock("TP1002"))
         f.Close()
     End Sub
 
@@ -442,7 +457,6 @@ Public Class PurchaseTests
     <Fact>
     Public Sub Physical_stock_sets_the_counted_quantities()
         LoggedIn()
-        IO.Directory.CreateDirectory(IO.Path.Combine(AppPath, "Reports"))
         Query("INSERT INTO M_Stock (M_TRID, LID, S_Quantity) VALUES (" & IdOf("TP1001") & ", 1, 10)")
         Dim f = Opened(Forms.frmPhysicalStock2)
         ' Two soaps and a tea scanned; a barcode not on file is refused.

@@ -11,6 +11,14 @@ Public Class SettingsTests
         End Get
     End Property
 
+    ''' <summary>
+    ''' An Application.Exit left by an earlier test (the activation wizard's close) leaves a quit
+    ''' message queued that would end the next modal loop at once; it is taken off first.
+    ''' </summary>
+    Public Sub New()
+        Application.DoEvents()
+    End Sub
+
     ''' <summary>Runs action and returns the text of each alert (the AlertControl stand-in's window) it showed, closing them.</summary>
     Private Shared Function AlertsOf(action As Action) As List(Of String)
         Dim before = Application.OpenForms.Cast(Of Form).ToList()
