@@ -1242,12 +1242,31 @@ Namespace DevExpress.XtraGrid.Views.Grid
             Next
         End Sub
 
+        ''' <summary>Mono ticks a check box cell only for a Boolean value; this one ticks the column's TrueValue (a ValueChecked of 1, say).</summary>
+        Private Class ValueCheckBoxCell
+            Inherits DataGridViewCheckBoxCell
+            Protected Overrides Function GetFormattedValue(value As Object, rowIndex As Integer, ByRef cellStyle As DataGridViewCellStyle, valueTypeConverter As TypeConverter, formattedValueTypeConverter As TypeConverter, context As DataGridViewDataErrorContexts) As Object
+                If TrueValue IsNot Nothing AndAlso Not TypeOf value Is Boolean Then Return XtraEditors.Controls.EditorValues.AreEqual(value, TrueValue)
+                Return MyBase.GetFormattedValue(value, rowIndex, cellStyle, valueTypeConverter, formattedValueTypeConverter, context)
+            End Function
+            Protected Overrides Sub Paint(graphics As Graphics, clipBounds As Rectangle, cellBounds As Rectangle, rowIndex As Integer, elementState As DataGridViewElementStates, value As Object, formattedValue As Object, errorText As String, cellStyle As DataGridViewCellStyle, advancedBorderStyle As DataGridViewAdvancedBorderStyle, paintParts As DataGridViewPaintParts)
+                If TrueValue Is Nothing OrElse TypeOf value Is Boolean OrElse (paintParts And DataGridViewPaintParts.ContentForeground) = 0 Then
+                    MyBase.Paint(graphics, clipBounds, cellBounds, rowIndex, elementState, value, formattedValue, errorText, cellStyle, advancedBorderStyle, paintParts)
+                    Return
+                End If
+                MyBase.Paint(graphics, clipBounds, cellBounds, rowIndex, elementState, value, formattedValue, errorText, cellStyle, advancedBorderStyle, paintParts And Not DataGridViewPaintParts.ContentForeground)
+                Dim box As New Rectangle(cellBounds.X + (cellBounds.Width - 13) \ 2, cellBounds.Y + (cellBounds.Height - 13) \ 2, 13, 13)
+                ControlPaint.DrawCheckBox(graphics, box, If(XtraEditors.Controls.EditorValues.AreEqual(value, TrueValue), ButtonState.Checked, ButtonState.Normal) Or ButtonState.Flat)
+            End Sub
+        End Class
+
         Private Function CreateTableColumn(col As GridColumn, prop As PropertyDescriptor) As DataGridViewColumn
             Dim check = TryCast(col.ColumnEdit, RepositoryItemCheckEdit)
             Dim isBool = prop IsNot Nothing AndAlso (If(Nullable.GetUnderlyingType(prop.PropertyType), prop.PropertyType) Is GetType(Boolean))
             If check IsNot Nothing Then
                 Dim cc As New DataGridViewCheckBoxColumn With {.ThreeState = False}
                 If Not isBool Then
+                    cc.CellTemplate = New ValueCheckBoxCell
                     cc.TrueValue = check.ValueChecked
                     cc.FalseValue = check.ValueUnchecked
                 End If

@@ -317,6 +317,16 @@ Public Class PartyTests
     <Fact>
     Public Sub Customer_points_plan_is_saved_and_shown_again()
         LoggedIn()
+        Dim plan = Query("SELECT Scheme, SchemeValue, ScemePntAmt, SchStatus FROM M_CustomerScheme")
+        Try
+            PlanIsSavedAndShownAgain()
+        Finally
+            ' The shop's one plan is put back as it was.
+            If plan.Rows.Count > 0 Then Query(String.Format(Globalization.CultureInfo.InvariantCulture, "CALL CustomerScheme_Insert('{0}', {1}, {2}, '{3}')", plan.Rows(0).ItemArray))
+        End Try
+    End Sub
+
+    Private Sub PlanIsSavedAndShownAgain()
         Dim f = Opened(Forms.frmCustomerPlan)
         f.cmbAwards.EditValue = "PP"
         f.txtvalue.Text = "2"
