@@ -59,8 +59,8 @@ Public Class frmPOSSettings
                 Dim CompanyID As Integer = 0
                 Dim H_code As String = 0
 
-                If BID.Any Then BillingPointID = BID(0).Item("Value")
-                If CID.Any Then CompanyID = CID(0).Item("Value")
+                If BID.Any AndAlso Not IsDBNull(BID(0).Item("Value")) Then BillingPointID = BID(0).Item("Value")
+                If CID.Any AndAlso Not IsDBNull(CID(0).Item("Value")) Then CompanyID = CID(0).Item("Value")
                 If HID.Any Then
                     H_code = HID(0).Item("Value")
                     cmbBankName.EditValue = H_code
@@ -77,7 +77,7 @@ Public Class frmPOSSettings
                 If MBIDdt.Any Then RdioMultiBilling.EditValue = Convert.ToInt32(MBIDdt(0).Item("Value")) Else RdioMultiBilling.EditValue = 1
 
                 Dim GivenAmt = From dtrow In MCaluation.POSSettingsdt Where dtrow.Item("Caption") = "GivenAmt"
-                If GivenAmt.Any Then RGGivenAmount.EditValue = Convert.ToInt32(GivenAmt(0).Item("Value"))
+                If GivenAmt.Any AndAlso Not IsDBNull(GivenAmt(0).Item("Value")) Then RGGivenAmount.EditValue = Convert.ToInt32(GivenAmt(0).Item("Value"))
 
                 ' This group is reversed: 1 is YES and 0 is NO.
                 RadioCustomerAutocode.EditValue = MGeneral.POSSettings.CustomerAutoCode

@@ -28,6 +28,8 @@ Public Class frmSelectbill
         ' Open hands a bill back only to a caller waiting on the dialog.
         btnOk.Visible = Me.Modal
         If Not Me.Modal Then
+            ' The reprint window lists sales bills, whichever list the POS asked for before.
+            _billType = "SS"
             dateBill.EditValue = _billDate
             LoadBills()
         End If

@@ -486,7 +486,8 @@ Namespace DevExpress.XtraLayout
         End Property
 
         Friend Overrides Sub UpdateControlVisibility()
-            If _control Is Nothing Then Return
+            ' An item in no group of a layout (a designer leftover) leaves its control to the item that shows it.
+            If _control Is Nothing OrElse LayoutOwner Is Nothing Then Return
             Dim mark As Object = Nothing
             If IsConcealed Then
                 If Not HiddenByLayout.TryGetValue(_control, mark) Then

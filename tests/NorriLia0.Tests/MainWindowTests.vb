@@ -13,6 +13,12 @@ Public Class MainWindowTests
         login.txtPassword.EditValue = "admin"
         MessagesOf(Sub() Invoke(login, "btnLogin_Click", Nothing, EventArgs.Empty))
         Dim main = NorriLia._0.My.MyProject.Forms.MDIForm
+        ' Screens other tests left open would not open again.
+        MessagesOf(Sub()
+                       For Each f In Application.OpenForms.Cast(Of Form).Where(Function(x) x IsNot main AndAlso Not TypeOf x Is LoginScreen).ToList()
+                           f.Close()
+                       Next
+                   End Sub)
         Dim silent As New List(Of String)
         Dim handlers = GetType(BarItem).GetField("ItemClickEvent", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
         For Each item In main.RibbonControl.Items.OfType(Of BarButtonItem)().Where(Function(i) i.Enabled AndAlso handlers.GetValue(i) IsNot Nothing).ToList()

@@ -180,6 +180,26 @@ Public Class SettingsTests
         Assert.Equal(21D, result)
     End Sub
 
+    ''' <summary>Removes the saved POS settings and puts the ones in force back as a start without them has them.</summary>
+    Private Shared Sub ResetPOSSettings(file As String)
+        IO.File.Delete(file)
+        ReadPOSSettings(Nothing, Nothing, "")
+        _PrinterType = PrinterType.Dotmatrix
+        _GiveAmt = GiveAmt.YES
+        POSSettings.MultiBilling = 1
+        POSSettings.PrinterDialog = False
+        POSSettings.CustomerSelectionWindow = False
+        POSSettings.SalesManWindow = SalesManSelection.None
+        POSSettings.DefaultPrinterName = ""
+        POSSettings.CustomerAutoCode = 0
+        POSSettings.BarcodeSplit = False
+        POSSettings.BarcodeSplitChar = ""
+        POSSettings.BarcodeSplitStartEnd = 0
+        POSSettings.HomeDeliveryPaymode = 0
+        POSSettings.CounterID = 0
+        POSSettings.CounterName = Environment.MachineName
+    End Sub
+
     <Fact>
     Public Sub POS_settings_are_saved_read_at_start_and_shown_again()
         Install("1")
@@ -227,22 +247,28 @@ Public Class SettingsTests
             Assert.Equal({"Sample Store", "Main Branch"}, {f.cmbcompany.GetColumnValue("CompanyName"), f.cmbcompany.GetColumnValue("LocationName")})
             f.Close()
         Finally
-            IO.File.Delete(file)
-            ReadPOSSettings(Nothing, Nothing, "")
-            _PrinterType = PrinterType.Dotmatrix
-            _GiveAmt = GiveAmt.YES
-            POSSettings.MultiBilling = 1
-            POSSettings.PrinterDialog = False
-            POSSettings.CustomerSelectionWindow = False
-            POSSettings.SalesManWindow = SalesManSelection.None
-            POSSettings.DefaultPrinterName = ""
-            POSSettings.CustomerAutoCode = 0
-            POSSettings.BarcodeSplit = False
-            POSSettings.BarcodeSplitChar = ""
-            POSSettings.BarcodeSplitStartEnd = 0
-            POSSettings.HomeDeliveryPaymode = 0
-            POSSettings.CounterID = 0
+            ResetPOSSettings(file)
             Execute("DELETE FROM M_Header WHERE HEAD_Code = @p0", "BK901")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub POS_settings_saved_with_no_location_or_given_amount_chosen_open_again()
+        Install("1")
+        Dim file = IO.Path.Combine(AppPath, "POSSettingsdt.xml")
+        IO.File.Delete(file)
+        ReadPOSSettings(Nothing, Nothing, "")
+        Try
+            Dim main = Forms.MDIForm
+            Assert.Empty(MessagesOf(AddressOf main.btnPOSSetting.PerformClick))
+            Assert.Equal({"Are You Sure to Update the Settings?", "Updated Successfully."}, MessagesOf(AddressOf Forms.frmPOSSettings.btnUpdate.PerformClick, DialogResult.Yes))
+            Forms.frmPOSSettings.Close()
+            Assert.True(ReadPOSSettings(Nothing, Nothing, ""))
+            Assert.Empty(MessagesOf(AddressOf main.btnPOSSetting.PerformClick))
+            Assert.Equal(0, Forms.frmPOSSettings.cmbcompany.EditValue)
+            Forms.frmPOSSettings.Close()
+        Finally
+            ResetPOSSettings(file)
         End Try
     End Sub
 

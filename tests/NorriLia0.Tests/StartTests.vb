@@ -26,6 +26,13 @@ Public Class StartTests
                                                                               End Sub)
         MessagesOf(check)
         Assert.Equal({"frmActivation"}, opened)
+        ' Closing the wizard ends the application (Application.Exit); a window's loop takes up that
+        ' quit here, so the next test's dialogs open.
+        WithDialogs(Sub()
+                        Using f As New Form
+                            f.ShowDialog()
+                        End Using
+                    End Sub, Sub(f) f.Close())
     End Sub
 
     <Fact>
