@@ -32,8 +32,23 @@ Public Module FormTestKit
         Next
     End Sub
 
+    ''' <summary>
+    ''' A form that ended the application (Application.Exit) leaves a quit behind that would end the
+    ''' next dialog at once; a short-lived window's loop takes it up.
+    ''' </summary>
+    Private Sub TakeUpQuit()
+        Using f As New Form With {.ShowInTaskbar = False}
+            Using t As New Timer With {.Interval = 1}
+                AddHandler t.Tick, Sub() f.Close()
+                t.Start()
+                f.ShowDialog()
+            End Using
+        End Using
+    End Sub
+
     ''' <summary>Runs action and returns the text of each message box it showed, closing them (with answer, if given).</summary>
     Public Function MessagesOf(action As Action, Optional answer As DialogResult = DialogResult.None) As List(Of String)
+        TakeUpQuit()
         Dim shown As New List(Of String)
         Using timer As New Timer With {.Interval = 50}
             AddHandler timer.Tick,
