@@ -37,13 +37,20 @@ Public Module FormTestKit
     ''' next dialog at once; a short-lived window's loop takes it up.
     ''' </summary>
     Private Sub TakeUpQuit()
-        Using f As New Form With {.ShowInTaskbar = False}
-            Using t As New Timer With {.Interval = 1}
-                AddHandler t.Tick, Sub() f.Close()
-                t.Start()
-                f.ShowDialog()
+        For i = 1 To 10
+            Dim byTimer = False
+            Using f As New Form With {.ShowInTaskbar = False}
+                Using t As New Timer With {.Interval = 1}
+                    AddHandler t.Tick, Sub()
+                                           byTimer = True
+                                           f.Close()
+                                       End Sub
+                    t.Start()
+                    f.ShowDialog()
+                End Using
             End Using
-        End Using
+            If byTimer Then Exit For
+        Next
     End Sub
 
     ''' <summary>Runs action and returns the text of each message box it showed, closing them (with answer, if given).</summary>
