@@ -13,66 +13,12 @@ Partial Public Class Sale
     Private Function Tablecreation() As Boolean
         Try
             If dtPOS Is Nothing Then
-                dtPOS = New DataTable
-                dtPOS.TableName = "POS"
-                dtPOS.Columns.Add("M_TRID", GetType(Integer))
-                dtPOS.Columns.Add("MaterialName", GetType(String))
-                dtPOS.Columns.Add("ShortName", GetType(String))
-                dtPOS.Columns.Add("Barcode", GetType(String))
-                dtPOS.Columns.Add("Batch", GetType(String))
-                dtPOS.Columns.Add("STaxID", GetType(Integer))
-                ' STaxAmt holds the tax percentage, which DiscountAddTax takes as TaxPerValue.
-                dtPOS.Columns.Add("STaxAmt", GetType(Decimal)).DefaultValue = 0D
-                dtPOS.Columns.Add("SaleDiscountamt", GetType(Decimal)).DefaultValue = 0D
-                dtPOS.Columns.Add("DiscPer", GetType(Decimal)).DefaultValue = 0D
-                dtPOS.Columns.Add("SalesRate", GetType(Decimal)).DefaultValue = 0D
-                dtPOS.Columns.Add("Quantity", GetType(Decimal)).DefaultValue = 0D
-                dtPOS.Columns.Add("TotalSales", GetType(Decimal)).DefaultValue = 0D
-                dtPOS.Columns.Add("MRP", GetType(Decimal)).DefaultValue = 0D
-                dtPOS.Columns.Add("SalesManID", GetType(Integer))
-                dtPOS.Columns.Add("Unit", GetType(String))
-                dtPOS.Columns.Add("Sal_Status", GetType(String))
-                ' Rate keeps the rate the item was added at, while SalesRate is recalculated.
-                dtPOS.Columns.Add("Rate", GetType(Decimal)).DefaultValue = 0D
-                dtPOS.Columns.Add("S_Quantity", GetType(Decimal)).DefaultValue = 0D
-                dtPOS.Columns.Add("FixedPrice", GetType(Decimal)).DefaultValue = 0D
-                dtPOS.Columns.Add("TaxType", GetType(Integer)).DefaultValue = 0
-                dtPOS.Columns.Add("DisType", GetType(String))
-                dtPOS.Columns.Add("TotalDisValue", GetType(Decimal)).DefaultValue = 0D
-                dtPOS.Columns.Add("TotalTaxValue", GetType(Decimal)).DefaultValue = 0D
-                dtPOS.Columns.Add("SNo", GetType(Integer)).DefaultValue = 0
-                ' AddMaterial writes 0 for the line just added and sets every older line to 1.
-                dtPOS.Columns.Add("Order", GetType(Integer)).DefaultValue = 1
-                ' Salit_ID 0 is a line not yet stored on the bill.
-                dtPOS.Columns.Add("Salit_ID", GetType(Integer)).DefaultValue = 0
-                ' Delete 2 marks a loaded line, which needs the admin password to be deleted.
-                dtPOS.Columns.Add("Delete", GetType(Integer)).DefaultValue = 0
-                dtPOS.Columns.Add("CostPrice", GetType(Decimal)).DefaultValue = 0D
-                ' The columns below are not given by Rows.Add. A_ID numbers the lines in the
-                ' order they were added; the grid sorts on it and SNo follows it.
-                dtPOS.Columns.Add("A_ID", GetType(Integer)).AutoIncrement = True
-                dtPOS.Columns.Add("Rno", GetType(Integer)).DefaultValue = 0
-                dtPOS.Columns.Add("ItemID", GetType(Integer)).DefaultValue = 0
-                dtPOS.Columns.Add("M_GrpCode", GetType(String))
-                dtPOS.Columns.Add("CashCounterID", GetType(Integer)).DefaultValue = MGeneral.CashCounterID
-                ' Computed columns come last so that positional values never reach them. They give
-                ' the other names the code reads for the same values.
-                dtPOS.Columns.Add("AID", GetType(Integer), "A_ID")
-                dtPOS.Columns.Add("SalitID", GetType(Integer), "Salit_ID")
-                dtPOS.Columns.Add("MNo", GetType(Integer), "M_TRID")
-                dtPOS.Columns.Add("OSta", GetType(String), "Sal_Status")
+                dtPOS = PosTables.BillLines()
                 GridControlBilling.DataSource = dtPOS
             End If
 
             If dtfree Is Nothing Then
-                dtfree = New DataTable
-                dtfree.TableName = "Free"
-                dtfree.Columns.Add("GetM_TRID", GetType(Integer))
-                dtfree.Columns.Add("FLIS", GetType(Integer))
-                dtfree.Columns.Add("Qty", GetType(Decimal)).DefaultValue = 0D
-                dtfree.Columns.Add("M_TRID", GetType(Integer))
-                ' SF_ID 0 is a free item not yet stored on the bill.
-                dtfree.Columns.Add("SF_ID", GetType(Integer)).DefaultValue = 0
+                dtfree = PosTables.FreeItems()
             End If
             Return True
         Catch ex As Exception
@@ -93,15 +39,7 @@ Partial Public Class Sale
             dthold.TableName = "Hold"
             dthold.Columns.Add("ID", GetType(Integer)).DefaultValue = 0
 
-            dtholdM = New DataTable
-            dtholdM.TableName = "HoldMaster"
-            dtholdM.Columns.Add("NetAmount", GetType(Decimal)).DefaultValue = 0D
-            dtholdM.Columns.Add("CUSID", GetType(String))
-            With dtholdM.Columns.Add("ID", GetType(Integer))
-                .AutoIncrement = True
-                .AutoIncrementSeed = 1
-            End With
-            dtholdM.Columns.Add("HoldID", GetType(Integer), "ID")
+            dtholdM = PosTables.HeldBills()
             GridControlHold.DataSource = dtholdM
             Return True
         Catch ex As Exception
@@ -161,49 +99,16 @@ Partial Public Class Sale
         Next
     End Sub
 
-    ''' <summary>
-    ''' Opens the customer display's serial port if it is not open yet.
-    ''' </summary>
     Private Function CustomerPoleOpen(ByRef ErrorMsg As String) As Boolean
-        Try
-            If Not SerialPortCustomerPole.IsOpen Then
-                ' A display that stops taking data must not hold up the bill.
-                SerialPortCustomerPole.WriteTimeout = 500
-                SerialPortCustomerPole.Open()
-            End If
-            Return True
-        Catch ex As Exception
-            ErrorMsg = ex.Message
-            Return False
-        End Try
+        Return PosTables.CustomerPoleOpen(SerialPortCustomerPole, ErrorMsg)
     End Function
 
-    ''' <summary>
-    ''' Clears the two-line display (form feed, 0x0C) and writes each text padded or cut to the
-    ''' display's 20 characters, so the second text starts on the second line.
-    ''' </summary>
     Private Function SetCustomerPole(ByVal line1 As String, ByVal line2 As String, ByRef ErrorMsg As String) As Boolean
-        Try
-            If Not SerialPortCustomerPole.IsOpen Then
-                ErrorMsg = "The customer pole is not open."
-                Return False
-            End If
-            SerialPortCustomerPole.Write(Chr(12))
-            SerialPortCustomerPole.Write((line1 & Space(20)).Substring(0, 20))
-            SerialPortCustomerPole.Write((line2 & Space(20)).Substring(0, 20))
-            Return True
-        Catch ex As Exception
-            ErrorMsg = ex.Message
-            Return False
-        End Try
+        Return PosTables.SetCustomerPole(SerialPortCustomerPole, line1, line2, ErrorMsg)
     End Function
 
     Private Sub CustomerPoleClose(ByRef ErrorMsg As String)
-        Try
-            If SerialPortCustomerPole.IsOpen Then SerialPortCustomerPole.Close()
-        Catch ex As Exception
-            ErrorMsg = ex.Message
-        End Try
+        PosTables.CustomerPoleClose(SerialPortCustomerPole, ErrorMsg)
     End Sub
 
     ''' <summary>
