@@ -59,12 +59,14 @@ Namespace DevExpress.XtraEditors
         Protected Overrides Sub OnLoad(e As EventArgs)
             MyBase.OnLoad(e)
             If IsDisposed AndAlso Application.OpenForms.Count = 0 Then Environment.Exit(0)
+            If IsDisposed Then ExitPending = False
         End Sub
         ''' <summary>
         ''' A form that ends the application from its own FormClosing (Application.Exit) is closed
         ''' again by Exit; that second close doesn't raise FormClosing once more.
         ''' </summary>
         Protected Overrides Sub OnFormClosing(e As FormClosingEventArgs)
+            If e.CloseReason = CloseReason.ApplicationExitCall Then _exitCalled = True
             If _closing Then Return
             _closing = True
             Try
@@ -72,7 +74,38 @@ Namespace DevExpress.XtraEditors
             Finally
                 _closing = False
             End Try
+            _closeRaised = Not e.Cancel
         End Sub
+
+        Private _closeRaised As Boolean
+        Private _exitCalled As Boolean
+
+        ''' <summary>
+        ''' Windows ends ShowDialog when the dialog is hidden (raising FormClosing); Mono's loop ends
+        ''' without it and leaves the other windows disabled.
+        ''' </summary>
+        Protected Overrides Sub OnVisibleChanged(e As EventArgs)
+            MyBase.OnVisibleChanged(e)
+            If Visible Then
+                _closeRaised = False
+            ElseIf Modal AndAlso Not _closeRaised AndAlso Not IsDisposed Then
+                DialogResult = DialogResult.Cancel
+            End If
+        End Sub
+
+        ''' <summary>
+        ''' True after an Application.Exit inside a dialog until the form whose Load showed the dialog has
+        ''' loaded: on Windows the quit ends every message box shown meanwhile at once, where Mono's dialog
+        ''' loop keeps the quit to itself.
+        ''' </summary>
+        Friend Shared ExitPending As Boolean
+
+        Public Shadows Function ShowDialog(Optional owner As IWin32Window = Nothing) As DialogResult
+            _exitCalled = False
+            Dim result = MyBase.ShowDialog(owner)
+            If _exitCalled Then ExitPending = True
+            Return result
+        End Function
 
         ''' <summary>
         ''' True while the form's Enabled changes. Nothing in the programs sets a form's Enabled: Mono does,
@@ -94,34 +127,39 @@ Namespace DevExpress.XtraEditors
         Private Sub New()
         End Sub
         Public Shared Function Show(text As String) As DialogResult
-            Return MessageBox.Show(text)
+            Return Shown(Function() MessageBox.Show(text))
         End Function
         Public Shared Function Show(text As String, caption As String) As DialogResult
-            Return MessageBox.Show(text, caption)
+            Return Shown(Function() MessageBox.Show(text, caption))
         End Function
         Public Shared Function Show(text As String, caption As String, buttons As MessageBoxButtons) As DialogResult
-            Return MessageBox.Show(text, caption, buttons)
+            Return Shown(Function() MessageBox.Show(text, caption, buttons))
         End Function
         Public Shared Function Show(text As String, caption As String, buttons As MessageBoxButtons, icon As MessageBoxIcon) As DialogResult
-            Return MessageBox.Show(text, caption, buttons, icon)
+            Return Shown(Function() MessageBox.Show(text, caption, buttons, icon))
         End Function
         Public Shared Function Show(text As String, caption As String, buttons As MessageBoxButtons, icon As MessageBoxIcon, defaultButton As MessageBoxDefaultButton) As DialogResult
-            Return MessageBox.Show(text, caption, buttons, icon, defaultButton)
+            Return Shown(Function() MessageBox.Show(text, caption, buttons, icon, defaultButton))
         End Function
         Public Shared Function Show(owner As IWin32Window, text As String) As DialogResult
-            Return MessageBox.Show(owner, text)
+            Return Shown(Function() MessageBox.Show(owner, text))
         End Function
         Public Shared Function Show(owner As IWin32Window, text As String, caption As String) As DialogResult
-            Return MessageBox.Show(owner, text, caption)
+            Return Shown(Function() MessageBox.Show(owner, text, caption))
         End Function
         Public Shared Function Show(owner As IWin32Window, text As String, caption As String, buttons As MessageBoxButtons) As DialogResult
-            Return MessageBox.Show(owner, text, caption, buttons)
+            Return Shown(Function() MessageBox.Show(owner, text, caption, buttons))
         End Function
         Public Shared Function Show(owner As IWin32Window, text As String, caption As String, buttons As MessageBoxButtons, icon As MessageBoxIcon) As DialogResult
-            Return MessageBox.Show(owner, text, caption, buttons, icon)
+            Return Shown(Function() MessageBox.Show(owner, text, caption, buttons, icon))
         End Function
         Public Shared Function Show(owner As IWin32Window, text As String, caption As String, buttons As MessageBoxButtons, icon As MessageBoxIcon, defaultButton As MessageBoxDefaultButton) As DialogResult
-            Return MessageBox.Show(owner, text, caption, buttons, icon, defaultButton)
+            Return Shown(Function() MessageBox.Show(owner, text, caption, buttons, icon, defaultButton))
+        End Function
+
+        ''' <summary>Shows the box, unless an application exit is pending (see XtraForm.ExitPending).</summary>
+        Private Shared Function Shown(box As Func(Of DialogResult)) As DialogResult
+            Return If(XtraForm.ExitPending, DialogResult.None, box())
         End Function
     End Class
 

@@ -484,6 +484,18 @@ Public Class PosTests
         sale.Close()
     End Sub
 
+    ''' <summary>The counter window's Hide ends its dialog as on Windows: the sale screen is usable again.</summary>
+    <Fact>
+    Public Sub Hiding_the_counter_window_returns_to_the_sale_screen()
+        LoggedIn()
+        Dim sale = OpenSale()
+        Dialogs(AddressOf sale.barbtnCounterClose.PerformClick, Sub(f) DirectCast(f, frmCounterDenamnation).btnHide.PerformClick())
+        Application.DoEvents()
+        Assert.True(sale.Enabled)
+        Assert.False(Forms.frmCounterDenamnation.Visible)
+        sale.Close()
+    End Sub
+
     ''' <summary>
     ''' N34: a double-click on a line opens the manual rate window with its cost price; the rate
     ''' and quantity given there go on the line. Weighing takes the newest line's quantity from the

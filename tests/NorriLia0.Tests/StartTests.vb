@@ -35,6 +35,26 @@ Public Class StartTests
                     End Sub, Sub(f) f.Close())
     End Sub
 
+    ''' <summary>
+    ''' Cancelling the wizard shown by the login's licence check ends the start (Application.Exit)
+    ''' with no message box about the login window it closed.
+    ''' </summary>
+    <Fact>
+    Public Sub Cancelling_the_activation_wizard_ends_the_start_without_a_message()
+        Install("1")
+        If Registry.CurrentUser.OpenSubKey("SOFTWARE\ralnovia\v2") IsNot Nothing Then Registry.CurrentUser.DeleteSubKeyTree("SOFTWARE\ralnovia\v2")
+        Dim login As New LoginScreen
+        ' A window left open keeps this process: the stand-in's form ends a program whose windows are all gone.
+        Dim keeper As New Form With {.ShowInTaskbar = False}
+        Dim shown = MessagesOf(Sub() WithDialogs(AddressOf login.Show, Sub(f)
+                                                                         DirectCast(f, frmActivation).WizardControl1.CancelButton.PerformClick()
+                                                                         keeper.Show()
+                                                                     End Sub))
+        keeper.Close()
+        Assert.Empty(shown)
+        Assert.True(login.IsDisposed)
+    End Sub
+
     <Fact>
     Public Sub Login_shows_the_main_window_with_company_location_and_user()
         Dim shown As List(Of String) = Nothing
