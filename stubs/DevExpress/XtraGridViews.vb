@@ -1280,7 +1280,8 @@ Namespace DevExpress.XtraGrid.Views.Grid
             tc.HeaderText = HeaderOf(col)
             tc.Visible = col.Visible
             If col.Width > 0 Then tc.Width = col.Width
-            tc.ReadOnly = Not col.OptionsColumn.AllowEdit OrElse col.OptionsColumn.ReadOnly
+            ' A check box is ticked by the view's click (ToggleCheck), not by the table's own editing.
+            tc.ReadOnly = Not col.OptionsColumn.AllowEdit OrElse col.OptionsColumn.ReadOnly OrElse TypeOf tc Is DataGridViewCheckBoxColumn
             Dim sortable = OptionsCustomization.AllowSort AndAlso col.OptionsColumn.AllowSort <> DefaultBoolean.False
             tc.SortMode = If(sortable, DataGridViewColumnSortMode.Automatic, DataGridViewColumnSortMode.NotSortable)
             ApplyAppearance(tc.DefaultCellStyle, col.AppearanceCell, False)
@@ -1496,16 +1497,48 @@ Namespace DevExpress.XtraGrid.Views.Grid
             End If
         End Sub
 
+        ''' <summary>True when a click on the cell goes to its editor (the view's Click and RowClick are not raised then).</summary>
+        Private Function ClickEdits(rowIndex As Integer, colIndex As Integer) As Boolean
+            If rowIndex < 0 OrElse colIndex < 0 OrElse Not CanEdit(ColumnOf(colIndex)) Then Return False
+            Dim tc = GridControl.Table.Columns(colIndex)
+            Return TypeOf tc Is DataGridViewCheckBoxColumn OrElse Not tc.ReadOnly
+        End Function
+
         Friend Sub OnTableCellClick(e As DataGridViewCellEventArgs)
-            RaiseEvent Click(Me, EventArgs.Empty)
-            ' A click on a cell of an editable column opens its editor, as in the grid it stands in for.
-            If e.RowIndex >= 0 AndAlso e.ColumnIndex >= 0 AndAlso CanEdit(ColumnOf(e.ColumnIndex)) Then
-                Dim t = GridControl.Table
-                If Not t.IsCurrentCellInEditMode AndAlso t.CurrentCell IsNot Nothing AndAlso t.CurrentCell.RowIndex = e.RowIndex AndAlso
-                   t.CurrentCell.ColumnIndex = e.ColumnIndex AndAlso Not t.Columns(e.ColumnIndex).ReadOnly Then
-                    t.BeginEdit(False)
-                End If
+            If Not ClickEdits(e.RowIndex, e.ColumnIndex) Then
+                RaiseEvent Click(Me, EventArgs.Empty)
+                Return
             End If
+            ' A click on a cell of an editable column opens its editor (a check box is ticked or cleared at
+            ' once), as in the grid it stands in for.
+            Dim t = GridControl.Table
+            If TypeOf t.Columns(e.ColumnIndex) Is DataGridViewCheckBoxColumn Then
+                ToggleCheck(e.RowIndex, ColumnOf(e.ColumnIndex))
+            ElseIf Not t.IsCurrentCellInEditMode AndAlso t.CurrentCell IsNot Nothing AndAlso t.CurrentCell.RowIndex = e.RowIndex AndAlso
+                   t.CurrentCell.ColumnIndex = e.ColumnIndex Then
+                t.BeginEdit(False)
+            End If
+        End Sub
+
+        Private Sub ToggleCheck(rowIndex As Integer, col As GridColumn)
+            Dim check = TryCast(col.ColumnEdit, RepositoryItemCheckEdit)
+            Dim value = GetRowCellValue(rowIndex, col)
+            If check Is Nothing OrElse TypeOf value Is Boolean Then
+                value = Not (TypeOf value Is Boolean AndAlso CBool(value))
+            Else
+                value = If(check.IsChecked(value), check.ValueUnchecked, check.ValueChecked)
+            End If
+            SetRowCellValue(rowIndex, col, value)
+            _dirtyRow = GetRow(rowIndex)
+            If check IsNot Nothing Then TellCheckEditor(check, value)
+        End Sub
+
+        ''' <summary>The check box's editor (a CheckEdit holding the new value) tells the item its value changed.</summary>
+        Private Shared Sub TellCheckEditor(check As RepositoryItemCheckEdit, value As Object)
+            Dim ed = check.CreateEditor()
+            check.SilenceEditValueChanged(Sub() SetEditorValue(ed, value))
+            check.RaiseEditValueChanged(ed, EventArgs.Empty)
+            ed.Dispose()
         End Sub
 
         Friend Sub OnTableCellMouseClick(e As DataGridViewCellMouseEventArgs)
@@ -1517,6 +1550,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
                 info.InRow = True
                 info.InRowCell = e.ColumnIndex >= 0
                 info.RowHandle = e.RowIndex
+                If e.Button = MouseButtons.Left AndAlso ClickEdits(e.RowIndex, e.ColumnIndex) Then Return
                 RaiseEvent RowClick(Me, New RowClickEventArgs(New MouseEventArgs(e.Button, e.Clicks, pt.X, pt.Y, e.Delta), e.RowIndex, info))
             ElseIf e.ColumnIndex >= 0 Then
                 info.InColumn = True
@@ -1581,13 +1615,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
             If row IsNot Nothing Then _dirtyRow = row
             Dim value = GetRowCellValue(e.RowIndex, col)
             Dim check = TryCast(col.ColumnEdit, RepositoryItemCheckEdit)
-            If check IsNot Nothing Then
-                ' The check box's editor (a CheckEdit holding the new value) tells the item its value changed.
-                Dim ed = check.CreateEditor()
-                check.SilenceEditValueChanged(Sub() SetEditorValue(ed, value))
-                check.RaiseEditValueChanged(ed, EventArgs.Empty)
-                ed.Dispose()
-            End If
+            If check IsNot Nothing Then TellCheckEditor(check, value)
             RaiseEvent CellValueChanged(Me, New Base.CellValueChangedEventArgs(e.RowIndex, col, value))
             UpdateFooter()
         End Sub

@@ -98,9 +98,12 @@ Public Class PosTests
 
     ''' <summary>Types an amount into a pay mode's row as the cashier does.</summary>
     Private Shared Sub PayAmount(pay As frmPOSPayMode, row As Integer, amount As Decimal)
-        pay.GridViewPOSPaymode.PerformRowClick(row)
-        pay.GridViewPOSPaymode.PerformEdit(row, pay.ColAmt, amount)
-        pay.RepositoryItemTextEditAmount.RaiseEditValueChanged(New DevExpress.XtraEditors.TextEdit With {.EditValue = amount}, EventArgs.Empty)
+        ' The first click puts the balance on the row and unlocks its amount; the second opens the amount's editor.
+        ClickCell(pay.GridControlPaymode, row, pay.ColAmt)
+        ClickCell(pay.GridControlPaymode, row, pay.ColAmt)
+        Dim editor = DirectCast(pay.GridViewPOSPaymode.ActiveEditor, DevExpress.XtraEditors.TextEdit)
+        editor.Text = amount.ToString(Globalization.CultureInfo.InvariantCulture)
+        Press(editor, Keys.Enter)
     End Sub
 
     ''' <summary>Pays the bill: settle fills the payment window, then the cash given is entered.</summary>

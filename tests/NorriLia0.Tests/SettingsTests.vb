@@ -118,6 +118,20 @@ Public Class SettingsTests
         Assert.Equal(1, POSUserRights.ItemsDelete)
     End Sub
 
+    ''' <summary>A single click on a right's check box ticks or clears it, and it stays so once another cell is clicked.</summary>
+    <Fact>
+    Public Sub A_click_on_a_right_changes_it_and_it_stays()
+        Dim main = LogIn("admin", "admin")
+        main.bbtnMenuRights.PerformClick()
+        Dim f = Forms.frmUserRights
+        f.cmbstaffName.EditValue = CInt(Query("SELECT St_ID FROM M_Staff WHERE St_UserID = 'admin'").Rows(0)(0))
+        Dim before = CInt(f.GridView1.GetDataRow(0)("MenuRights"))
+        ClickCell(f.GridControlUserRights, 0, f.GridColumnRights)
+        ClickCell(f.GridControlUserRights, 1, f.GridColumnMenuName)
+        Assert.Equal(1 - before, CInt(f.GridView1.GetDataRow(0)("MenuRights")))
+        f.Close()
+    End Sub
+
     <Fact>
     Public Sub Without_a_staff_member_chosen_nothing_is_saved()
         Install("1")

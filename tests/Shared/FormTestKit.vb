@@ -107,6 +107,19 @@ Public Module FormTestKit
         Return form
     End Function
 
+    ''' <summary>Clicks a grid's cell with the mouse (its table's button messages), as a user does.</summary>
+    Public Sub ClickCell(grid As DevExpress.XtraGrid.GridControl, rowHandle As Integer, column As DevExpress.XtraGrid.Columns.GridColumn)
+        Dim table = grid.Controls.OfType(Of DataGridView)().First()
+        Dim index = table.Columns.Cast(Of DataGridViewColumn)().First(Function(c) c.Tag Is column).Index
+        Dim r = table.GetCellDisplayRectangle(index, rowHandle, False)
+        Dim at = New IntPtr(((r.Y + r.Height \ 2) << 16) Or (r.X + r.Width \ 2))
+        Dim wndProc = GetType(Control).GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance)
+        For Each msg In {&H201, &H202}
+            wndProc.Invoke(table, {Message.Create(table.Handle, msg, New IntPtr(If(msg = &H201, 1, 0)), at)})
+        Next
+        Application.DoEvents()
+    End Sub
+
     Public Function Query(sql As String) As DataTable
         Using conn As New MySqlConnector.MySqlConnection(ConnectionString)
             Dim table As New DataTable
