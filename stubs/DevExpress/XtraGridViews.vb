@@ -1277,7 +1277,12 @@ Namespace DevExpress.XtraGrid.Views.Grid
         End Function
 
         Private Sub ApplyColumn(tc As DataGridViewColumn, col As GridColumn)
-            tc.HeaderText = HeaderOf(col)
+            tc.HeaderText = ColumnHeaderOf(col)
+            If tc.HeaderText.Contains(vbLf) Then
+                tc.HeaderCell.Style.WrapMode = DataGridViewTriState.True
+                Dim t = tc.DataGridView
+                t.ColumnHeadersHeight = Math.Max(t.ColumnHeadersHeight, 2 * If(t.ColumnHeadersDefaultCellStyle.Font, t.Font).Height + 8)
+            End If
             tc.Visible = col.Visible
             If col.Width > 0 Then tc.Width = col.Width
             ' A check box is ticked by the view's click (ToggleCheck), not by the table's own editing.
@@ -1290,6 +1295,11 @@ Namespace DevExpress.XtraGrid.Views.Grid
 
         Friend Overridable Function HeaderOf(col As GridColumn) As String
             Return If(String.IsNullOrEmpty(col.Caption), col.FieldName, col.Caption)
+        End Function
+
+        ''' <summary>The text of the column's header cell.</summary>
+        Friend Overridable Function ColumnHeaderOf(col As GridColumn) As String
+            Return HeaderOf(col)
         End Function
 
         Private Shared Function AlignmentOf(h As HorzAlignment) As DataGridViewContentAlignment
@@ -1324,6 +1334,8 @@ Namespace DevExpress.XtraGrid.Views.Grid
             If Not IsShown Then Return
             Dim t = GridControl.Table
             ApplyAppearance(t.DefaultCellStyle, Appearance.Row, False)
+            ' Mono draws no cell text taller than the row leaves room for.
+            If t.DefaultCellStyle.Font IsNot Nothing Then t.RowTemplate.Height = Math.Max(t.RowTemplate.Height, t.DefaultCellStyle.Font.Height + 9)
             ApplyAppearance(t.DefaultCellStyle, Appearance.SelectedRow, True)
             ApplyAppearance(t.DefaultCellStyle, Appearance.FocusedRow, True)
             If OptionsView.EnableAppearanceEvenRow Then ApplyAppearance(t.RowsDefaultCellStyle, Appearance.EvenRow, False)
@@ -1726,15 +1738,23 @@ End Namespace
 
 Namespace DevExpress.XtraGrid.Views.BandedGrid
 
-    ''' <summary>A grid view whose columns sit under bands; the stand-in shows the band caption in each header.</summary>
+    ''' <summary>A grid view whose columns sit under bands; the stand-in shows the band caption over each column's caption.</summary>
     Public Class BandedGridView
         Inherits Grid.GridView
         Public ReadOnly Property Bands As New GridBandCollection
 
+        Private Function BandOf(col As GridColumn) As GridBand
+            Return Bands.FirstOrDefault(Function(b) b.Columns.Contains(TryCast(col, BandedGridColumn)) AndAlso Not String.IsNullOrEmpty(b.Caption))
+        End Function
+
         Friend Overrides Function HeaderOf(col As GridColumn) As String
-            Dim band = Bands.FirstOrDefault(Function(b) b.Columns.Contains(TryCast(col, BandedGridColumn)))
-            Dim text = MyBase.HeaderOf(col)
-            Return If(band Is Nothing OrElse String.IsNullOrEmpty(band.Caption), text, band.Caption & ": " & text)
+            Dim band = BandOf(col)
+            Return If(band Is Nothing, MyBase.HeaderOf(col), band.Caption & ": " & MyBase.HeaderOf(col))
+        End Function
+
+        Friend Overrides Function ColumnHeaderOf(col As GridColumn) As String
+            Dim band = BandOf(col)
+            Return If(band Is Nothing, MyBase.HeaderOf(col), band.Caption & vbLf & MyBase.HeaderOf(col))
         End Function
     End Class
 

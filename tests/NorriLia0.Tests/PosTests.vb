@@ -487,6 +487,32 @@ Public Class PosTests
         sale.Close()
     End Sub
 
+    ''' <summary>The denomination grid draws each denomination (its text is on screen) under its band's and its own caption.</summary>
+    <Fact>
+    Public Sub The_denomination_grid_shows_its_values_under_band_and_column_captions()
+        LoggedIn()
+        Dim sale = OpenSale()
+        Dim header = "", inked = 0
+        Dialogs(AddressOf sale.barbtnCounterClose.PerformClick,
+                Sub(f)
+                    Dim table = DirectCast(f, frmCounterDenamnation).GridControl1.Controls.OfType(Of DataGridView)().First()
+                    header = table.Columns(0).HeaderText
+                    Dim cell = table.GetCellDisplayRectangle(0, 0, False)
+                    Using shot As New Drawing.Bitmap(table.Width, table.Height)
+                        table.DrawToBitmap(shot, New Drawing.Rectangle(0, 0, table.Width, table.Height))
+                        Dim paper = shot.GetPixel(cell.Left + 2, cell.Top + 2).GetBrightness()
+                        For x = cell.Left + 2 To cell.Right - 3
+                            For y = cell.Top + 2 To cell.Bottom - 3
+                                If Math.Abs(shot.GetPixel(x, y).GetBrightness() - paper) > 0.3 Then inked += 1
+                            Next
+                        Next
+                    End Using
+                End Sub)
+        Assert.Equal("Opening Balance" & vbLf & "Ringgit", header)
+        Assert.True(inked > 20, "no text drawn in the 100 cell")
+        sale.Close()
+    End Sub
+
     ''' <summary>The counter window's Hide ends its dialog as on Windows: the sale screen is usable again.</summary>
     <Fact>
     Public Sub Hiding_the_counter_window_returns_to_the_sale_screen()
