@@ -45,6 +45,7 @@ Namespace DevExpress.XtraEditors
         Inherits Form
         Public Sub New()
             AddHandler Appearance.Changed, Sub() Appearance.ApplyTo(Me)
+            ExitPending = False
         End Sub
         Public ReadOnly Property Appearance As New AppearanceObject
         Public ReadOnly Property LookAndFeel As New Global.DevExpress.LookAndFeel.UserLookAndFeel
@@ -59,7 +60,7 @@ Namespace DevExpress.XtraEditors
         Protected Overrides Sub OnLoad(e As EventArgs)
             MyBase.OnLoad(e)
             If IsDisposed AndAlso Application.OpenForms.Count = 0 Then Environment.Exit(0)
-            If IsDisposed Then ExitPending = False
+            ExitPending = False
         End Sub
         ''' <summary>
         ''' A form that ends the application from its own FormClosing (Application.Exit) is closed
@@ -94,9 +95,9 @@ Namespace DevExpress.XtraEditors
         End Sub
 
         ''' <summary>
-        ''' True after an Application.Exit inside a dialog until the form whose Load showed the dialog has
-        ''' loaded: on Windows the quit ends every message box shown meanwhile at once, where Mono's dialog
-        ''' loop keeps the quit to itself.
+        ''' True after an Application.Exit inside a dialog until a form loads or a new one is made: on
+        ''' Windows the quit ends every message box shown meanwhile at once, where Mono's dialog loop keeps
+        ''' the quit to itself.
         ''' </summary>
         Friend Shared ExitPending As Boolean
 

@@ -43,6 +43,10 @@ Public Class StartTests
     Public Sub Cancelling_the_activation_wizard_ends_the_start_without_a_message()
         Install("1")
         If Registry.CurrentUser.OpenSubKey("SOFTWARE\ralnovia\v2") IsNot Nothing Then Registry.CurrentUser.DeleteSubKeyTree("SOFTWARE\ralnovia\v2")
+        ' Windows earlier tests left open would ask before the exit closes them.
+        For Each f In Application.OpenForms.Cast(Of Form)().ToList()
+            f.Dispose()
+        Next
         Dim login As New LoginScreen
         ' A window left open keeps this process: the stand-in's form ends a program whose windows are all gone.
         Dim keeper As New Form With {.ShowInTaskbar = False}

@@ -79,12 +79,18 @@ Public Module FormTestKit
     ''' and closed unless onDialog already did.
     ''' </summary>
     Public Sub WithDialogs(action As Action, onDialog As Action(Of Form))
+        ' A failed assertion inside onDialog (a timer's tick) is thrown again once action returns.
+        Dim failed As Exception = Nothing
         Using timer As New Timer With {.Interval = 50}
             AddHandler timer.Tick,
                 Sub()
                     For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
                         If f.Modal AndAlso f.GetType().Name <> "MessageBoxForm" AndAlso f.Visible Then
-                            onDialog(f)
+                            Try
+                                onDialog(f)
+                            Catch ex As Exception
+                                If failed Is Nothing Then failed = ex
+                            End Try
                             If f.Visible Then f.Close()
                         End If
                     Next
@@ -92,6 +98,7 @@ Public Module FormTestKit
             timer.Start()
             action()
         End Using
+        If failed IsNot Nothing Then Throw New Exception("In a dialog: " & failed.Message, failed)
     End Sub
 
     ''' <summary>Calls a form's own (private) handler or method by name.</summary>
