@@ -161,9 +161,11 @@ Namespace DevExpress.XtraEditors
         End Sub
     End Class
 
+    ''' <summary>A label that sizes itself to its text, as the library's does by default.</summary>
     Public Class LabelControl
         Inherits Label
         Public Sub New()
+            AutoSize = True
             AddHandler Appearance.Changed, Sub() Appearance.ApplyTo(Me)
         End Sub
         Public ReadOnly Property Appearance As New AppearanceObject
@@ -276,7 +278,7 @@ Namespace DevExpress.XtraEditors
             End Get
         End Property
 
-        Private Sub SetEditValue(value As Object, showText As Boolean)
+        Protected Sub SetEditValue(value As Object, showText As Boolean)
             Dim changed = Not SameValue(_editValue, value)
             _editValue = value
             If showText Then ShowValue()
@@ -306,8 +308,13 @@ Namespace DevExpress.XtraEditors
         End Sub
 
         Protected Overrides Sub OnTextChanged(e As EventArgs)
-            If _settingText = 0 Then SetEditValue(_properties.ParseEditText(Text), False)
+            If _settingText = 0 Then TextTyped()
             MyBase.OnTextChanged(e)
+        End Sub
+
+        ''' <summary>The text was typed or set: the value becomes what it stands for.</summary>
+        Protected Overridable Sub TextTyped()
+            SetEditValue(_properties.ParseEditText(Text), False)
         End Sub
 
         Protected Overrides Sub OnKeyPress(e As KeyPressEventArgs)
@@ -431,21 +438,44 @@ Namespace DevExpress.XtraEditors
             ShowButtons()
         End Sub
 
+        ''' <summary>The buttons shown at the right, left to right.</summary>
+        Protected Overridable Function ShownButtons() As IEnumerable(Of EditorButton)
+            Return Properties.Buttons.Where(Function(x) x.Visible)
+        End Function
+
         Private Sub ShowButtons()
             For Each b In _shown
                 Controls.Remove(b)
                 b.Dispose()
             Next
             _shown.Clear()
-            For Each eb In Properties.Buttons.Where(Function(x) x.Visible).Reverse()
-                Dim b As New Button With {.Text = eb.DisplayText(), .Image = eb.Image, .Enabled = eb.Enabled, .Dock = DockStyle.Right,
-                                          .Width = 20, .FlatStyle = FlatStyle.Flat, .TabStop = False, .Cursor = Cursors.Default}
+            For Each eb In ShownButtons().Reverse()
+                Dim b As New EditorButtonControl With {.Text = eb.DisplayText(), .Image = eb.Image, .Enabled = eb.Enabled, .Dock = DockStyle.Right,
+                                                       .Width = 20, .FlatStyle = FlatStyle.Flat, .TabStop = False, .Cursor = Cursors.Default,
+                                                       .BackColor = SystemColors.Control}
                 b.FlatAppearance.BorderSize = 0
                 Dim target = eb
                 AddHandler b.Click, Sub() PerformClick(target)
                 _shown.Add(b)
                 Controls.Add(b)
             Next
+        End Sub
+    End Class
+
+    ''' <summary>
+    ''' A button of a ButtonEdit. It takes no focus, so the editor keeps the keyboard (a grid's editor stays open).
+    ''' Mono's button draws no caption taller than it leaves room for; it is drawn here then.
+    ''' </summary>
+    Friend Class EditorButtonControl
+        Inherits Button
+        Public Sub New()
+            SetStyle(ControlStyles.Selectable, False)
+        End Sub
+        Protected Overrides Sub OnPaint(e As PaintEventArgs)
+            MyBase.OnPaint(e)
+            If Image IsNot Nothing OrElse Font.Height <= ClientSize.Height - 9 Then Return
+            TextRenderer.DrawText(e.Graphics, Text, Font, ClientRectangle, If(Enabled, ForeColor, SystemColors.GrayText),
+                                  TextFormatFlags.HorizontalCenter Or TextFormatFlags.VerticalCenter Or TextFormatFlags.NoClipping Or TextFormatFlags.SingleLine Or TextFormatFlags.NoPadding)
         End Sub
     End Class
 
@@ -589,21 +619,30 @@ Namespace DevExpress.XtraEditors
         End Function
     End Class
 
+    ''' <summary>The list a LookUpEdit drops down. It takes no focus, so the editor keeps the keyboard.</summary>
+    Friend Class LookUpPopupList
+        Inherits ListBox
+        Public Sub New()
+            SetStyle(ControlStyles.Selectable, False)
+            TabStop = False
+            IntegralHeight = False
+            BackColor = SystemColors.Window
+            BorderStyle = Windows.Forms.BorderStyle.FixedSingle
+            Visible = False
+        End Sub
+    End Class
+
     ''' <summary>
-    ''' A drop-down list of the rows of Properties.DataSource showing their DisplayMember field. EditValue is
-    ''' the ValueMember field of the chosen row (set it to choose the row with that key); GetColumnValue and
-    ''' GetSelectedDataRow read that row.
+    ''' A text editor whose button drops down the rows of Properties.DataSource, showing their DisplayMember
+    ''' field. EditValue is the ValueMember field of the chosen row (set it to choose the row with that key);
+    ''' GetColumnValue and GetSelectedDataRow read that row. Typing an entry's whole text chooses it.
     ''' </summary>
     Public Class LookUpEdit
-        Inherits ComboBox
+        Inherits ButtonEdit
 
-        Private ReadOnly _properties As RepositoryItemLookUpEdit
-        Private _editValue As Object
-        Private _internal As Integer
-        Private _listDirty As Boolean = True
-        Private _superTip As SuperToolTip
+        Private ReadOnly _list As New LookUpPopupList
+        Private _open As Boolean
 
-        Public Event EditValueChanged As EventHandler
         Public Event QueryPopUp As CancelEventHandler
         Public Event Popup As EventHandler
         Public Event QueryCloseUp As CancelEventHandler
@@ -614,168 +653,102 @@ Namespace DevExpress.XtraEditors
             Me.New(Nothing)
         End Sub
         Friend Sub New(properties As RepositoryItem)
-            _properties = TryCast(properties, RepositoryItemLookUpEdit)
-            If _properties Is Nothing Then _properties = New RepositoryItemLookUpEdit
-            DropDownStyle = ComboBoxStyle.DropDown
-            AddHandler _properties.PropertiesChanged, Sub() ApplyProperties()
-            AddHandler _properties.DataChanged, Sub() _listDirty = True
+            MyBase.New(properties)
+            AddHandler Me.Properties.DataChanged, Sub() If Not Focused AndAlso Not EditorValues.IsEmpty(EditValue) Then ShowValue()
+            AddHandler _list.MouseClick, AddressOf ListClicked
+            If properties IsNot Nothing Then ApplyProperties()
         End Sub
 
         <DesignerSerializationVisibility(DesignerSerializationVisibility.Content)>
-        Public ReadOnly Property Properties As RepositoryItemLookUpEdit
+        Public Shadows ReadOnly Property Properties As RepositoryItemLookUpEdit
             Get
-                Return _properties
+                Return DirectCast(MyBase.Properties, RepositoryItemLookUpEdit)
             End Get
         End Property
+        Protected Overrides Function CreateProperties() As RepositoryItemTextEdit
+            Return New RepositoryItemLookUpEdit
+        End Function
 
-        Public Property StyleController As IStyleController
-        Public Property MenuManager As Object
-        Public Property EnterMoveNextControl As Boolean
+        ''' <summary>Without buttons of its own the editor shows the drop-down button.</summary>
+        Protected Overrides Function ShownButtons() As IEnumerable(Of EditorButton)
+            Dim shown = MyBase.ShownButtons()
+            Return If(shown.Any(), shown, {New EditorButton(ButtonPredefines.Combo)})
+        End Function
 
-        Public Property SuperTip As SuperToolTip
+        Public ReadOnly Property IsPopupOpen As Boolean
             Get
-                Return _superTip
+                Return _open
             End Get
-            Set(value As SuperToolTip)
-                _superTip = value
-                SetTip(Me, If(value Is Nothing, "", value.ToString()))
-            End Set
-        End Property
-
-        Public Property EditValue As Object
-            Get
-                Return _editValue
-            End Get
-            Set(value As Object)
-                EnsureList()
-                Dim changed = Not SameValue(_editValue, value)
-                _editValue = value
-                ShowValue()
-                If changed Then OnEditValueChanged(EventArgs.Empty)
-            End Set
         End Property
 
         ''' <summary>The chosen row (a DataRowView for a DataTable), or Nothing.</summary>
         Public Function GetSelectedDataRow() As Object
-            Return _properties.GetDataSourceRowByKeyValue(_editValue)
+            Return Properties.GetDataSourceRowByKeyValue(EditValue)
         End Function
 
         ''' <summary>The field fieldName of the chosen row, or Nothing.</summary>
         Public Function GetColumnValue(fieldName As String) As Object
-            Return _properties.GetRowValue(GetSelectedDataRow(), fieldName)
+            Return Properties.GetRowValue(GetSelectedDataRow(), fieldName)
         End Function
 
         Public Function GetColumnValue(column As LookUpColumnInfo) As Object
             Return GetColumnValue(column.FieldName)
         End Function
 
+        ''' <summary>The row whose display text is text (ignoring case), or Nothing.</summary>
+        Private Function RowOfText(text As String) As Object
+            If String.IsNullOrEmpty(text) OrElse Properties Is Nothing Then Return Nothing
+            Return Properties.GetRows().Cast(Of Object).FirstOrDefault(Function(r) String.Equals(Properties.GetRowDisplayText(r), text, StringComparison.OrdinalIgnoreCase))
+        End Function
+
+        ''' <summary>Setting the text of an entry chooses it; an empty text chooses none.</summary>
         Public Overrides Property Text As String
             Get
                 Return MyBase.Text
             End Get
             Set(value As String)
-                If _internal > 0 OrElse value = MyBase.Text Then
+                If value = MyBase.Text OrElse Properties Is Nothing Then
                     MyBase.Text = value
                     Return
                 End If
-                EnsureList()
-                Dim i = If(String.IsNullOrEmpty(value), -1, FindStringExact(value))
-                If i >= 0 Then
-                    SelectedIndex = i
+                Dim row = RowOfText(value)
+                If row IsNot Nothing Then
+                    EditValue = Properties.GetKeyValue(row)
                 ElseIf String.IsNullOrEmpty(value) Then
                     EditValue = Nothing
-                ElseIf DropDownStyle <> ComboBoxStyle.DropDownList Then
+                ElseIf Properties.TextEditStyle = TextEditStyles.Standard Then
                     MyBase.Text = value
                 End If
             End Set
         End Property
 
-        Protected Overridable Sub OnEditValueChanged(e As EventArgs)
-            RaiseEvent EditValueChanged(Me, e)
-            _properties.RaiseEditValueChanged(Me, e)
-        End Sub
-
-        Private Sub ApplyProperties()
-            _internal += 1
-            Try
-                DropDownStyle = If(_properties.TextEditStyle = TextEditStyles.Standard, ComboBoxStyle.DropDown, ComboBoxStyle.DropDownList)
-                If _properties.DropDownRows > 0 Then MaxDropDownItems = _properties.DropDownRows
-                _properties.Appearance.ApplyTo(Me)
-            Finally
-                _internal -= 1
-            End Try
-            _listDirty = True
-            EnsureList()
-        End Sub
-
-        ''' <summary>Fills the list from the data source again when its rows or the settings changed.</summary>
+        ''' <summary>Fills the list from the data source again and shows the chosen row's text.</summary>
         Public Sub RefreshEditValue()
-            _listDirty = True
-            EnsureList()
-        End Sub
-
-        Private Sub EnsureList()
-            If Not _listDirty Then Return
-            _listDirty = False
-            _internal += 1
-            Try
-                BeginUpdate()
-                Items.Clear()
-                For Each row In _properties.GetRows()
-                    Items.Add(New LookUpListItem(row, _properties.GetRowDisplayText(row)))
-                Next
-                EndUpdate()
-            Finally
-                _internal -= 1
-            End Try
+            If _open Then FillList()
             ShowValue()
         End Sub
 
-        ''' <summary>Selects the entry of the row whose key is EditValue (none when there is no such row).</summary>
-        Private Sub ShowValue()
-            _internal += 1
-            Try
-                Dim index = -1
-                If Not EditorValues.IsEmpty(_editValue) Then
-                    For i = 0 To Items.Count - 1
-                        If EditorValues.AreEqual(_properties.GetKeyValue(DirectCast(Items(i), LookUpListItem).Row), _editValue) Then
-                            index = i
-                            Exit For
-                        End If
-                    Next
+        ''' <summary>Typed text is no value: the whole text of an entry chooses it, an open list marks the first entry it begins.</summary>
+        Protected Overrides Sub TextTyped()
+            If Not Focused OrElse Properties.TextEditStyle <> TextEditStyles.Standard Then Return
+            Dim row = RowOfText(MyBase.Text)
+            If row IsNot Nothing Then SetEditValue(Properties.GetKeyValue(row), False)
+            If Not _open AndAlso Properties.ImmediatePopup AndAlso MyBase.Text <> "" Then ShowPopup()
+            If Not _open Then Return
+            For i = 0 To _list.Items.Count - 1
+                If DirectCast(_list.Items(i), LookUpListItem).Text.StartsWith(MyBase.Text, StringComparison.OrdinalIgnoreCase) Then
+                    _list.SelectedIndex = i
+                    Exit For
                 End If
-                If SelectedIndex <> index Then SelectedIndex = index
-                If index < 0 AndAlso MyBase.Text <> "" Then MyBase.Text = ""
-            Finally
-                _internal -= 1
-            End Try
-        End Sub
-
-        Protected Overrides Sub OnSelectedIndexChanged(e As EventArgs)
-            MyBase.OnSelectedIndexChanged(e)
-            If _internal > 0 Then Return
-            Dim item = TryCast(SelectedItem, LookUpListItem)
-            If item Is Nothing Then Return
-            Dim value = _properties.GetKeyValue(item.Row)
-            If SameValue(_editValue, value) Then Return
-            _editValue = value
-            OnEditValueChanged(EventArgs.Empty)
-        End Sub
-
-        Protected Overrides Sub OnTextChanged(e As EventArgs)
-            MyBase.OnTextChanged(e)
-            ' Typing the whole text of an entry chooses it, as the lookup's search does.
-            If _internal > 0 OrElse Not Focused OrElse DropDownStyle = ComboBoxStyle.DropDownList Then Return
-            Dim i = FindStringExact(MyBase.Text)
-            If i >= 0 AndAlso i <> SelectedIndex Then SelectedIndex = i
+            Next
         End Sub
 
         Protected Overrides Sub OnValidating(e As CancelEventArgs)
             MyBase.OnValidating(e)
-            If DropDownStyle = ComboBoxStyle.DropDownList Then Return
-            Dim i = FindStringExact(MyBase.Text)
-            If i >= 0 Then
-                If i <> SelectedIndex Then SelectedIndex = i
+            If Properties.TextEditStyle <> TextEditStyles.Standard Then Return
+            Dim row = RowOfText(MyBase.Text)
+            If row IsNot Nothing Then
+                EditValue = Properties.GetKeyValue(row)
             ElseIf MyBase.Text = "" Then
                 EditValue = Nothing
             Else
@@ -783,46 +756,146 @@ Namespace DevExpress.XtraEditors
             End If
         End Sub
 
+        Protected Overrides Sub OnButtonClick(e As ButtonPressedEventArgs)
+            MyBase.OnButtonClick(e)
+            If e.Button.Kind = ButtonPredefines.Combo OrElse e.Button.Kind = ButtonPredefines.Down Then TogglePopup()
+        End Sub
+
+        Protected Overrides Sub OnMouseClick(e As MouseEventArgs)
+            MyBase.OnMouseClick(e)
+            If Properties.TextEditStyle <> TextEditStyles.Standard Then TogglePopup()
+        End Sub
+
+        ''' <summary>An open list takes the arrows, Enter (choose) and Escape (close); F4 or Alt+Down opens or closes it.</summary>
         Protected Overrides Sub OnKeyDown(e As KeyEventArgs)
-            MyBase.OnKeyDown(e)
-            AfterKeyDown(Me, _properties, EnterMoveNextControl AndAlso Not DroppedDown, e)
-        End Sub
-
-        Protected Overrides Sub OnKeyUp(e As KeyEventArgs)
-            MyBase.OnKeyUp(e)
-            _properties.RaiseKeyUp(Me, e)
-        End Sub
-
-        Protected Overrides Sub OnDropDown(e As EventArgs)
-            EnsureList()
-            MyBase.OnDropDown(e)
-            Dim q As New CancelEventArgs
-            RaiseEvent QueryPopUp(Me, q)
-            _properties.RaiseQueryPopUp(Me, q)
-            If q.Cancel Then
-                BeginInvoke(New MethodInvoker(Sub() DroppedDown = False))
+            If e.KeyData = Properties.CloseUpKey.Key OrElse e.KeyData = (Keys.Alt Or Keys.Down) Then
+                TogglePopup()
+                e.Handled = True
                 Return
             End If
-            RaiseEvent Popup(Me, EventArgs.Empty)
-            _properties.RaisePopup(Me, EventArgs.Empty)
+            If _open Then
+                Select Case e.KeyCode
+                    Case Keys.Up, Keys.Down, Keys.PageUp, Keys.PageDown
+                        Dim n = _list.Items.Count
+                        Dim stepBy = If(e.KeyCode = Keys.Up, -1, If(e.KeyCode = Keys.Down, 1, If(e.KeyCode = Keys.PageUp, -7, 7)))
+                        If n > 0 Then _list.SelectedIndex = Math.Max(0, Math.Min(n - 1, _list.SelectedIndex + stepBy))
+                    Case Keys.Enter
+                        ClosePopup(True)
+                        e.SuppressKeyPress = True
+                    Case Keys.Escape
+                        ClosePopup(False)
+                        e.SuppressKeyPress = True
+                    Case Else
+                        MyBase.OnKeyDown(e)
+                        Return
+                End Select
+                e.Handled = True
+                Return
+            End If
+            MyBase.OnKeyDown(e)
         End Sub
 
-        Protected Overrides Sub OnDropDownClosed(e As EventArgs)
-            MyBase.OnDropDownClosed(e)
-            Dim c As New CloseUpEventArgs(_editValue, True)
-            RaiseEvent CloseUp(Me, c)
-            _properties.RaiseCloseUp(Me, c)
-            If c.AcceptValue AndAlso Not SameValue(c.Value, _editValue) Then EditValue = c.Value
-            RaiseEvent Closed(Me, EventArgs.Empty)
-            _properties.RaiseClosed(Me, EventArgs.Empty)
+        Protected Overrides Sub OnLeave(e As EventArgs)
+            ClosePopup(False)
+            MyBase.OnLeave(e)
         End Sub
 
+        Protected Overrides Sub OnVisibleChanged(e As EventArgs)
+            MyBase.OnVisibleChanged(e)
+            If Not Visible Then ClosePopup(False)
+        End Sub
+
+        Protected Overrides Sub OnParentChanged(e As EventArgs)
+            MyBase.OnParentChanged(e)
+            If Parent Is Nothing Then ClosePopup(False)
+        End Sub
+
+        Protected Overrides Sub Dispose(disposing As Boolean)
+            If disposing Then
+                HideList()
+                _list.Dispose()
+            End If
+            MyBase.Dispose(disposing)
+        End Sub
+
+        Private Sub ListClicked(sender As Object, e As MouseEventArgs)
+            Dim i = _list.IndexFromPoint(e.Location)
+            If i < 0 Then Return
+            _list.SelectedIndex = i
+            ClosePopup(True)
+        End Sub
+
+        Private Sub TogglePopup()
+            If _open Then ClosePopup(False) Else ShowPopup()
+        End Sub
+
+        Private Sub FillList()
+            _list.BeginUpdate()
+            _list.Items.Clear()
+            For Each row In Properties.GetRows()
+                _list.Items.Add(New LookUpListItem(row, Properties.GetRowDisplayText(row)))
+            Next
+            _list.EndUpdate()
+            Dim chosen = GetSelectedDataRow()
+            For i = 0 To _list.Items.Count - 1
+                If DirectCast(_list.Items(i), LookUpListItem).Row Is chosen Then _list.SelectedIndex = i
+            Next
+        End Sub
+
+        ''' <summary>Asks QueryPopUp, then shows the list below the editor and raises Popup.</summary>
         Public Sub ShowPopup()
-            If IsHandleCreated Then DroppedDown = True
+            If _open Then Return
+            Dim q As New CancelEventArgs
+            RaiseEvent QueryPopUp(Me, q)
+            Properties.RaiseQueryPopUp(Me, q)
+            If q.Cancel Then Return
+            _open = True
+            FillList()
+            ' Laid over the form below the editor (above it, or further left, when there is no room), as PopupContainerEdit
+            ' does: under Mono a drop-down window takes the keyboard from the editor.
+            Dim form = FindForm()
+            If form IsNot Nothing AndAlso IsHandleCreated AndAlso Visible Then
+                _list.Font = Font
+                Dim rows = Math.Max(1, Math.Min(_list.Items.Count, If(Properties.DropDownRows > 0, Properties.DropDownRows, 7)))
+                _list.Size = New Size(Math.Max(Width, 120), rows * _list.ItemHeight + 4)
+                Dim p = form.PointToClient(PointToScreen(New Point(0, Height)))
+                If p.Y + _list.Height > form.ClientSize.Height Then p.Y = Math.Max(0, p.Y - Height - _list.Height)
+                If p.X + _list.Width > form.ClientSize.Width Then p.X = Math.Max(0, form.ClientSize.Width - _list.Width)
+                _list.Location = p
+                form.Controls.Add(_list)
+                _list.Visible = True
+                _list.BringToFront()
+            End If
+            RaiseEvent Popup(Me, EventArgs.Empty)
+            Properties.RaisePopup(Me, EventArgs.Empty)
         End Sub
 
+        ''' <summary>Closes the list; the value is that of the marked entry.</summary>
         Public Sub ClosePopup()
-            If IsHandleCreated AndAlso DroppedDown Then DroppedDown = False
+            ClosePopup(True)
+        End Sub
+
+        ''' <summary>Asks QueryCloseUp, hides the list, raises CloseUp (which may change the value to take) and Closed.</summary>
+        Private Sub ClosePopup(accept As Boolean)
+            If Not _open Then Return
+            Dim q As New CancelEventArgs
+            RaiseEvent QueryCloseUp(Me, q)
+            Properties.RaiseQueryCloseUp(Me, q)
+            If q.Cancel Then Return
+            _open = False
+            Dim item = TryCast(_list.SelectedItem, LookUpListItem)
+            HideList()
+            Dim c As New CloseUpEventArgs(If(accept AndAlso item IsNot Nothing, Properties.GetKeyValue(item.Row), EditValue), accept AndAlso item IsNot Nothing)
+            RaiseEvent CloseUp(Me, c)
+            Properties.RaiseCloseUp(Me, c)
+            If c.AcceptValue Then EditValue = c.Value
+            RaiseEvent Closed(Me, EventArgs.Empty)
+            Properties.RaiseClosed(Me, EventArgs.Empty)
+        End Sub
+
+        Private Sub HideList()
+            _list.Visible = False
+            If _list.Parent IsNot Nothing Then _list.Parent.Controls.Remove(_list)
         End Sub
     End Class
 
@@ -1299,17 +1372,34 @@ Namespace DevExpress.XtraEditors
             ShowValue()
         End Sub
 
+        ''' <summary>
+        ''' Lays the buttons out in Properties.Columns columns, or else in as many as fit their captions whole
+        ''' side by side; each column is as wide as its widest caption, and the room left is shared out.
+        ''' </summary>
         Private Sub ArrangeButtons()
             Dim n = _buttons.Count
             If n = 0 Then Return
             Dim area = ClientRectangle
-            Dim cols = If(_properties.Columns > 0, _properties.Columns,
-                          If(area.Height >= n * 22 AndAlso area.Width < n * 90, 1, n))
+            Dim room = area.Width - 4
+            ' A caption's width and the round button's before it.
+            Dim widths = _buttons.Select(Function(b) TextRenderer.MeasureText(b.Text, b.Font).Width + 22).ToArray()
+            Dim columnWidths = Function(c As Integer) Enumerable.Range(0, c).Select(Function(col) Enumerable.Range(0, n).Where(Function(i) i Mod c = col).Max(Function(i) widths(i))).ToArray()
+            Dim cols = If(_properties.Columns > 0, Math.Min(_properties.Columns, n), n)
+            If _properties.Columns <= 0 Then
+                Do While cols > 1 AndAlso columnWidths(cols).Sum() > room
+                    cols -= 1
+                Loop
+            End If
             Dim rows = CInt(Math.Ceiling(n / cols))
-            Dim w = Math.Max(1, (area.Width - 4) \ cols)
+            Dim w = columnWidths(cols)
+            Dim extra = Math.Max(0, (room - w.Sum()) \ cols)
             Dim h = Math.Max(1, (area.Height - 2) \ rows)
-            For i = 0 To n - 1
-                _buttons(i).Bounds = New Rectangle(4 + (i Mod cols) * w, 1 + (i \ cols) * h, w, h)
+            Dim x = 4
+            For col = 0 To cols - 1
+                For i = col To n - 1 Step cols
+                    _buttons(i).Bounds = New Rectangle(x, 1 + (i \ cols) * h, w(col) + extra, h)
+                Next
+                x += w(col) + extra
             Next
         End Sub
 

@@ -226,13 +226,19 @@ Public Class PurchaseTests
         Check(f.barchkaftertaxScheme, False) : Check(f.barchkaftertaxdiscount, False)
     End Sub
 
-    ''' <summary>frmGRN3: fills the focused line as a user types it, cell by cell.</summary>
-    Private Shared Sub Line3(f As frmGRN3, barcode As String, thid As Integer, taxType As Integer, qty As Decimal, free As Decimal, rate As Decimal, dis As Decimal, sch As Decimal)
+    ''' <summary>frmGRN3: fills the focused line as a user types it, cell by cell; the tax is chosen in its cell's list.</summary>
+    Private Shared Sub Line3(f As frmGRN3, barcode As String, tax As String, taxType As Integer, qty As Decimal, free As Decimal, rate As Decimal, dis As Decimal, sch As Decimal)
         Type(f.GridViewGRN, f.ColumnBarcode, barcode)
-        ' The tax is picked without its lookup's EditValueChanged: the handler casts the lookup to a
-        ' TextEdit, which DevExpress's LookUpEdit is and the stand-in's (a ComboBox) is not. The
-        ' keys typed next work the line out with the tax chosen.
-        f.GridViewGRN.SetFocusedRowCellValue(f.ColumnPTaxID, thid)
+        ' The tax cell's editor opened, its list dropped down by its button, the tax marked, then Enter
+        ' takes it and Enter leaves the cell.
+        f.GridViewGRN.FocusedColumn = f.ColumnPTaxID
+        f.GridViewGRN.ShowEditor()
+        Dim lookUp = DirectCast(f.GridViewGRN.ActiveEditor, DevExpress.XtraEditors.LookUpEdit)
+        lookUp.PerformClick(Nothing)
+        Dim list = f.Controls.OfType(Of ListBox)().Single(Function(l) l.Visible)
+        list.SelectedIndex = list.FindStringExact(tax)
+        Press(lookUp, Keys.Enter)
+        Press(lookUp, Keys.Enter)
         Type(f.GridViewGRN, f.ColumnTaxtype, taxType)
         Type(f.GridViewGRN, f.ColumnQuantity, qty)
         Type(f.GridViewGRN, f.BandedGridColumnFreeQty, free)
@@ -258,9 +264,9 @@ Public Class PurchaseTests
         ' taxed 94.05, 940.50 for the line, cost 78.375 over the 12 received. Tea: 5 at 20, no tax.
         Dim shown = MessagesOf(Sub()
                                    f.GridViewGRN.FocusedRowHandle = 0
-                                   Line3(f, "TP1001", 3, 0, 10D, 2D, 100D, 10D, 5D)
+                                   Line3(f, "TP1001", "SST 10%", 0, 10D, 2D, 100D, 10D, 5D)
                                    f.barbtnaddnewrow.PerformClick()
-                                   Line3(f, "TP1002", 1, 1, 5D, 0D, 20D, 0D, 0D)
+                                   Line3(f, "TP1002", "NO TAX", 1, 5D, 0D, 20D, 0D, 0D)
                                End Sub)
         Assert.Empty(shown)
         Assert.Equal({94.05D, 940.5D, 85.5D, 78.375D}, {Cell(f, "TP1001", "NetRate"), Cell(f, "TP1001", "TotalPurchase"), Cell(f, "TP1001", "Vatamt"), Cell(f, "TP1001", "CostPrice")})
@@ -314,7 +320,7 @@ Public Class PurchaseTests
         Layout(f)
         WithDialogs(AddressOf f.barbtnNewGRN.PerformClick, GRNEntry(SupplierID(), "PB-3002", 0D))
         f.GridViewGRN.FocusedRowHandle = 0
-        Line3(f, "TP1001", 3, 0, 10D, 0D, 100D, 10D, 5D)
+        Line3(f, "TP1001", "SST 10%", 0, 10D, 0D, 100D, 10D, 5D)
         Dim total = Function() Cell(f, "TP1001", "TotalPurchase")
         ' Scheme, discount, then tax: (100 - 5) x 0.9 x 1.1 = 94.05 a unit.
         Assert.Equal(940.5D, total())
@@ -368,9 +374,9 @@ Public Class PurchaseTests
         Dim grnNo = CStr(Scalar("CALL GetBillNoFormate('GRN', 0, 0)"))
         WithDialogs(AddressOf f.barbtnNewGRN.PerformClick, GRNEntry(SupplierID(), "PR-3003", 60D))
         f.GridViewGRN.FocusedRowHandle = 0
-        Line3(f, "TP1002", 1, 1, -3D, 0D, 20D, 0D, 0D)
+        Line3(f, "TP1002", "NO TAX", 1, -3D, 0D, 20D, 0D, 0D)
         f.barbtnaddnewrow.PerformClick()
-        Line3(f, "TP1001", 3, 0, 1D, 0D, 100D, 0D, 0D)
+        Line3(f, "TP1001", "SST 10%", 0, 1D, 0D, 100D, 0D, 0D)
         Dim shown = MessagesOf(AddressOf f.barbtnsaveGRN.PerformClick, DialogResult.Yes)
         Assert.Equal("you can't save or update in purchase entry and purchase return in both ", shown.Last())
         Assert.Null(Scalar("SELECT PM_ID FROM PurchaseMaster WHERE GRNNo = '" & grnNo & "'"))
