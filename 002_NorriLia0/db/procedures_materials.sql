@@ -137,13 +137,14 @@ BEGIN
 END //
 
 -- 002 POS, sales order, purchases, physical stock, link and scan screens (dbClass.GetMeterial):
--- one barcode/batch with its rates, tax, discount and its stock at LID. ST 1 (selling) finds
--- active materials only; CrQty is the quantity being entered.
+-- one barcode/batch with its rates, tax, discount and its stock at LID (LID 0, as physical stock
+-- passes it: over all locations). ST 1 (selling) finds active materials only; CrQty is the
+-- quantity being entered.
 DROP PROCEDURE IF EXISTS GetMeterial //
 CREATE PROCEDURE GetMeterial(IN M_TRID INT, IN LID INT, IN ST INT, IN CrQty DECIMAL(18,3))
 BEGIN
-    SELECT v.*, IFNULL(s.S_Quantity, 0) AS S_Quantity
-    FROM V_Material v LEFT JOIN M_Stock s ON s.M_TRID = v.M_TRID AND s.LID = LID
+    SELECT v.*, IFNULL((SELECT SUM(s.S_Quantity) FROM M_Stock s WHERE s.M_TRID = v.M_TRID AND (LID = 0 OR s.LID = LID)), 0) AS S_Quantity
+    FROM V_Material v
     WHERE v.M_TRID = M_TRID AND (IFNULL(ST, 0) = 0 OR v.Status = 'A');
 END //
 

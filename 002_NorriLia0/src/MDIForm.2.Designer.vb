@@ -36,6 +36,8 @@ Partial Class MDIForm
     Friend WithEvents RibbonGalleryBarItem1 As DevExpress.XtraBars.RibbonGalleryBarItem
     Friend WithEvents GalleryDropDown1 As DevExpress.XtraBars.Ribbon.GalleryDropDown
     Friend WithEvents barbtnmaterialmaster As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents barbtnLinkRetailProduct As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents barbtnScanProduct As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents barbtnunitmaster As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents bbtnSuppiler As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents barbtnCustomerProfile As DevExpress.XtraBars.BarButtonItem

@@ -8,6 +8,7 @@ Partial Class MDIForm
     Friend WithEvents btnPOSSetting As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents barbtnpos As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents barbtnSalesOrder As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents barbtnLock As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents RibbonPageGroup7 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
     Friend WithEvents BarbtnTaxmaster As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents barbtnheadermaster As DevExpress.XtraBars.BarButtonItem

@@ -17,6 +17,8 @@ Partial Public Class MDIForm
             Me.barbtnemployeeprofile.Enabled = False
             Me.barbtnemployeerights.Enabled = False
             Me.barbtnmaterialmaster.Enabled = False
+            Me.barbtnLinkRetailProduct.Enabled = False
+            Me.barbtnScanProduct.Enabled = False
             Me.barbtnunitmaster.Enabled = False
             Me.barbtnCustomerProfile.Enabled = False
             Me.barbtncustomerpoint.Enabled = False
@@ -35,6 +37,7 @@ Partial Public Class MDIForm
             Me.btnPOSSetting.Enabled = False
             Me.barbtnpos.Enabled = False
             Me.barbtnSalesOrder.Enabled = False
+            Me.barbtnLock.Enabled = False
             Me.barbtnSalesMasterRpt.Enabled = False
             Me.barbtnsalesreport.Enabled = False
             Me.barbtnSalessummary.Enabled = False
@@ -82,6 +85,8 @@ Partial Public Class MDIForm
                     Case "empolyee qualification"
                     Case "material master"
                         Me.barbtnmaterialmaster.Enabled = True
+                        Me.barbtnLinkRetailProduct.Enabled = True
+                        Me.barbtnScanProduct.Enabled = True
                     Case "unit master"
                         Me.barbtnunitmaster.Enabled = True
                     Case "supplier profile"
@@ -127,6 +132,7 @@ Partial Public Class MDIForm
                     Case "pos"
                         Me.barbtnpos.Enabled = True
                         Me.barbtnSalesOrder.Enabled = True
+                        Me.barbtnLock.Enabled = True
                     Case "sales master report"
                         Me.barbtnSalesMasterRpt.Enabled = True
                     Case "sales report"
@@ -195,6 +201,19 @@ Partial Public Class MDIForm
     Private Sub barbtnSalesOrder_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles barbtnSalesOrder.ItemClick
         ' The quotation screen opens on its own, as the POS sale screen does.
         SalesOrder.Show()
+    End Sub
+
+    Private Sub barbtnLinkRetailProduct_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles barbtnLinkRetailProduct.ItemClick
+        frmLinkRetailProduct.Show()
+    End Sub
+
+    Private Sub barbtnScanProduct_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles barbtnScanProduct.ItemClick
+        frmScanProduct.Show()
+    End Sub
+
+    Private Sub barbtnLock_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles barbtnLock.ItemClick
+        ' The lock screen covers the main window until Log In (the POS login) or Log Out.
+        frmlock.ShowDialog()
     End Sub
 
     Private Sub barbtncalcSettings_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles barbtncalcSettings.ItemClick

@@ -25,6 +25,8 @@ Partial Class MDIForm
         Me.RibbonGalleryBarItem1 = New DevExpress.XtraBars.RibbonGalleryBarItem()
         Me.GalleryDropDown1 = New DevExpress.XtraBars.Ribbon.GalleryDropDown(Me.components)
         Me.barbtnmaterialmaster = New DevExpress.XtraBars.BarButtonItem()
+        Me.barbtnLinkRetailProduct = New DevExpress.XtraBars.BarButtonItem()
+        Me.barbtnScanProduct = New DevExpress.XtraBars.BarButtonItem()
         Me.barbtnunitmaster = New DevExpress.XtraBars.BarButtonItem()
         Me.bbtnSuppiler = New DevExpress.XtraBars.BarButtonItem()
         Me.barbtnCustomerProfile = New DevExpress.XtraBars.BarButtonItem()
@@ -49,6 +51,7 @@ Partial Class MDIForm
         Me.btnPOSSetting = New DevExpress.XtraBars.BarButtonItem()
         Me.barbtnpos = New DevExpress.XtraBars.BarButtonItem()
         Me.barbtnSalesOrder = New DevExpress.XtraBars.BarButtonItem()
+        Me.barbtnLock = New DevExpress.XtraBars.BarButtonItem()
         Me.BarbtnTaxmaster = New DevExpress.XtraBars.BarButtonItem()
         Me.barbtnheadermaster = New DevExpress.XtraBars.BarButtonItem()
         Me.barbtnLedgerEntry = New DevExpress.XtraBars.BarButtonItem()
@@ -207,10 +210,10 @@ Partial Class MDIForm
         '
         '
         Me.RibbonControl.ExpandCollapseItem.Id = 0
-        Me.RibbonControl.Items.AddRange(New DevExpress.XtraBars.BarItem() {Me.RibbonControl.ExpandCollapseItem, Me.BarStaticItemcompanyName, Me.TxtLoactionName, Me.txtSoftwareversion, Me.txttimer, Me.BarStaticItem5, Me.BarStaticItem6, Me.bbtnmypos, Me.BarButtonItem1, Me.barbtnemployeeprofile, Me.barbtnemployeerights, Me.bbtnMenuRights, Me.BarButtonItem4, Me.BarButtonItem5, Me.RibbonGalleryBarItem1, Me.barbtnmaterialmaster, Me.barbtnunitmaster, Me.bbtnSuppiler, Me.barbtnCustomerProfile, Me.btnBarCompanyProfile, Me.barbtnlocationMaster, Me.BarLinkContainerItem1, Me.barbtnbrand, Me.barbtncategory, Me.barbtnPurchaseorder, Me.BarButtonItem14, Me.BarButtonItem15, Me.BarLinkContainerItem3, Me.bbtnPurchase, Me.barbtnPurchaseMasterrepot, Me.barbtnbillnosettings, Me.barbtnStockTransfer, Me.BarButtonItem19, Me.BarButtonItem20, Me.bbtntaxmaster, Me.BarbtnBillcounter, Me.btnPOSSetting, Me.barbtnpos, Me.barbtnSalesOrder, Me.BarbtnTaxmaster, Me.barbtnheadermaster, Me.barbtnLedgerEntry, Me.barbtnLedgerReport, Me.barbtnDaybook, Me.bbtnCountry, Me.bbtnstate, Me.bbtnlocation, Me.barbtncustomerpoint, Me.barbtncalcSettings, Me.barbtnPhyiscalStock, Me.barbtnPaymentReceipt, Me.btnJournalReport, Me.barbtntrailbalance, Me.barbtnMigrate, Me.barbtnshiftclose, Me.barbtnDualScreen, Me.barbtnBackup, Me.barbtnResend, Me.barbtnGRN, Me.barbtnSalesMasterRpt, Me.barbtnsalesreport, Me.barbtnSalessummary, Me.BarbtnProfit, Me.barpaymodereport, Me.barbtnoveralldayend, Me.BarButtonItem2, Me.barbtnCutomerbill, Me.BarbtnStockRpt, Me.barbtnOverallStock, Me.barbtnPurchaseDetailsreport, Me.barbtnageingstock, Me.barbtncreadisales, Me.BarButtonItem6, Me.BarBtnMaterialLabel, Me.BarbtnBarcodeDesigner, Me.barusername})
+        Me.RibbonControl.Items.AddRange(New DevExpress.XtraBars.BarItem() {Me.RibbonControl.ExpandCollapseItem, Me.BarStaticItemcompanyName, Me.TxtLoactionName, Me.txtSoftwareversion, Me.txttimer, Me.BarStaticItem5, Me.BarStaticItem6, Me.bbtnmypos, Me.BarButtonItem1, Me.barbtnemployeeprofile, Me.barbtnemployeerights, Me.bbtnMenuRights, Me.BarButtonItem4, Me.BarButtonItem5, Me.RibbonGalleryBarItem1, Me.barbtnmaterialmaster, Me.barbtnLinkRetailProduct, Me.barbtnScanProduct, Me.barbtnunitmaster, Me.bbtnSuppiler, Me.barbtnCustomerProfile, Me.btnBarCompanyProfile, Me.barbtnlocationMaster, Me.BarLinkContainerItem1, Me.barbtnbrand, Me.barbtncategory, Me.barbtnPurchaseorder, Me.BarButtonItem14, Me.BarButtonItem15, Me.BarLinkContainerItem3, Me.bbtnPurchase, Me.barbtnPurchaseMasterrepot, Me.barbtnbillnosettings, Me.barbtnStockTransfer, Me.BarButtonItem19, Me.BarButtonItem20, Me.bbtntaxmaster, Me.BarbtnBillcounter, Me.btnPOSSetting, Me.barbtnpos, Me.barbtnSalesOrder, Me.barbtnLock, Me.BarbtnTaxmaster, Me.barbtnheadermaster, Me.barbtnLedgerEntry, Me.barbtnLedgerReport, Me.barbtnDaybook, Me.bbtnCountry, Me.bbtnstate, Me.bbtnlocation, Me.barbtncustomerpoint, Me.barbtncalcSettings, Me.barbtnPhyiscalStock, Me.barbtnPaymentReceipt, Me.btnJournalReport, Me.barbtntrailbalance, Me.barbtnMigrate, Me.barbtnshiftclose, Me.barbtnDualScreen, Me.barbtnBackup, Me.barbtnResend, Me.barbtnGRN, Me.barbtnSalesMasterRpt, Me.barbtnsalesreport, Me.barbtnSalessummary, Me.BarbtnProfit, Me.barpaymodereport, Me.barbtnoveralldayend, Me.BarButtonItem2, Me.barbtnCutomerbill, Me.BarbtnStockRpt, Me.barbtnOverallStock, Me.barbtnPurchaseDetailsreport, Me.barbtnageingstock, Me.barbtncreadisales, Me.BarButtonItem6, Me.BarBtnMaterialLabel, Me.BarbtnBarcodeDesigner, Me.barusername})
         Me.RibbonControl.Location = New System.Drawing.Point(0, 0)
         Me.RibbonControl.Margin = New System.Windows.Forms.Padding(3, 4, 3, 4)
-        Me.RibbonControl.MaxItemId = 96
+        Me.RibbonControl.MaxItemId = 99
         Me.RibbonControl.Name = "RibbonControl"
         Me.RibbonControl.Pages.AddRange(New DevExpress.XtraBars.Ribbon.RibbonPage() {Me.RibbonPage1, Me.RibbonPage2, Me.RibbonPage3, Me.RibbonPage4, Me.RibbonPage5})
         Me.RibbonControl.Size = New System.Drawing.Size(1533, 144)
@@ -328,6 +331,18 @@ Partial Class MDIForm
         Me.barbtnmaterialmaster.Id = 31
         Me.barbtnmaterialmaster.LargeGlyph = My.Resources.Resources.process_add
         Me.barbtnmaterialmaster.Name = "barbtnmaterialmaster"
+        '
+        'barbtnLinkRetailProduct
+        '
+        Me.barbtnLinkRetailProduct.Caption = "Link Retail Product"
+        Me.barbtnLinkRetailProduct.Id = 96
+        Me.barbtnLinkRetailProduct.Name = "barbtnLinkRetailProduct"
+        '
+        'barbtnScanProduct
+        '
+        Me.barbtnScanProduct.Caption = "Scan Product"
+        Me.barbtnScanProduct.Id = 97
+        Me.barbtnScanProduct.Name = "barbtnScanProduct"
         '
         'barbtnunitmaster
         '
@@ -508,6 +523,12 @@ Partial Class MDIForm
         Me.barbtnSalesOrder.Caption = "Sales Order"
         Me.barbtnSalesOrder.Id = 95
         Me.barbtnSalesOrder.Name = "barbtnSalesOrder"
+        '
+        'barbtnLock
+        '
+        Me.barbtnLock.Caption = "Lock"
+        Me.barbtnLock.Id = 98
+        Me.barbtnLock.Name = "barbtnLock"
         '
         'BarbtnTaxmaster
         '
@@ -821,6 +842,8 @@ Partial Class MDIForm
         'RibbonPageGroup3
         '
         Me.RibbonPageGroup3.ItemLinks.Add(Me.barbtnmaterialmaster)
+        Me.RibbonPageGroup3.ItemLinks.Add(Me.barbtnLinkRetailProduct)
+        Me.RibbonPageGroup3.ItemLinks.Add(Me.barbtnScanProduct)
         Me.RibbonPageGroup3.ItemLinks.Add(Me.bbtnSuppiler)
         Me.RibbonPageGroup3.ItemLinks.Add(Me.barbtnCustomerProfile)
         Me.RibbonPageGroup3.ItemLinks.Add(Me.bbtntaxmaster)
@@ -902,6 +925,7 @@ Partial Class MDIForm
         '
         Me.RibbonPageGroup7.ItemLinks.Add(Me.barbtnpos)
         Me.RibbonPageGroup7.ItemLinks.Add(Me.barbtnSalesOrder)
+        Me.RibbonPageGroup7.ItemLinks.Add(Me.barbtnLock)
         Me.RibbonPageGroup7.ItemLinks.Add(Me.barbtnSalesMasterRpt)
         Me.RibbonPageGroup7.ItemLinks.Add(Me.barbtnsalesreport)
         Me.RibbonPageGroup7.ItemLinks.Add(Me.barbtnSalessummary)

@@ -285,12 +285,12 @@ Module MGeneral
 
     ''' <summary>
     ''' Splits typed text into quantity and code at the split character (qty*code, or code*qty when
-    ''' the quantity is set to stand at the end). Text without it is one of that code.
+    ''' the quantity is set to stand at the end). Text without it keeps the quantity the caller
+    ''' holds (1, or a star item's typed quantity).
     ''' </summary>
     Public Sub SplitManualQty(ByVal search As String, ByRef qty As Decimal, ByRef barcode As String)
         Dim sep = If(String.IsNullOrEmpty(POSSettings.BarcodeSplitChar), "*", POSSettings.BarcodeSplitChar)
         Dim at = search.IndexOf(sep, StringComparison.Ordinal)
-        qty = 1
         barcode = search.Trim()
         If at < 0 Then Return
         Dim first = search.Substring(0, at).Trim(), last = search.Substring(at + sep.Length).Trim()

@@ -22,7 +22,7 @@ Partial Public Class Sale
         Try
 
             Dim SalesAmount As Decimal = 0.0
-            Dim Qty As Integer = 0.0
+            Dim Qty As Decimal = 0.0
             Dim DiscountValue As Decimal = 0.0
             Dim SalesValue As Decimal = 0.0
             Dim TaxValue As Decimal = 0.0

@@ -63,7 +63,9 @@ Partial Public Class SalesOrder
                 sno = sno + 1
                 dr("SNo") = sno
 
-                If DiscountAddTax(Convert.ToDecimal(dr("SalesRate")), Convert.ToDecimal(dr("DiscPer")), Convert.ToDecimal(dr("STaxAmt")), dr("TaxType"), SalesValue, TaxValue, DiscountValue, ErrorMsg) = False Then
+                ' Each pass starts from Rate, the rate the item was added at, so working the totals
+                ' out again never takes the discount or adds the tax twice.
+                If DiscountAddTax(Convert.ToDecimal(dr("Rate")), Convert.ToDecimal(dr("DiscPer")), Convert.ToDecimal(dr("STaxAmt")), dr("TaxType"), SalesValue, TaxValue, DiscountValue, ErrorMsg) = False Then
 
                     Return False
 

@@ -42,12 +42,54 @@ Public Class clsDotMatrixPrinter
         End Try
     End Function
 
+    ''' <summary>
+    ''' A bill or quotation as a till prints it, from the master (table 0) and its lines (table 1):
+    ''' shop, location and title; number, date, cashier and customer; one line per item (name,
+    ''' quantity, rate, amount); gross, discount, tax, net, paid and change.
+    ''' </summary>
+    Private Shared Function TillBill(ByVal ds As DataSet, ByVal name As String, ByVal title As String, ByVal numberLabel As String, ByRef ErrorMsg As String) As Boolean
+        Try
+            Dim m = ds.Tables(0).Rows(0)
+            Dim num = Function(v As Object) If(IsDBNull(v), 0D, CDec(v))
+            Dim rule = New String("-"c, Width)
+            Dim sb As New Text.StringBuilder
+            For Each t In {Convert.ToString(m("CompanyName")), Convert.ToString(m("LocationName")), title}
+                sb.AppendLine(t.PadLeft((Width + t.Length) \ 2))
+            Next
+            sb.AppendLine(rule)
+            sb.AppendLine(numberLabel.PadRight(9) & ": " & Convert.ToString(m("Sal_BillNo")))
+            sb.AppendLine("Date".PadRight(9) & ": " & Format(m("Sal_Date"), "dd/MM/yyyy HH:mm"))
+            sb.AppendLine("Cashier".PadRight(9) & ": " & Convert.ToString(m("Cashier")))
+            sb.AppendLine("Customer".PadRight(9) & ": " & Convert.ToString(m("HEAD_NAME")))
+            sb.AppendLine(rule)
+            sb.AppendLine("Item".PadRight(16) & "Qty".PadLeft(8) & "Rate".PadLeft(8) & "Amount".PadLeft(8))
+            For Each r As DataRow In ds.Tables(1).Rows
+                sb.AppendLine(Left(Convert.ToString(r("MaterialName")), 15).PadRight(16) & Format(num(r("Quantity")), "0.000").PadLeft(8) &
+                              Format(num(r("SalesRate")), "0.00").PadLeft(8) & Format(num(r("TotalSales")), "0.00").PadLeft(8))
+            Next
+            sb.AppendLine(rule)
+            Dim total = Sub(label As String, value As Decimal) sb.AppendLine(label.PadRight(Width - 12) & Format(value, "0.00").PadLeft(12))
+            total("Gross", num(m("GrossAmt")))
+            total("Discount", num(m("Sal_DisAmt")))
+            total("Tax", num(m("Taxamountinclu")) + num(m("Taxamountexclu")))
+            total("Net", num(m("Sal_NetAmt")))
+            total("Paid", num(m("Sal_GivenAmt")))
+            total("Change", num(m("Sal_BalanceAmt")))
+            sb.AppendLine(rule)
+            IO.File.WriteAllText(ReportFile(name), sb.ToString())
+            Return True
+        Catch ex As Exception
+            ErrorMsg = ex.Message
+            Return False
+        End Try
+    End Function
+
     Public Function DotMaxtrixBillDesing(ByVal ds As DataSet, ByVal header As String, ByRef ErrorMsg As String) As Boolean
-        Return Design(ds, "DotMatrix_billing", If(header = "", "BILL", header), ErrorMsg)
+        Return TillBill(ds, "DotMatrix_billing", If(header = "", "BILL", header), "Bill No", ErrorMsg)
     End Function
 
     Public Function DotMaxtrixBillDesingQuote(ByVal ds As DataSet, ByVal header As String, ByRef ErrorMsg As String) As Boolean
-        Return Design(ds, "DotMatrix_billingQuote", If(header = "", "QUOTATION", header), ErrorMsg)
+        Return TillBill(ds, "DotMatrix_billingQuote", If(header = "", "QUOTATION", header), "Quote No", ErrorMsg)
     End Function
 
     ''' <summary>Mode "F" lays out the copy that is mailed, any other the printed one.</summary>

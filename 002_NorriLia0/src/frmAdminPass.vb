@@ -10,12 +10,13 @@ Public Class frmAdminPass
     Dim _mode As AdminPassMode = AdminPassMode.ItemDelete
 
     ''' <summary>
-    ''' The mode names the action in the title. The password field is emptied first, so an earlier
-    ''' password is never offered again.
+    ''' The mode names the action in the title. The password field and the earlier answer are
+    ''' cleared first, so an earlier password is never offered or taken again.
     ''' </summary>
     Friend Overloads Sub ShowDialog(ByVal mode As AdminPassMode)
         _mode = mode
         txtPassword.EditValue = Nothing
+        Me.DialogResult = Windows.Forms.DialogResult.None
         If _mode = AdminPassMode.CashDrawer Then
             Me.Text = "Admin Password - Cash Drawer"
         Else

@@ -148,10 +148,10 @@ Public Class PosTests
         view.FocusedRowHandle = Enumerable.Range(0, view.RowCount).First(Function(i) CInt(view.GetRowCellValue(i, "M_TRID")) = id)
     End Sub
 
-    ''' <summary>The bill this test saved last: the one printed last (its Sal_ID is on the print).</summary>
+    ''' <summary>The bill this test saved last: the one printed last (its number is on the print).</summary>
     Private Shared Function LastBill() As DataRow
-        Dim id = Text.RegularExpressions.Regex.Match(If(DevExpress.XtraPrinting.TextPrinter.LastPrintedText, ""), "Sal_ID : (\d+)").Groups(1).Value
-        Return Query("SELECT * FROM SalesMaster WHERE Sal_ID = " & id).Rows(0)
+        Dim no = Text.RegularExpressions.Regex.Match(If(DevExpress.XtraPrinting.TextPrinter.LastPrintedText, ""), "Bill No  : (\S+)").Groups(1).Value
+        Return Query("SELECT * FROM SalesMaster WHERE Sal_BillNo = '" & no & "' ORDER BY Sal_ID DESC LIMIT 1").Rows(0)
     End Function
 
     Private Shared Function Stock(id As Integer) As Decimal
@@ -214,8 +214,8 @@ Public Class PosTests
         Assert.Equal("1:51.80", Scalar("SELECT GROUP_CONCAT(CONCAT(PMO_ID, ':', Amount)) FROM SalesPayment WHERE Sal_ID = " & bill("Sal_ID")))
         Assert.Equal(soapStock - 3D, Stock(soapId))
         Assert.Equal(riceStock - 1D, Stock(riceId))
-        Assert.Contains("Sal_BillNo : " & bill("Sal_BillNo").ToString(), DevExpress.XtraPrinting.TextPrinter.LastPrintedText)
-        Assert.Contains("Sal_NetAmt : 51.80", DevExpress.XtraPrinting.TextPrinter.LastPrintedText)
+        Assert.Contains("Bill No  : " & bill("Sal_BillNo").ToString(), DevExpress.XtraPrinting.TextPrinter.LastPrintedText)
+        Assert.Matches("Net +51.80", DevExpress.XtraPrinting.TextPrinter.LastPrintedText)
         ' A new bill: no lines, the next number.
         Assert.Equal(0, Lines(sale).Rows.Count)
         Assert.NotEqual(billNo, CStr(sale.VGridControl1.GetCellValue(sale.editorRowInvoiceNumber, 1)))
@@ -418,7 +418,7 @@ Public Class PosTests
             list.GridViewBill.FocusedRowHandle = Enumerable.Range(0, list.GridViewBill.RowCount).First(Function(i) CInt(list.GridViewBill.GetRowCellValue(i, "Sal_ID")) = CInt(bill("Sal_ID")))
             DevExpress.XtraPrinting.TextPrinter.LastPrintedText = ""
             Assert.Empty(MessagesOf(AddressOf list.btnPrint.PerformClick))
-            Assert.Contains("Sal_BillNo : " & bill("Sal_BillNo").ToString(), DevExpress.XtraPrinting.TextPrinter.LastPrintedText)
+            Assert.Contains("Bill No  : " & bill("Sal_BillNo").ToString(), DevExpress.XtraPrinting.TextPrinter.LastPrintedText)
         Finally
             list.Close()
         End Try

@@ -117,7 +117,7 @@ Public Class SalesOrderTests
         Dim saved = Query("SELECT * FROM SalesQuoteMaster WHERE Sal_BillNo = '" & quoteNo & "'").Rows(0)
         Assert.Equal({"45.00", "2", "SQ", "A"}, {saved("Sal_NetAmt").ToString(), saved("Sa_NoItem").ToString(), saved("Sal_Type").ToString(), saved("Sal_Status").ToString()})
         Assert.Equal("SO TEST INK:1.000:25.00|SO TEST PEN:2.000:20.00", Items("SalesQuoteItems", saved("Sal_ID")))
-        Assert.Contains("Sal_BillNo : " & quoteNo, DevExpress.XtraPrinting.TextPrinter.LastPrintedText)
+        Assert.Contains("Quote No : " & quoteNo, DevExpress.XtraPrinting.TextPrinter.LastPrintedText)
         Assert.Equal(100D, Stock(pen))
         Assert.NotEqual(quoteNo, CStr(quote.VGridControl1.GetCellValue(quote.editorRowInvoiceNumber, 1)))
 
@@ -132,7 +132,7 @@ Public Class SalesOrderTests
         Dialogs(AddressOf quote.btnSave.PerformClick, Sub(f) Answer(f, 0))
         Assert.Equal(55D, CDec(Scalar("SELECT Sal_NetAmt FROM SalesQuoteMaster WHERE Sal_ID = " & saved("Sal_ID").ToString())))
         Assert.Equal("SO TEST INK:1.000:25.00|SO TEST PEN:3.000:30.00", Items("SalesQuoteItems", saved("Sal_ID")))
-        Assert.Contains("Sal_NetAmt : 55.00", DevExpress.XtraPrinting.TextPrinter.LastPrintedText)
+        Assert.Matches("Net +55.00", DevExpress.XtraPrinting.TextPrinter.LastPrintedText)
         quote.Close()
 
         ' The POS takes the quotation into a bill; saved, the bill holds its lines and the quotation is released.
