@@ -1,10 +1,61 @@
 ''' <summary>
-''' The "Ledger Report" window that the main menu's and the POS Ledger Report item opens. Its callers only show it.
+''' The "Ledger Report" window that the main menu's and the POS Ledger Report item opens: one ledger
+''' head's entries of a date range after its opening balance, with the running balance
+''' (LedgerReport_rpt). The heads are the accounts of the ledger entry screen (LoadAC).
 ''' </summary>
 Public Class frmLedgerReport
-    Inherits DevExpress.XtraEditors.XtraForm
+    Private _dataSet As DataSet
+    Dim clsdb As New dbClass
+    Dim caption As String = "Ledger Report"
+    Dim Errstr As String = String.Empty
 
-    Public Sub New()
-        Text = "Ledger Report"
+    ''' <summary>
+    ''' Fills the grid; returns False with ErrorMsg set (and the grid emptied) when nothing is found
+    ''' (no head chosen included) or the query throws.
+    ''' </summary>
+    Private Function Getdata(ByRef ErrorMsg As String) As Boolean
+        Dim WaitDlg As New DevExpress.Utils.WaitDialogForm
+        Try
+            WaitDlg.Caption = "Searching..."
+            Dim para(3) As SqlClient.SqlParameter
+            para(0) = New SqlClient.SqlParameter("@HEAD_ID", barcmbledger.EditValue)
+            para(1) = New SqlClient.SqlParameter("@frmdate", barfromdate.EditValue)
+            para(2) = New SqlClient.SqlParameter("@todate", bartodate.EditValue)
+            para(3) = New SqlClient.SqlParameter("@COID", G_COID)
+            _dataSet = clsdb._sqlDataAdapter("[LedgerReport_rpt]", para)
+            If _dataSet.Tables(0).Rows.Count > 0 Then
+                GridControl1.DataSource = _dataSet.Tables(0)
+                Return True
+            Else
+                GridControl1.DataSource = Nothing
+                ErrorMsg = "No Record Found"
+                Return False
+            End If
+        Catch ex As Exception
+            ErrorMsg = ex.Message
+            Return False
+        Finally
+            WaitDlg.Close()
+        End Try
+    End Function
+
+    Private Sub frmLedgerReport_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        Try
+            Dim para(0) As SqlClient.SqlParameter
+            para(0) = New SqlClient.SqlParameter("@COID", G_COID)
+            RepositoryItemLookUpEdit1.DataSource = clsdb._sqlDataAdapter("LoadAC", para).Tables(0)
+            barfromdate.EditValue = Now.Date
+            bartodate.EditValue = Now.Date
+        Catch ex As Exception
+            MDIForm.AlertControl1.Show(Me, caption, ex.Message, MDIForm.ImageCollection1.Images(0))
+        End Try
+    End Sub
+
+    Private Sub barbtnsearch_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles barbtnsearch.ItemClick
+        If Getdata(Errstr) = False Then
+            MDIForm.AlertControl1.Show(Me, caption, Errstr, MDIForm.ImageCollection1.Images(0))
+        Else
+            MDIForm.AlertControl1.Show(Me, caption, _dataSet.Tables(0).Rows.Count & " Record Found", MDIForm.ImageCollection1.Images(1))
+        End If
     End Sub
 End Class

@@ -1,10 +1,45 @@
 ''' <summary>
-''' The "Stock Report" window that the main menu's Stock Report item opens. Its callers only show it.
+''' The "Stock Report" window that the main menu's Stock Report item opens: the stock of each
+''' material at each location (Stock_rpt).
 ''' </summary>
 Public Class frmStock_rpt
-    Inherits DevExpress.XtraEditors.XtraForm
+    Private _dataSet As DataSet
+    Dim clsdb As New dbClass
+    Dim caption As String = "Stock Report"
+    Dim Errstr As String = String.Empty
 
-    Public Sub New()
-        Text = "Stock Report"
+    ''' <summary>
+    ''' Fills the grid; returns False with ErrorMsg set (and the grid emptied) when nothing is found
+    ''' or the query throws.
+    ''' </summary>
+    Private Function Getdata(ByRef ErrorMsg As String) As Boolean
+        Dim WaitDlg As New DevExpress.Utils.WaitDialogForm
+        Try
+            WaitDlg.Caption = "Searching..."
+            Dim para(0) As SqlClient.SqlParameter
+            para(0) = New SqlClient.SqlParameter("@COID", G_COID)
+            _dataSet = clsdb._sqlDataAdapter("[Stock_rpt]", para)
+            If _dataSet.Tables(0).Rows.Count > 0 Then
+                GridControl1.DataSource = _dataSet.Tables(0)
+                Return True
+            Else
+                GridControl1.DataSource = Nothing
+                ErrorMsg = "No Record Found"
+                Return False
+            End If
+        Catch ex As Exception
+            ErrorMsg = ex.Message
+            Return False
+        Finally
+            WaitDlg.Close()
+        End Try
+    End Function
+
+    Private Sub barbtnsearch_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles barbtnsearch.ItemClick
+        If Getdata(Errstr) = False Then
+            MDIForm.AlertControl1.Show(Me, caption, Errstr, MDIForm.ImageCollection1.Images(0))
+        Else
+            MDIForm.AlertControl1.Show(Me, caption, _dataSet.Tables(0).Rows.Count & " Record Found", MDIForm.ImageCollection1.Images(1))
+        End If
     End Sub
 End Class
