@@ -26,7 +26,7 @@ Public Class Issue17Tests
     ''' Once per run, after removing what earlier runs saved: customers R17C1 (opening 100 Dr) and R17C2
     ''' (Customer_Insert); on Day a receipt of 30 from R17C1 into cash (journalPayment) and a journal of
     ''' 50 from R17C2 to R17C1 (journalPayment2); a purchase of 10 tea at 4, 2 jam at 30 and 5 salt at 2
-    ''' (Purchase_Insert); bills R17-1 of R17C1 (3 tea, 24) and R17-2 (1 tea, 1 jam: 48) (Sales_Insert).
+    ''' (Purchase_Insert); cash bills R17-1 of R17C1 (3 tea, 24) and R17-2 (1 tea, 1 jam: 48) (Sales_Insert).
     ''' </summary>
     Private Shared Sub Saved()
         Install("1")
@@ -48,7 +48,7 @@ Public Class Issue17Tests
         Dim err = ""
         Dim heads As New List(Of Integer)
         For Each c In {({"R17C1", "R17 Customer One", 100D}), ({"R17C2", "R17 Customer Two", 0D})}
-            db._sqlDataAdapter("[Customer_Insert]", P("@CU_Code", c(0), "@CU_CustomerName", c(1), "@AMOUNT", c(2), "@DR_CR", "DR", "@COID", 1))
+            db._sqlDataAdapter("[Customer_Insert]", P("@CU_Code", c(0), "@CU_CustomerName", c(1), "@CU_MobileNo", "9000000017", "@AMOUNT", c(2), "@DR_CR", "DR", "@COID", 1))
             heads.Add(CInt(Scalar("SELECT HEAD_ID FROM M_Customer WHERE CU_Code = '" & c(0) & "'")))
         Next
         Assert.True(db._ExecuteNonQuery("[journalPayment]", P("@Customer", heads(0) & ":received:30:0:0:]", "@ENTRY_DATE", Day, "@COID", 1, "@HEAD_ID", 7,
@@ -58,10 +58,11 @@ Public Class Issue17Tests
         Assert.True(db._ExecuteNonQuery("[Purchase_Insert]", P("@GRNNo", "R17GRN1", "@BillNo", "SUP-17", "@PurchaseDate", Day, "@SID", DBNull.Value,
             "@Customer", ids(0) & ":4:1:0:0:4:0:1:0:0:0:40:10:4:0.00/0.00:]" & ids(1) & ":30:1:0:0:30:0:1:0:0:0:60:2:30:0.00/0.00:]" & ids(2) & ":2:1:0:0:2:0:1:0:0:0:10:5:2:0.00/0.00:]",
             "@Paymodetxt", "1:110:]", "@totAmount", 110D, "@COID", 1, "@BillAmount", 110D, "@GivenTotal", 110D, "@GRNDate", Day, "@USID", 1), err), err)
-        For Each bill In {({ids(0) & ":3:8:8:0:0:0:1:24:AP:0:TEST R17 TEA:]", 24D, "R17-1", "R17C1"}),
-                          ({ids(0) & ":1:8:8:0:0:0:1:8:AP:0:TEST R17 TEA:]" & ids(1) & ":1:40:40:0:0:0:1:40:AP:0:TEST R17 JAM:]", 48D, "R17-2", "CU000"})}
-            db._sqlDataAdapter("[Sales_Insert]", P("@Sal_BillNo", bill(2), "@Sal_TotAmt", bill(1), "@Sal_NetAmt", bill(1), "@HEADCode", bill(3), "@Sal_UserID", 1,
-                "@Sal_Date", Day.AddHours(10), "@Sal_LID", 1, "@COID", 1, "@Customer", bill(0), "@Paymodetxt", "1:" & bill(1) & ":]", "@Sal_GivenAmt", bill(1)))
+        For Each bill In {({ids(0) & ":3:8:8:0:0:0:1:24:AP:0:TEST R17 TEA:]", 24D, "R17-1", "R17C1", 1, 3}),
+                          ({ids(0) & ":1:8:8:0:0:0:1:8:AP:0:TEST R17 TEA:]" & ids(1) & ":1:40:40:0:0:0:1:40:AP:0:TEST R17 JAM:]", 48D, "R17-2", "CU000", 2, 2})}
+            db._sqlDataAdapter("[Sales_Insert]", P("@Sal_BillNo", bill(2), "@Sa_NoItem", bill(4), "@Sal_Qty", bill(5), "@Sal_TotAmt", bill(1), "@Sal_NetAmt", bill(1),
+                "@HEADCode", bill(3), "@Sal_UserID", 1, "@Sal_Date", Day.AddHours(10), "@Sal_LID", 1, "@COID", 1, "@Customer", bill(0),
+                "@Paymodetxt", "1:" & bill(1) & ":]", "@PaymodeString", "Cash", "@Sal_GivenAmt", bill(1)))
         Next
         _saved = True
     End Sub
@@ -202,7 +203,7 @@ Public Class Issue17Tests
             Assert.Equal({"1 Record Found"}, Search(f, f.barbtnsearch))
             Assert.Equal("R17 Customer One", f.cmbcustomerr.Text)
             Assert.Equal("R17-1", Rows(f.GridControl1).Single()("Sal_BillNo"))
-            Assert.Equal(24D, Total(f.GridColumn4))
+            Assert.Equal({3D, 24D}, {Total(f.GridColumn3), Total(f.GridColumn4)})
         Finally
             f.Close()
         End Try
