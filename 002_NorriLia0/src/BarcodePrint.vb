@@ -1,6 +1,7 @@
 ''' <summary>
 ''' Prints barcode labels for materials on a label printer. The items come as
-''' "M_TRID:count:]" entries; each gets count labels of its name, rate and barcode.
+''' "M_TRID:count:]" entries; each gets count labels of its name, rate and barcode. The labels'
+''' text is also kept in Reports\BarcodeLabels.txt, as the dot-matrix texts are.
 ''' </summary>
 Module BarcodePrint
     Public Function Print2PRN(ByVal items As String, ByVal labelName As String, ByVal printerName As String, ByRef ErrorMsg As String, ByVal packingDate As String, ByVal expireDate As String) As Boolean
@@ -26,6 +27,7 @@ Module BarcodePrint
                 ErrorMsg = "No label to print."
                 Return False
             End If
+            IO.File.WriteAllText(clsDotMatrixPrinter.ReportFile("BarcodeLabels"), labels.ToString())
             Return _cashdraw.RawPrinter.PrintRaw(printerName, labels.ToString())
         Catch ex As Exception
             ErrorMsg = ex.Message

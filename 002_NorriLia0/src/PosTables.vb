@@ -93,6 +93,9 @@ Module PosTables
     Public Function CustomerPoleOpen(ByVal port As IO.Ports.SerialPort, ByRef ErrorMsg As String) As Boolean
         Try
             If Not port.IsOpen Then
+                ' The pole's port is the one saved in COMSettings.xml (frmcustomerpole).
+                Dim name = COMSettings().Rows(0)("PolePort").ToString()
+                If name <> "" Then port.PortName = name
                 ' A display that stops taking data must not hold up the bill.
                 port.WriteTimeout = 500
                 port.Open()
@@ -130,5 +133,31 @@ Module PosTables
         Catch ex As Exception
             ErrorMsg = ex.Message
         End Try
+    End Sub
+
+    ' The serial devices' settings, kept in COMSettings.xml beside the program.
+
+    Private Function COMSettingsFile() As String
+        Return IO.Path.Combine(MGeneral.AppPath, "COMSettings.xml")
+    End Function
+
+    ''' <summary>
+    ''' The one row of COMSettings.xml: Startup (the scale: "A" it sends the weight, "M" the weight is
+    ''' typed, "D" the weighing items are hidden), WeightPort (the scale's serial port) and PolePort
+    ''' (the customer pole's). Sale and SalesOrder read the file at load; without it, "M" and no ports.
+    ''' </summary>
+    Public Function COMSettings() As DataTable
+        Dim t As New DataTable("COMSettings")
+        t.Columns.Add("Startup", GetType(String))
+        t.Columns.Add("WeightPort", GetType(String))
+        t.Columns.Add("PolePort", GetType(String))
+        If IO.File.Exists(COMSettingsFile()) Then t.ReadXml(COMSettingsFile())
+        If t.Rows.Count = 0 Then t.Rows.Add("M", "", "")
+        Return t
+    End Function
+
+    ''' <summary>Writes the settings with their schema, as DataTable.ReadXml in Sale and SalesOrder needs.</summary>
+    Public Sub SaveCOMSettings(ByVal settings As DataTable)
+        settings.WriteXml(COMSettingsFile(), XmlWriteMode.WriteSchema)
     End Sub
 End Module

@@ -128,6 +128,7 @@ Partial Public Class SalesOrder
             readqty = 0
             If dtCOM.Rows.Count > 0 AndAlso dtCOM.Columns.Contains("Startup") AndAlso dtCOM.Rows(0).Item("Startup") = "A" Then
                 If Not SerialPortWeight.IsOpen Then
+                    SerialPortWeight.PortName = dtCOM.Rows(0).Item("WeightPort")
                     SerialPortWeight.ReadTimeout = 2000
                     SerialPortWeight.Open()
                 End If

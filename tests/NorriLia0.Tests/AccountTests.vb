@@ -35,13 +35,12 @@ Public Class AccountTests
     End Function
 
     ''' <summary>
-    ''' shown without the message of the cash drawer, which a saved voucher opens through winspool.drv
-    ''' (missing on this machine: the raw printer reports it and the save goes on).
+    ''' shown, after checking that the cash drawer a saved voucher opens (winspool.drv's stand-in)
+    ''' showed nothing.
     ''' </summary>
     Private Shared Function Drawer(shown As List(Of String)) As List(Of String)
-        Dim raw = shown.Where(Function(m) m.StartsWith("Error occurred: System.DllNotFoundException: winspool")).ToList()
-        Assert.Single(raw)
-        Return shown.Except(raw).ToList()
+        Assert.DoesNotContain(shown, Function(m) m.Contains("winspool"))
+        Return shown
     End Function
 
     ''' <summary>The lines of voucher ref as account:DR:CR, in order, joined by '|'.</summary>

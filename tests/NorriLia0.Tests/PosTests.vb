@@ -116,11 +116,10 @@ Public Class PosTests
                        End Sub)
     End Function
 
-    ''' <summary>The two messages of the raw printer (cash drawer, paper cut) taken out of shown: the rest.</summary>
+    ''' <summary>shown, after checking that the raw printer (cash drawer, paper cut) showed nothing: its stand-in takes the codes.</summary>
     Private Shared Function Drawer(shown As List(Of String)) As List(Of String)
-        Dim raw = shown.Where(Function(m) m.StartsWith("Error occurred: System.DllNotFoundException: winspool")).ToList()
-        Assert.Equal(2, raw.Count)
-        Return shown.Except(raw).ToList()
+        Assert.DoesNotContain(shown, Function(m) m.Contains("winspool"))
+        Return shown
     End Function
 
     ''' <summary>Enter on a pay mode's row puts the balance left on it.</summary>
@@ -202,8 +201,7 @@ Public Class PosTests
         Assert.Equal(51.8D, CDec(sale.txtNetAmount.EditValue))
 
         Dim soapStock = Stock(soapId), riceStock = Stock(riceId)
-        ' After printing, the drawer is opened and the paper cut through winspool.drv, which this
-        ' machine lacks: PrintRaw reports each failure and the bill goes on.
+        ' After printing, the drawer is opened and the paper cut through winspool.drv's stand-in.
         Assert.Empty(Drawer(Pay(sale, AddressOf PayAllCash, 60D)))
 
         Dim bill = LastBill()

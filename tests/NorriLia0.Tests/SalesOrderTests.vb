@@ -145,7 +145,7 @@ Public Class SalesOrderTests
         Assert.Equal("Cash F12", sale.btnSave.Caption)
         Dim lastBill = Scalar("SELECT IFNULL(MAX(Sal_ID), 0) FROM SalesMaster")
         Dim saleShown = Dialogs(AddressOf sale.btnSave.PerformClick, Sub(f) Answer(f, 0))
-        Assert.DoesNotContain(saleShown, Function(m) Not m.Contains("winspool"))
+        Assert.Empty(saleShown)
         Dim bill = Query("SELECT m.* FROM SalesMaster m WHERE m.Sal_ID > " & lastBill.ToString() & " AND EXISTS (SELECT 1 FROM SalesItems i WHERE i.Sal_ID = m.Sal_ID AND i.M_TRID = " & pen & ")").Rows(0)
         Assert.Equal("55.00", bill("Sal_NetAmt").ToString())
         Assert.Equal("SO TEST INK:1.000:25.00|SO TEST PEN:3.000:30.00", Items("SalesItems", bill("Sal_ID")))
