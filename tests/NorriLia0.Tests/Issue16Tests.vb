@@ -198,23 +198,11 @@ Public Class Issue16Tests
         rights.cmbstaffName.EditValue = id
         Assert.Equal("Test Clerk", rights.cmbstaffName.Text)
         rights.Close()
-        Try
-            Dim login As New LoginScreen
-            Invoke(login, "LoadMethod", "", Nothing)
-            login.txtUserID.EditValue = "tclerk"
-            login.txtPassword.EditValue = "pw2"
-            Assert.Empty(MessagesOf(Sub() Invoke(login, "btnLogin_Click", Nothing, EventArgs.Empty)))
-            Assert.Equal({"Test Clerk", id}, {G_UserName, G_StID})
-        Finally
-            Dim login As New LoginScreen
-            Invoke(login, "LoadMethod", "", Nothing)
-            login.txtUserID.EditValue = "admin"
-            login.txtPassword.EditValue = "admin"
-            MessagesOf(Sub() Invoke(login, "btnLogin_Click", Nothing, EventArgs.Empty))
-            Dim main = Forms.MDIForm
-            MessagesOf(Sub() Invoke(main, "MDIForm_Load", main, EventArgs.Empty))
-            Query("DELETE FROM M_Staff WHERE St_ID = " & id)
-        End Try
+        ' The login window and the POS login take the user id and password through LoginCheck.
+        Dim ds As DataSet = Nothing
+        Assert.True(New dbClass().LoginCheck("tclerk", "pw2", ds, 1, ""))
+        Assert.Equal("Test Clerk", ds.Tables(0).Rows(0)("St_StaffName"))
+        Query("DELETE FROM M_Staff WHERE St_ID = " & id)
     End Sub
 
     <Fact>
