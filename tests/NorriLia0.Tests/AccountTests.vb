@@ -4,35 +4,12 @@ Imports NorriLia._0
 ''' credit sales collection and the current outstanding (N41 to N44).</summary>
 Public Class AccountTests
 
-    Private Shared ReadOnly Property Forms As NorriLia._0.My.MyProject.MyForms
-        Get
-            Return NorriLia._0.My.MyProject.Forms
-        End Get
-    End Property
-
     ''' <summary>The state a login leaves: company, location, user, admin settings.</summary>
     Private Shared Sub LoggedIn()
         Install("1")
         G_COID = 1 : G_LID = 1 : G_StID = 1 : G_UserID = "admin"
         AdmApply("")
     End Sub
-
-    ''' <summary>Runs action and returns the text of each alert (the AlertControl stand-in's window) it showed, closing them.</summary>
-    Private Shared Function AlertsOf(action As Action) As List(Of String)
-        Dim before = Application.OpenForms.Cast(Of Form).ToList()
-        action()
-        Dim shown As New List(Of String)
-        For Each f In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Name = "AlertForm" AndAlso Not before.Contains(x)).ToList()
-            shown.Add(f.Controls.OfType(Of Label).First().Text)
-            f.Close()
-        Next
-        Return shown
-    End Function
-
-    Private Shared Function Scalar(sql As String) As Object
-        Dim t = Query(sql)
-        Return If(t.Rows.Count = 0, Nothing, t.Rows(0)(0))
-    End Function
 
     ''' <summary>
     ''' shown, after checking that the cash drawer a saved voucher opens (winspool.drv's stand-in)

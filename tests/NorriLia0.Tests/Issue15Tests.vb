@@ -5,17 +5,6 @@ Imports NorriLia._0
 ''' screens joined to the main window and the printed till bill.</summary>
 Public Class Issue15Tests
 
-    Private Shared ReadOnly Property Forms As NorriLia._0.My.MyProject.MyForms
-        Get
-            Return NorriLia._0.My.MyProject.Forms
-        End Get
-    End Property
-
-    Private Shared Function Scalar(sql As String) As Object
-        Dim t = Query(sql)
-        Return If(t.Rows.Count = 0, Nothing, t.Rows(0)(0))
-    End Function
-
     ''' <summary>A test material (added on the first run), its rate and tax set again, no stock elsewhere, stock 100 at location 1.</summary>
     Private Shared Function Material(barcode As String, rate As Decimal, taxId As Integer) As Integer
         If Scalar("SELECT M_TRID FROM M_MaterialTR WHERE MBarcode = '" & barcode & "'") Is Nothing Then
@@ -40,28 +29,11 @@ Public Class Issue15Tests
         Next
     End Sub
 
-    Private Shared Sub Press(target As Control, key As Keys)
-        target.GetType().GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, {New KeyEventArgs(key)})
-    End Sub
-
     Private Shared Function Scan(search As Control, code As String) As List(Of String)
         Return MessagesOf(Sub()
                               search.Text = code
                               Press(search, Keys.Enter)
                           End Sub)
-    End Function
-
-    ''' <summary>Runs action; each modal window it opens goes to onDialog once; the messages shown are returned.</summary>
-    Private Shared Function Dialogs(action As Action, onDialog As Action(Of Form)) As List(Of String)
-        Dim busy As New HashSet(Of Form)
-        Return MessagesOf(Sub() WithDialogs(action, Sub(f)
-                                                         If Not busy.Add(f) Then Return
-                                                         Try
-                                                             onDialog(f)
-                                                         Finally
-                                                             busy.Remove(f)
-                                                         End Try
-                                                     End Sub))
     End Function
 
     Private Shared Function OpenSale() As Sale

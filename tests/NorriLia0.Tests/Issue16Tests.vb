@@ -4,41 +4,11 @@ Imports NorriLia._0
 ''' <summary>The master screens the main menu opens: unit, brand, category, tax, ledger head and staff (N50 to N55).</summary>
 Public Class Issue16Tests
 
-    Private Shared ReadOnly Property Forms As NorriLia._0.My.MyProject.MyForms
-        Get
-            Return NorriLia._0.My.MyProject.Forms
-        End Get
-    End Property
-
     Private Shared Sub LoggedIn()
         Install("1")
         G_COID = 1 : G_LID = 1 : G_StID = 1 : G_UserID = "admin"
         AdmApply("")
     End Sub
-
-    ''' <summary>Runs action and returns the text of each alert (the AlertControl stand-in's window) it showed, closing them.</summary>
-    Private Shared Function AlertsOf(action As Action) As List(Of String)
-        Dim before = Application.OpenForms.Cast(Of Form).ToList()
-        action()
-        Dim shown As New List(Of String)
-        For Each f In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Name = "AlertForm" AndAlso Not before.Contains(x)).ToList()
-            shown.Add(f.Controls.OfType(Of Label).First().Text)
-            f.Close()
-        Next
-        Return shown
-    End Function
-
-    Private Shared Function RowOf(view As GridView, column As String, value As Object) As Integer
-        For i = 0 To view.RowCount - 1
-            If view.GetDataRow(i)(column).ToString() = value.ToString() Then Return i
-        Next
-        Return -1
-    End Function
-
-    Private Shared Function Scalar(sql As String) As Object
-        Dim t = Query(sql)
-        Return If(t.Rows.Count = 0, Nothing, t.Rows(0)(0))
-    End Function
 
     ''' <summary>Presses a button of a master screen (Save, Update, Delete): the alerts it showed.</summary>
     Private Shared Function Press(button As Button) As List(Of String)

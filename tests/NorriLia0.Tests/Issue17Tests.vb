@@ -7,11 +7,6 @@ Public Class Issue17Tests
     Private Shared ReadOnly Day As New Date(2032, 7, 17)
     Private Shared _saved As Boolean
 
-    Private Shared Function Scalar(sql As String) As Object
-        Dim t = Query(sql)
-        Return If(t.Rows.Count = 0, Nothing, t.Rows(0)(0))
-    End Function
-
     ''' <summary>Procedure parameters as the program builds them (its own SqlClient), from name/value pairs.</summary>
     Private Shared Function P(ParamArray pairs As Object()) As Array
         Dim t = GetType(dbClass).Assembly.GetType("System.Data.SqlClient.SqlParameter")

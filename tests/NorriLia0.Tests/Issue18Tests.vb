@@ -5,17 +5,6 @@ Imports NorriLia._0
 ''' N67), Price Stock Update (N68), Print Barcode (N69) and the till's raw printer (N70).</summary>
 Public Class Issue18Tests
 
-    Private Shared ReadOnly Property Forms As NorriLia._0.My.MyProject.MyForms
-        Get
-            Return NorriLia._0.My.MyProject.Forms
-        End Get
-    End Property
-
-    Private Shared Function Scalar(sql As String) As Object
-        Dim t = Query(sql)
-        Return If(t.Rows.Count = 0, Nothing, t.Rows(0)(0))
-    End Function
-
     ''' <summary>The state a login leaves, and a test material (added on the first run) at 10.00, no tax, 100 in stock; its M_TRID.</summary>
     Private Shared Function LoggedIn(barcode As String, name As String) As Integer
         Install("1")
@@ -37,10 +26,6 @@ Public Class Issue18Tests
         If Forms.Sale.Visible Then Forms.Sale.Close()
         Return Opened(Forms.Sale)
     End Function
-
-    Private Shared Sub Press(editor As Control, key As Keys)
-        editor.GetType().GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(editor, {New KeyEventArgs(key)})
-    End Sub
 
     Private Shared Function Scan(sale As Sale, code As String) As List(Of String)
         Return MessagesOf(Sub()

@@ -6,46 +6,11 @@ Imports NorriLia._0
 ''' scan product and the migration from Excel (N23 to N28).</summary>
 Public Class MaterialTests
 
-    Private Shared ReadOnly Property Forms As NorriLia._0.My.MyProject.MyForms
-        Get
-            Return NorriLia._0.My.MyProject.Forms
-        End Get
-    End Property
-
     ''' <summary>The state a login leaves (company, location, user), with the test materials of earlier runs removed.</summary>
     Private Shared Sub LoggedIn()
         Install("1")
         G_COID = 1 : G_LID = 1 : G_StID = 1 : G_UserID = "admin"
         Query("DELETE s, t, m FROM M_Material m LEFT JOIN M_MaterialTR t ON t.M_ID = m.M_ID LEFT JOIN M_Stock s ON s.M_TRID = t.M_TRID WHERE m.MaterialName LIKE 'TEST MAT%'")
-    End Sub
-
-    ''' <summary>Runs action and returns the text of each alert (the AlertControl stand-in's window) it showed, closing them.</summary>
-    Private Shared Function AlertsOf(action As Action) As List(Of String)
-        Dim before = Application.OpenForms.Cast(Of Form).ToList()
-        action()
-        Dim shown As New List(Of String)
-        For Each f In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Name = "AlertForm" AndAlso Not before.Contains(x)).ToList()
-            shown.Add(f.Controls.OfType(Of Label).First().Text)
-            f.Close()
-        Next
-        Return shown
-    End Function
-
-    Private Shared Function RowOf(view As GridView, column As String, value As Object) As Integer
-        For i = 0 To view.RowCount - 1
-            If view.GetDataRow(i)(column).ToString() = value.ToString() Then Return i
-        Next
-        Return -1
-    End Function
-
-    Private Shared Function Scalar(sql As String) As Object
-        Dim t = Query(sql)
-        Return If(t.Rows.Count = 0, Nothing, t.Rows(0)(0))
-    End Function
-
-    ''' <summary>Presses a key in an editor as a user does (its KeyDown handlers, then the editor's own Enter move).</summary>
-    Private Shared Sub Press(editor As Control, key As Keys)
-        editor.GetType().GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(editor, {New KeyEventArgs(key)})
     End Sub
 
     ''' <summary>A dialog handler that acts once, however often the dialog's messages let the timer tick again.</summary>

@@ -7,12 +7,6 @@ Imports NorriLia._0
 ''' the quick customer, the customer points plan and the search field type (N18 to N22).</summary>
 Public Class PartyTests
 
-    Private Shared ReadOnly Property Forms As NorriLia._0.My.MyProject.MyForms
-        Get
-            Return NorriLia._0.My.MyProject.Forms
-        End Get
-    End Property
-
     ''' <summary>The state a login and the main window's load leave: company, location, user, settings, POS rights.</summary>
     Private Shared Sub LoggedIn()
         Install("1")
@@ -21,30 +15,6 @@ Public Class PartyTests
         ReadPOSSettings(Nothing, Nothing, "")
         Call New dbClass().POSUserRightsReading(G_UserID, "")
     End Sub
-
-    ''' <summary>Runs action and returns the text of each alert (the AlertControl stand-in's window) it showed, closing them.</summary>
-    Private Shared Function AlertsOf(action As Action) As List(Of String)
-        Dim before = Application.OpenForms.Cast(Of Form).ToList()
-        action()
-        Dim shown As New List(Of String)
-        For Each f In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Name = "AlertForm" AndAlso Not before.Contains(x)).ToList()
-            shown.Add(f.Controls.OfType(Of Label).First().Text)
-            f.Close()
-        Next
-        Return shown
-    End Function
-
-    Private Shared Function RowOf(view As GridView, column As String, value As Object) As Integer
-        For i = 0 To view.RowCount - 1
-            If view.GetDataRow(i)(column).ToString() = value.ToString() Then Return i
-        Next
-        Return -1
-    End Function
-
-    Private Shared Function Scalar(sql As String) As Object
-        Dim t = Query(sql)
-        Return If(t.Rows.Count = 0, Nothing, t.Rows(0)(0))
-    End Function
 
     ''' <summary>A country, a state and a route to pick (the masters' tables), made once.</summary>
     Private Shared Function Places() As Integer()

@@ -6,17 +6,6 @@ Imports NorriLia._0
 ''' recent bills, returns, printing, counter close, manual rate and quantity, the customer.</summary>
 Public Class PosTests
 
-    Private Shared ReadOnly Property Forms As NorriLia._0.My.MyProject.MyForms
-        Get
-            Return NorriLia._0.My.MyProject.Forms
-        End Get
-    End Property
-
-    Private Shared Function Scalar(sql As String) As Object
-        Dim t = Query(sql)
-        Return If(t.Rows.Count = 0, Nothing, t.Rows(0)(0))
-    End Function
-
     ''' <summary>A test material (added on the first run), its rates set again, 100 in stock at location 1.</summary>
     Private Shared Function Material(barcode As String, name As String, cost As Decimal, rate As Decimal, taxId As Integer, taxType As Integer, discount As Decimal) As Integer
         If Scalar("SELECT M_TRID FROM M_MaterialTR WHERE MBarcode = '" & barcode & "'") Is Nothing Then
@@ -59,11 +48,6 @@ Public Class PosTests
         Return sale
     End Function
 
-    ''' <summary>Presses a key in an editor as a user does (its KeyDown handlers).</summary>
-    Private Shared Sub Press(editor As Control, key As Keys)
-        editor.GetType().GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(editor, {New KeyEventArgs(key)})
-    End Sub
-
     ''' <summary>Scans a barcode into the search box.</summary>
     Private Shared Function Scan(sale As Sale, code As String) As List(Of String)
         Return MessagesOf(Sub()
@@ -78,22 +62,6 @@ Public Class PosTests
 
     Private Shared Function Line(sale As Sale, id As Integer) As DataRow
         Return Lines(sale).Select("M_TRID = " & id).Single()
-    End Function
-
-    ''' <summary>
-    ''' Runs action; each dialog it opens goes to onDialog (not again while onDialog still runs), and
-    ''' the messages shown are returned (answered with answer, if given).
-    ''' </summary>
-    Private Shared Function Dialogs(action As Action, onDialog As Action(Of Form), Optional answer As DialogResult = DialogResult.None) As List(Of String)
-        Dim busy As New HashSet(Of Form)
-        Return MessagesOf(Sub() WithDialogs(action, Sub(f)
-                                                         If Not busy.Add(f) Then Return
-                                                         Try
-                                                             onDialog(f)
-                                                         Finally
-                                                             busy.Remove(f)
-                                                         End Try
-                                                     End Sub), answer)
     End Function
 
     ''' <summary>Types an amount into a pay mode's row as the cashier does.</summary>

@@ -7,12 +7,6 @@ Imports NorriLia._0
 ''' discounts (frmGRN3), stock transfer and physical stock (N37 to N40).</summary>
 Public Class PurchaseTests
 
-    Private Shared ReadOnly Property Forms As NorriLia._0.My.MyProject.MyForms
-        Get
-            Return NorriLia._0.My.MyProject.Forms
-        End Get
-    End Property
-
     ''' <summary>
     ''' The state a login leaves (company, location, user), with a test supplier and two test materials
     ''' (TP1001 taxed 10%, TP1002 untaxed) and no stock; what earlier runs saved is removed.
@@ -32,11 +26,6 @@ Public Class PurchaseTests
               "INSERT INTO M_MaterialTR (M_ID, MBarcode, BatchCode, PurchaseRate, SalesRate, WholesaleRate, MRPRate) VALUES (LAST_INSERT_ID(), 'TP1002', 'TP1002', 20, 25, 24, 30);")
     End Sub
 
-    Private Shared Function Scalar(sql As String) As Object
-        Dim t = Query(sql)
-        Return If(t.Rows.Count = 0, Nothing, t.Rows(0)(0))
-    End Function
-
     Private Shared Function IdOf(barcode As String) As Integer
         Return CInt(Scalar("SELECT M_TRID FROM M_MaterialTR WHERE MBarcode = '" & barcode & "'"))
     End Function
@@ -48,25 +37,6 @@ Public Class PurchaseTests
     ''' <summary>The stock of a test material at a location.</summary>
     Private Shared Function Stock(barcode As String, Optional lid As Integer = 1) As Decimal
         Return CDec(If(Scalar("SELECT S_Quantity FROM M_Stock WHERE LID = " & lid & " AND M_TRID = " & IdOf(barcode)), 0D))
-    End Function
-
-    ''' <summary>Runs action and returns the text of each alert (the AlertControl stand-in's window) it showed, closing them.</summary>
-    Private Shared Function AlertsOf(action As Action) As List(Of String)
-        Dim before = Application.OpenForms.Cast(Of Form).ToList()
-        action()
-        Dim shown As New List(Of String)
-        For Each f In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Name = "AlertForm" AndAlso Not before.Contains(x)).ToList()
-            shown.Add(f.Controls.OfType(Of Label).First().Text)
-            f.Close()
-        Next
-        Return shown
-    End Function
-
-    Private Shared Function RowOf(view As GridView, column As String, value As Object) As Integer
-        For i = 0 To view.RowCount - 1
-            If view.GetDataRow(i)(column).ToString() = value.ToString() Then Return i
-        Next
-        Return -1
     End Function
 
     ''' <summary>
@@ -81,11 +51,6 @@ Public Class PurchaseTests
         item.RaiseKeyUp(ed, New KeyEventArgs(key))
         view.SetFocusedRowCellValue(column, value)
         ed.Dispose()
-    End Sub
-
-    ''' <summary>Presses a key in an editor as a user does (its KeyDown handlers).</summary>
-    Private Shared Sub Press(editor As Control, key As Keys)
-        editor.GetType().GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(editor, {New KeyEventArgs(key)})
     End Sub
 
     ''' <summary>A dialog handler that acts once, however often the dialog's messages let the timer tick again.</summary>

@@ -7,17 +7,6 @@ Public Class ReportTests
 
     Private Shared ReadOnly Day As New Date(2030, 2, 10)
 
-    Private Shared ReadOnly Property Forms As NorriLia._0.My.MyProject.MyForms
-        Get
-            Return NorriLia._0.My.MyProject.Forms
-        End Get
-    End Property
-
-    Private Shared Function Scalar(sql As String) As Object
-        Dim t = Query(sql)
-        Return If(t.Rows.Count = 0, Nothing, t.Rows(0)(0))
-    End Function
-
     Private Shared Function IdOf(barcode As String) As Integer
         Return CInt(Scalar("SELECT M_TRID FROM M_MaterialTR WHERE MBarcode = '" & barcode & "'"))
     End Function
@@ -67,18 +56,6 @@ Public Class ReportTests
                 "@Customer", bill(0), "@Paymodetxt", bill(1), "@Sal_SYS", Environment.MachineName, "@Sal_GivenAmt", bill(2)))
         Next
     End Sub
-
-    ''' <summary>Runs action and returns the text of each alert it showed, closing them.</summary>
-    Private Shared Function AlertsOf(action As Action) As List(Of String)
-        Dim before = Application.OpenForms.Cast(Of Form).ToList()
-        action()
-        Dim shown As New List(Of String)
-        For Each f In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Name = "AlertForm" AndAlso Not before.Contains(x)).ToList()
-            shown.Add(f.Controls.OfType(Of Label).First().Text)
-            f.Close()
-        Next
-        Return shown
-    End Function
 
     Private Shared Function Opened(Of T As Form)(f As T) As T
         f.Show()

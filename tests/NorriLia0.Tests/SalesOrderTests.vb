@@ -5,17 +5,6 @@ Imports NorriLia._0
 ''' Sales group, and a quotation taken into a bill by the POS's "Sales Order" item.</summary>
 Public Class SalesOrderTests
 
-    Private Shared ReadOnly Property Forms As NorriLia._0.My.MyProject.MyForms
-        Get
-            Return NorriLia._0.My.MyProject.Forms
-        End Get
-    End Property
-
-    Private Shared Function Scalar(sql As String) As Object
-        Dim t = Query(sql)
-        Return If(t.Rows.Count = 0, Nothing, t.Rows(0)(0))
-    End Function
-
     ''' <summary>A test material (added on the first run), its rates set again, 100 in stock at location 1.</summary>
     Private Shared Function Material(barcode As String, name As String, rate As Decimal) As Integer
         If Scalar("SELECT M_TRID FROM M_MaterialTR WHERE MBarcode = '" & barcode & "'") Is Nothing Then
@@ -40,28 +29,11 @@ Public Class SalesOrderTests
         Next
     End Sub
 
-    Private Shared Sub Press(editor As Control, key As Keys)
-        editor.GetType().GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(editor, {New KeyEventArgs(key)})
-    End Sub
-
     Private Shared Function Scan(search As Control, code As String) As List(Of String)
         Return MessagesOf(Sub()
                               search.Text = code
                               Press(search, Keys.Enter)
                           End Sub)
-    End Function
-
-    ''' <summary>Runs action; each modal window it opens goes to onDialog once; the messages shown are returned.</summary>
-    Private Shared Function Dialogs(action As Action, onDialog As Action(Of Form)) As List(Of String)
-        Dim busy As New HashSet(Of Form)
-        Return MessagesOf(Sub() WithDialogs(action, Sub(f)
-                                                         If Not busy.Add(f) Then Return
-                                                         Try
-                                                             onDialog(f)
-                                                         Finally
-                                                             busy.Remove(f)
-                                                         End Try
-                                                     End Sub))
     End Function
 
     ''' <summary>The cash given (when the change window asks) and the quotation picked in the day's list.</summary>

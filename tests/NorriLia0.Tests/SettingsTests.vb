@@ -5,12 +5,6 @@ Imports NorriLia._0
 ''' (N10), POS settings (N11) and bill numbers (N12).</summary>
 Public Class SettingsTests
 
-    Private Shared ReadOnly Property Forms As NorriLia._0.My.MyProject.MyForms
-        Get
-            Return NorriLia._0.My.MyProject.Forms
-        End Get
-    End Property
-
     ''' <summary>
     ''' An Application.Exit left by an earlier test (the activation wizard's close) leaves a quit
     ''' message queued that would end the next modal loop at once; it is taken off first.
@@ -18,26 +12,6 @@ Public Class SettingsTests
     Public Sub New()
         Application.DoEvents()
     End Sub
-
-    ''' <summary>Runs action and returns the text of each alert (the AlertControl stand-in's window) it showed, closing them.</summary>
-    Private Shared Function AlertsOf(action As Action) As List(Of String)
-        Dim before = Application.OpenForms.Cast(Of Form).ToList()
-        action()
-        Dim shown As New List(Of String)
-        For Each f In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Name = "AlertForm" AndAlso Not before.Contains(x)).ToList()
-            shown.Add(f.Controls.OfType(Of Label).First().Text)
-            f.Close()
-        Next
-        Return shown
-    End Function
-
-    ''' <summary>The grid's row handle of the row whose column holds value (-1 when none).</summary>
-    Private Shared Function RowOf(view As GridView, column As String, value As Object) As Integer
-        For i = 0 To view.RowCount - 1
-            If view.GetDataRow(i)(column).ToString() = value.ToString() Then Return i
-        Next
-        Return -1
-    End Function
 
     ''' <summary>A statement with values bound as parameters @p0, @p1, ... (rows no screen of the program adds).</summary>
     Private Shared Sub Execute(sql As String, ParamArray values As Object())
