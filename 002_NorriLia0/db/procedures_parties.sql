@@ -5,7 +5,7 @@ SET sql_mode = '';
 DELIMITER //
 
 -- frmCustomerProfile/frmSupplierProfile lookups and grid, and the customer list of the POS forms
--- and frmcustomer (table 2: No, Code, Name, MobileNo, Type).
+-- and frmcustomer (table 2: No, Code, Name, MobileNo (empty for none), Type).
 -- 'Cust': T0 countries, T1 states, T2 customers, T3 routes. 'Supp': T0 countries, T1 states, T2 suppliers.
 DROP PROCEDURE IF EXISTS ProfileLoad //
 CREATE PROCEDURE ProfileLoad(IN status VARCHAR(10))
@@ -18,7 +18,7 @@ BEGIN
         FROM M_Supplier s ORDER BY s.S_ID;
     ELSE
         SELECT c.CU_ID, c.CU_Code, c.CU_CustomerName, c.CU_Gender, c.CU_Status, c.CU_MobileNo,
-               c.CU_ID AS No, c.CU_Code AS Code, c.CU_CustomerName AS Name, c.CU_MobileNo AS MobileNo, 'CU' AS Type, c.HEAD_ID
+               c.CU_ID AS No, c.CU_Code AS Code, c.CU_CustomerName AS Name, IFNULL(c.CU_MobileNo, '') AS MobileNo, 'CU' AS Type, c.HEAD_ID
         FROM M_Customer c ORDER BY c.CU_ID;
         SELECT r.R_ID, r.R_Routename FROM M_Route r WHERE r.R_status = 'A' ORDER BY r.R_Routename;
     END IF;

@@ -135,7 +135,7 @@ END //
 
 -- What a bill prints and what the POS loads: T0 the bill (Sales_Master), T1 its lines with the
 -- bill grid's columns (Sales_Items), T2 the free items (FreeItems), T3 its customer (Customer, no
--- row for a walk-in customer).
+-- row for a walk-in customer), T4 what each pay mode paid (PaymodeType, Amount).
 DROP PROCEDURE IF EXISTS Sales_PrintSet //
 CREATE PROCEDURE Sales_PrintSet(IN pSalID INT)
 BEGIN
@@ -170,6 +170,8 @@ BEGIN
            IFNULL((SELECT p.Points FROM CustomerPoint p WHERE p.Sal_ID = m.Sal_ID), 0) AS BillPoints
     FROM SalesMaster m JOIN M_Customer c ON c.CU_Code = m.H_Code
     WHERE m.Sal_ID = pSalID AND m.H_Code <> 'CU000';
+    SELECT pm.PaymodeType, p.Amount FROM SalesPayment p JOIN M_Paymode pm ON pm.PMO_ID = p.PMO_ID
+    WHERE p.Sal_ID = pSalID ORDER BY p.SP_ID;
 END //
 
 -- 002 Sale._SaveMethod: saves a bill. Customer holds the lines ("...:]" entries), Paymodetxt the

@@ -4,29 +4,44 @@
 SET sql_mode = '';
 DELIMITER //
 
--- 002 frmLedgerReport: the lines of one ledger head dated frmdate to todate, after an opening
--- row (the head's opening AMOUNT with its lines before frmdate, when not nil), with the running
--- balance (Balance and its side DrCr).
+-- The lines of a ledger head as its balance (Acc_HeadBalance) counts them: the voucher lines, and
+-- the bills sold to it on credit (debit) or bought from it on credit (credit, V_AccBill), a return
+-- on the other side. Kind 0 bills, 1 voucher lines; LineID orders lines of one day.
+CREATE OR REPLACE VIEW V_AccLine AS
+SELECT j.HEAD_ID, j.ENTRY_DATE, CAST(j.RefId AS CHAR(50)) AS RefId,
+       ELT(v.JModeStatus + 1, 'Payment', 'Receipt', 'Journal') AS VoucherType, j.DESCRIP, j.DR, j.CR,
+       1 AS Kind, j.J_ID AS LineID, j.COID
+FROM JOUR_ENTRY j LEFT JOIN JOUR_VOUCHER v ON v.RefId = j.RefId
+UNION ALL
+SELECT b.HEAD_ID, b.Billdate, b.Billno, IF(b.jstatus = 1, 'Sales', 'Purchase'),
+       CONCAT(IF(b.jstatus = 1, 'Credit sale ', 'Credit purchase '), b.Billno),
+       GREATEST(IF(b.jstatus = 1, b.CreditAmt, -b.CreditAmt), 0), GREATEST(IF(b.jstatus = 1, -b.CreditAmt, b.CreditAmt), 0),
+       0, b.B_id, b.COID
+FROM V_AccBill b //
+
+-- 002 frmLedgerReport: the lines of one ledger head (V_AccLine) dated frmdate to todate, after an
+-- opening row (the head's opening AMOUNT with its lines before frmdate, when not nil), with the
+-- running balance (Balance and its side DrCr).
 DROP PROCEDURE IF EXISTS LedgerReport_rpt //
 CREATE PROCEDURE LedgerReport_rpt(IN HEAD_ID INT, IN frmdate DATETIME, IN todate DATETIME, IN COID INT)
 BEGIN
     DECLARE vFrom DATE DEFAULT DATE(IFNULL(frmdate, CURDATE()));
     DECLARE vOpen DECIMAL(18,2) DEFAULT 0;
     SELECT IF(h.DR_CR = 'CR', -h.AMOUNT, h.AMOUNT) INTO vOpen FROM M_Header h WHERE h.HEAD_ID = HEAD_ID;
-    SET vOpen = IFNULL(vOpen, 0) + (SELECT IFNULL(SUM(j.DR - j.CR), 0) FROM JOUR_ENTRY j
+    SET vOpen = IFNULL(vOpen, 0) + (SELECT IFNULL(SUM(j.DR - j.CR), 0) FROM V_AccLine j
         WHERE j.HEAD_ID = HEAD_ID AND j.ENTRY_DATE < vFrom AND (COID IS NULL OR j.COID = COID));
     SELECT x.ENTRY_DATE, x.RefId, x.VoucherType, x.DESCRIP, x.DR, x.CR,
-           ABS(SUM(x.DR - x.CR) OVER (ORDER BY x.Sort, x.ENTRY_DATE, x.J_ID)) AS Balance,
-           IF(SUM(x.DR - x.CR) OVER (ORDER BY x.Sort, x.ENTRY_DATE, x.J_ID) < 0, 'Cr', 'Dr') AS DrCr
+           ABS(SUM(x.DR - x.CR) OVER (ORDER BY x.Sort, x.ENTRY_DATE, x.Kind, x.J_ID)) AS Balance,
+           IF(SUM(x.DR - x.CR) OVER (ORDER BY x.Sort, x.ENTRY_DATE, x.Kind, x.J_ID) < 0, 'Cr', 'Dr') AS DrCr
     FROM (SELECT 0 AS Sort, vFrom AS ENTRY_DATE, NULL AS RefId, '' AS VoucherType, 'Opening Balance' AS DESCRIP,
-                 GREATEST(vOpen, 0) AS DR, GREATEST(-vOpen, 0) AS CR, 0 AS J_ID
+                 GREATEST(vOpen, 0) AS DR, GREATEST(-vOpen, 0) AS CR, 0 AS Kind, 0 AS J_ID
           FROM DUAL WHERE vOpen <> 0
           UNION ALL
-          SELECT 1, j.ENTRY_DATE, j.RefId, ELT(v.JModeStatus + 1, 'Payment', 'Receipt', 'Journal'), j.DESCRIP, j.DR, j.CR, j.J_ID
-          FROM JOUR_ENTRY j JOIN JOUR_VOUCHER v ON v.RefId = j.RefId
+          SELECT 1, j.ENTRY_DATE, j.RefId, j.VoucherType, j.DESCRIP, j.DR, j.CR, j.Kind, j.LineID
+          FROM V_AccLine j
           WHERE j.HEAD_ID = HEAD_ID AND j.ENTRY_DATE BETWEEN vFrom AND DATE(IFNULL(todate, CURDATE()))
             AND (COID IS NULL OR j.COID = COID)) x
-    ORDER BY x.Sort, x.ENTRY_DATE, x.J_ID;
+    ORDER BY x.Sort, x.ENTRY_DATE, x.Kind, x.J_ID;
 END //
 
 -- 002 DaybookReport (JModeStatus NULL: every voucher) and frmJournalRpt (JModeStatus 2: journals):
@@ -43,7 +58,7 @@ BEGIN
 END //
 
 -- 002 frmtrailbalance: each ledger head's debit and credit totals up to todate (its opening AMOUNT
--- on its side and its voucher lines); heads with neither are left out.
+-- on its side and its lines, V_AccLine); heads with neither are left out.
 DROP PROCEDURE IF EXISTS TrialBalance_rpt //
 CREATE PROCEDURE TrialBalance_rpt(IN todate DATETIME, IN COID INT)
 BEGIN
@@ -51,7 +66,7 @@ BEGIN
            IF(h.DR_CR = 'CR', 0, h.AMOUNT) + IFNULL(SUM(j.DR), 0) AS Debit,
            IF(h.DR_CR = 'CR', h.AMOUNT, 0) + IFNULL(SUM(j.CR), 0) AS Credit
     FROM M_Header h
-    LEFT JOIN JOUR_ENTRY j ON j.HEAD_ID = h.HEAD_ID AND j.ENTRY_DATE <= DATE(IFNULL(todate, CURDATE()))
+    LEFT JOIN V_AccLine j ON j.HEAD_ID = h.HEAD_ID AND j.ENTRY_DATE <= DATE(IFNULL(todate, CURDATE()))
         AND (COID IS NULL OR j.COID = COID)
     WHERE COID IS NULL OR h.COID = COID
     GROUP BY h.HEAD_ID, h.HEAD_NAME, h.HEAD_GROUP, h.AMOUNT, h.DR_CR

@@ -66,7 +66,7 @@ Module MGeneral
     ''' <summary>Whether a bill line may only be deleted with the admin password.</summary>
     Public Enum Delete
         No = 0
-        Yes = 1
+        Yes = 2
     End Enum
 
     Public Enum AdminPassMode

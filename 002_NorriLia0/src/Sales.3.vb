@@ -43,7 +43,7 @@ Partial Public Class Sale
                 TotalSales = 0
                 SNo = SNo + 1
                 drow("SNo") = SNo
-                itemName = drow("MaterialName")
+                If SNo = 1 Then itemName = drow("MaterialName")
                 ' A failed discount/tax calculation aborts the whole total. Rows already processed
                 ' keep their new values. Each pass starts from Rate, the rate the item was added at,
                 ' so working the totals out again never takes the discount or adds the tax twice.
@@ -120,8 +120,8 @@ Partial Public Class Sale
                     Dim SendText As String = ""
                     ' Example: 1234.5 shows as "Total RM 1234.50".
                     SendText = "Total RM " & Format(txtNetAmount.EditValue, "###0.00")
-                    ' The pole line is cut to 19 characters. The name shown is from the last row
-                    ' visited, which is the lowest AID.
+                    ' The pole line is cut to 19 characters. The name shown is the newest line's
+                    ' (the first row visited, the highest AID).
                     If itemName.Length > 19 Then
                         If Not SetCustomerPole(itemName.Substring(0, 19), SendText, ErrorMsg) Then
 

@@ -34,7 +34,7 @@ Partial Public Class SalesOrder
             Dim TaxValueTot As Decimal = 0
             Dim DiscountValueTot As Decimal = 0
             Dim sno As Integer = 0
-            Dim QtyTot = 0
+            Dim QtyTot As Decimal = 0
             Dim ItemGrandTot_Disc_Tax As Decimal = 0
             Dim TotalAmtNormal_NoTax As Decimal = 0
             Dim Gst0Tot As Decimal = 0

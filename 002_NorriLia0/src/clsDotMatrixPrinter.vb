@@ -45,7 +45,8 @@ Public Class clsDotMatrixPrinter
     ''' <summary>
     ''' A bill or quotation as a till prints it, from the master (table 0) and its lines (table 1):
     ''' shop, location and title; number, date, cashier and customer; one line per item (name,
-    ''' quantity, rate, amount); gross, discount, tax, net, paid and change.
+    ''' quantity, rate, amount); gross, discount, tax, net, what each pay mode paid (a bill's table
+    ''' 4), the amount given and the change.
     ''' </summary>
     Private Shared Function TillBill(ByVal ds As DataSet, ByVal name As String, ByVal title As String, ByVal numberLabel As String, ByRef ErrorMsg As String) As Boolean
         Try
@@ -73,7 +74,12 @@ Public Class clsDotMatrixPrinter
             total("Discount", num(m("Sal_DisAmt")))
             total("Tax", num(m("Taxamountinclu")) + num(m("Taxamountexclu")))
             total("Net", num(m("Sal_NetAmt")))
-            total("Paid", num(m("Sal_GivenAmt")))
+            If ds.Tables.Count > 4 Then
+                For Each p As DataRow In ds.Tables(4).Rows
+                    total(Convert.ToString(p("PaymodeType")), num(p("Amount")))
+                Next
+            End If
+            total("Given", num(m("Sal_GivenAmt")))
             total("Change", num(m("Sal_BalanceAmt")))
             sb.AppendLine(rule)
             IO.File.WriteAllText(ReportFile(name), sb.ToString())

@@ -174,6 +174,8 @@ Namespace DevExpress.XtraEditors.Repository
             If EditorValues.IsEmpty(value) Then Return ""
             If Mask.UseMaskAsDisplayFormat AndAlso Not String.IsNullOrEmpty(Mask.EditMask) AndAlso
                (Mask.MaskType = MaskType.Numeric OrElse Mask.MaskType = MaskType.DateTime OrElse Mask.MaskType = MaskType.DateTimeAdvancingCaret) Then
+                ' The mask "P" shows the value as it is with a percent sign (5 is "5.00 %"), where .NET's P format multiplies by 100.
+                If IsNumericMask AndAlso Mask.EditMask.StartsWith("P", StringComparison.Ordinal) AndAlso IsNumeric(value) Then value = CDec(value) / 100D
                 Return FormatInfo.FormatValue(value, Mask.EditMask)
             End If
             If Not String.IsNullOrEmpty(DisplayFormat.FormatString) Then Return FormatInfo.FormatValue(value, DisplayFormat.FormatString)
@@ -187,8 +189,8 @@ Namespace DevExpress.XtraEditors.Repository
             If t = "" Then Return Nothing
             Dim d As Decimal
             If Not Decimal.TryParse(t, Globalization.NumberStyles.Any, Globalization.CultureInfo.CurrentCulture, d) Then Return text
-            ' A percent mask shows the value times 100, so what is typed is a hundredth of the value.
-            If Mask.EditMask.StartsWith("P", StringComparison.OrdinalIgnoreCase) Then d /= 100D
+            ' The mask "p" shows the value times 100, so what is typed is a hundredth of the value; "P" keeps it as typed.
+            If Mask.EditMask.StartsWith("p", StringComparison.Ordinal) Then d /= 100D
             Return d
         End Function
     End Class

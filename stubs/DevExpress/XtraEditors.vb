@@ -64,15 +64,26 @@ Namespace DevExpress.XtraEditors
         End Sub
         ''' <summary>
         ''' A form that ends the application from its own FormClosing (Application.Exit) is closed
-        ''' again by Exit; that second close doesn't raise FormClosing once more.
+        ''' again by Exit; that second close doesn't raise FormClosing once more. Mono's Exit raises
+        ''' FormClosing holding the lock on the open forms, which a form's finalizer takes too: an End
+        ''' in a handler (Environment.Exit waits for the finalizers) would wait for ever, so the lock
+        ''' is let go while the handlers run.
         ''' </summary>
         Protected Overrides Sub OnFormClosing(e As FormClosingEventArgs)
             If e.CloseReason = CloseReason.ApplicationExitCall Then _exitCalled = True
             If _closing Then Return
             _closing = True
+            Dim held = 0
+            Do While e.CloseReason = CloseReason.ApplicationExitCall AndAlso Threading.Monitor.IsEntered(Application.OpenForms)
+                Threading.Monitor.Exit(Application.OpenForms)
+                held += 1
+            Loop
             Try
                 MyBase.OnFormClosing(e)
             Finally
+                For i = 1 To held
+                    Threading.Monitor.Enter(Application.OpenForms)
+                Next
                 _closing = False
             End Try
             _closeRaised = Not e.Cancel
@@ -1442,8 +1453,9 @@ Namespace DevExpress.XtraEditors
             Next
         End Sub
 
-        Protected Overrides Sub OnResize(eventargs As EventArgs)
-            MyBase.OnResize(eventargs)
+        ''' <summary>Lays the buttons out at each layout, which comes after the form has scaled the group and its buttons.</summary>
+        Protected Overrides Sub OnLayout(levent As LayoutEventArgs)
+            MyBase.OnLayout(levent)
             ArrangeButtons()
         End Sub
 

@@ -94,7 +94,8 @@ Public Class Issue15Tests
                       "Discount                            0.00",
                       "Tax                                 1.20",
                       "Net                                26.20",
-                      "Paid                               30.00",
+                      "Cash                               26.20",
+                      "Given                              30.00",
                       "Change                              3.80", New String("-"c, 40)}, printed)
     End Sub
 
