@@ -54,7 +54,7 @@ BEGIN
 END //
 
 -- Gives a bill its customer points: by the active points plan ('PP' SchemeValue points for each
--- full ScemePntAmt of the net amount, 'PE' the net amount times SchemeValue) and what it paid
+-- full ScemePntAmt of the net amount, 'PE' SchemeValue percent of the net amount) and what it paid
 -- with points. A bill of no customer (CU000 or an unknown code) keeps no points row.
 DROP PROCEDURE IF EXISTS Pos_AwardPoints //
 CREATE PROCEDURE Pos_AwardPoints(IN pSalID INT)
@@ -71,7 +71,7 @@ BEGIN
     IF EXISTS (SELECT 1 FROM M_Customer c WHERE c.CU_Code = vCode) AND vCode <> 'CU000' THEN
         IF vNet > 0 THEN
             SELECT IFNULL(MAX(CASE WHEN s.Scheme = 'PP' AND s.ScemePntAmt > 0 THEN FLOOR(vNet / s.ScemePntAmt) * s.SchemeValue
-                                   WHEN s.Scheme = 'PE' THEN ROUND(vNet * s.SchemeValue, 2) ELSE 0 END), 0)
+                                   WHEN s.Scheme = 'PE' THEN ROUND(vNet * s.SchemeValue / 100, 2) ELSE 0 END), 0)
             INTO vPoints FROM M_CustomerScheme s WHERE s.SchStatus = 'A';
         END IF;
         SELECT IFNULL(SUM(p.Amount), 0) INTO vUsed FROM SalesPayment p JOIN M_Paymode pm ON pm.PMO_ID = p.PMO_ID

@@ -60,7 +60,7 @@ Partial Public Class frmGRN3
 
     ''' <summary>
     ''' The bill's discount in the GRN details: a new total keeps the discount amount, a percent
-    ''' (a fraction, as the percent editor gives it) gives the amount, an amount gives the percent.
+    ''' (as typed, 5 for 5%) gives the amount, an amount gives the percent.
     ''' The net amount is the total less the discount: total 1000 at 5% gives 50 and 950.
     ''' </summary>
     Private Sub RepositoryItemTextEditBasicamt_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles RepositoryItemTextEditBasicamt.KeyUp, RepositoryItemTextEditdisper.KeyUp, RepositoryItemTextEditDiscamt.KeyUp
@@ -73,11 +73,11 @@ Partial Public Class frmGRN3
             If editor.Properties Is RepositoryItemTextEditBasicamt Then
                 Basicamt = inputvalue
             ElseIf editor.Properties Is RepositoryItemTextEditdisper Then
-                discamt = Math.Round(Basicamt * inputvalue, 2)
+                discamt = Math.Round(Basicamt * inputvalue / 100, 2)
             Else
                 discamt = inputvalue
             End If
-            Discper = If(editor.Properties Is RepositoryItemTextEditdisper, inputvalue, If(Basicamt = 0, 0D, Math.Round(discamt / Basicamt, 4)))
+            Discper = If(editor.Properties Is RepositoryItemTextEditdisper, inputvalue, If(Basicamt = 0, 0D, Math.Round(discamt * 100 / Basicamt, 2)))
             ' The row being typed in keeps its editor's value; the others follow it.
             If editor.Properties IsNot RepositoryItemTextEditdisper Then VGridControlGRNDetails.SetCellValue(rowdiscper, 0, Discper)
             If editor.Properties IsNot RepositoryItemTextEditDiscamt Then VGridControlGRNDetails.SetCellValue(rowdiscamt, 0, discamt)

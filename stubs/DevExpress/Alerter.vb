@@ -40,14 +40,16 @@ Namespace DevExpress.XtraBars.Alerter
             Dim area = Screen.PrimaryScreen.WorkingArea
             f.Location = If(FormLocation = AlertFormLocation.TopLeft, area.Location,
                             New Point(area.Right - f.Width, area.Bottom - f.Height))
-            Dim t As New System.Windows.Forms.Timer With {.Interval = Math.Max(1, AutoFormDelay)}
-            AddHandler t.Tick, Sub()
-                                   t.Dispose()
-                                   If Not f.IsDisposed Then f.Close()
-                               End Sub
-            AddHandler f.FormClosed, Sub() t.Dispose()
             f.Show()
-            t.Start()
+            ' Mono ticks no WinForms timer while paints wait in the queue, so the delay runs on a
+            ' thread-pool timer and the close is posted to the alert's own thread.
+            Dim t As New Threading.Timer(Sub()
+                                             Try
+                                                 If Not f.IsDisposed Then f.BeginInvoke(New MethodInvoker(AddressOf f.Close))
+                                             Catch ex As InvalidOperationException
+                                             End Try
+                                         End Sub, Nothing, Math.Max(1, AutoFormDelay), Threading.Timeout.Infinite)
+            AddHandler f.FormClosed, Sub() t.Dispose()
         End Sub
     End Class
 

@@ -113,6 +113,53 @@ Public Class Issue17Tests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' A customer's credit bill of 75.00 and receipts of 30.00 and 25.00: the ledger report closes at
+    ''' the 20.00 Dr that Ledger Entry shows (LedgerClosingBal), and the trial balance gives 75.00/55.00.
+    ''' </summary>
+    <Fact>
+    Public Sub Ledger_report_and_trial_balance_count_the_credit_bills_as_the_balance_does()
+        Dim f = Opened(Of frmLedgerReport)(Function(m) m.barbtnLedgerReport)
+        Dim d2 = Day.AddYears(1), d = "'" & d2.ToString("yyyy-MM-dd") & "'"
+        Query("DELETE a, j, v FROM JOUR_VOUCHER v LEFT JOIN JOUR_ENTRY j ON j.RefId = v.RefId LEFT JOIN JOUR_ADJ a ON a.RefId = v.RefId WHERE v.ENTRY_DATE = " & d)
+        Query("DELETE m, p FROM SalesMaster m LEFT JOIN SalesPayment p ON p.Sal_ID = m.Sal_ID WHERE DATE(m.Sal_Date) = " & d)
+        Query("DELETE h, c FROM M_Customer c LEFT JOIN M_Header h ON h.HEAD_ID = c.HEAD_ID WHERE c.CU_Code = 'R22C1'")
+        Query("DELETE s, t, m FROM M_Material m LEFT JOIN M_MaterialTR t ON t.M_ID = m.M_ID LEFT JOIN M_Stock s ON s.M_TRID = t.M_TRID WHERE m.MaterialName = 'TEST R22 BAG'")
+        Query("INSERT INTO M_Material (MaterialName, ShortName, MC_ID, UID, THID) VALUES ('TEST R22 BAG', 'BAG', 1, 1, 1); " &
+              "INSERT INTO M_MaterialTR (M_ID, MBarcode, BatchCode, PurchaseRate, SalesRate, MRPRate) VALUES (LAST_INSERT_ID(), 'R22BAG', '', 50, 75, 75)")
+        Dim bag = Scalar("SELECT M_TRID FROM M_MaterialTR WHERE MBarcode = 'R22BAG'")
+        Dim db As New dbClass
+        Dim err = ""
+        db._sqlDataAdapter("[Customer_Insert]", P("@CU_Code", "R22C1", "@CU_CustomerName", "R22 Credit Buyer", "@AMOUNT", 0D, "@DR_CR", "DR", "@COID", 1))
+        Dim head = CInt(Scalar("SELECT HEAD_ID FROM M_Customer WHERE CU_Code = 'R22C1'"))
+        db._sqlDataAdapter("[Sales_Insert]", P("@Sal_BillNo", "R22-1", "@Sal_TotAmt", 75D, "@Sal_NetAmt", 75D, "@HEADCode", "R22C1", "@Sal_UserID", 1,
+            "@Sal_Date", d2.AddHours(9), "@Sal_LID", 1, "@COID", 1, "@Customer", bag & ":1:75:75:0:0:0:1:75:AP:0:TEST R22 BAG:]", "@Sa_NoItem", 1, "@Sal_Qty", 1,
+            "@Paymodetxt", "3:75:]", "@PaymodeString", "Credit"))
+        For Each amount In {30, 25}
+            Assert.True(db._ExecuteNonQuery("[journalPayment]", P("@Customer", head & ":received:" & amount & ":0:0:]", "@ENTRY_DATE", d2, "@COID", 1, "@HEAD_ID", 7,
+                "@JStatus", 1, "@USERName", "admin", "@Adjustmenttxt", ""), err), err)
+        Next
+        Dim shown = Query("CALL LedgerClosingBal(1, '" & head & "', 0)").Rows(0)
+        Assert.Equal("20.00 Dr", CDec(shown("closeing")).ToString("0.00") & " " & shown("DR").ToString())
+        Try
+            f.barcmbledger.EditValue = head
+            f.barfromdate.EditValue = d2 : f.bartodate.EditValue = d2
+            Search(f, f.barbtnsearch)
+            Assert.Equal({"Sales:75.00 Dr", "Receipt:45.00 Dr", "Receipt:20.00 Dr"},
+                         Rows(f.GridControl1).Select(Function(r) r("VoucherType") & ":" & CDec(r("Balance")).ToString("0.00") & " " & r("DrCr").ToString()))
+        Finally
+            f.Close()
+        End Try
+        Dim t = Opened(Of frmtrailbalance)(Function(m) m.barbtntrailbalance)
+        Try
+            t.bartodate.EditValue = d2
+            Search(t, t.barbtnsearch)
+            Assert.Equal({"75.00/55.00"}, Rows(t.GridControl1, "HEAD_NAME", "R22 Credit Buyer").Select(Function(r) CDec(r("Debit")).ToString("0.00") & "/" & CDec(r("Credit")).ToString("0.00")))
+        Finally
+            t.Close()
+        End Try
+    End Sub
+
     <Fact>
     Public Sub Day_book_lists_every_voucher_line_of_the_days_and_says_when_there_is_none()
         Dim f = Opened(Of DaybookReport)(Function(m) m.barbtnDaybook)

@@ -59,6 +59,7 @@ Public Class Issue18Tests
     ''' </summary>
     <Fact>
     Public Sub Scale_and_pole_ports_are_saved_and_the_POS_uses_them()
+        LoggedIn("I18B02", "I18 TEST COFFEE")
         LoggedIn("I18B01", "I18 TEST TEA")
         Dim dir = IO.Path.Combine(IO.Path.GetTempPath(), "pos18-" & Guid.NewGuid().ToString("N"))
         IO.Directory.CreateDirectory(dir)
@@ -97,6 +98,14 @@ Public Class Issue18Tests
                 Dim shown = Text.Encoding.ASCII.GetString(buffer, 0, read.Result)
                 Assert.Contains("I18 TEST TEA", shown)
                 Assert.Contains("Total RM 12.50", shown)
+                ' The pole names the line just added.
+                Assert.Empty(Scan(sale, "I18B02"))
+                Threading.Thread.Sleep(300)
+                read = poleB.ReadAsync(buffer, 0, buffer.Length)
+                Assert.True(read.Wait(5000))
+                shown = Text.Encoding.ASCII.GetString(buffer, 0, read.Result)
+                Assert.Contains("I18 TEST COFFEE", shown)
+                Assert.Contains("Total RM 22.50", shown)
             End Using
         Finally
             If sale IsNot Nothing Then sale.Close()

@@ -314,7 +314,7 @@ Public Class PartyTests
         f.txtvalue.Text = "5"
         f.txtPointamt.EditValue = Nothing
         Assert.Equal({"The Percentage % is Saved Successfully"}, AlertsOf(AddressOf f.btnSave.PerformClick))
-        Assert.Equal("1:PE:0.0500:0.00", Scalar("SELECT CONCAT(COUNT(*), ':', MIN(Scheme), ':', MIN(SchemeValue), ':', MIN(ScemePntAmt)) FROM M_CustomerScheme"))
+        Assert.Equal("1:PE:5.0000:0.00", Scalar("SELECT CONCAT(COUNT(*), ':', MIN(Scheme), ':', MIN(SchemeValue), ':', MIN(ScemePntAmt)) FROM M_CustomerScheme"))
         f.Close()
     End Sub
 

@@ -224,6 +224,41 @@ Public Class PosTests
         Assert.Equal({"21.20", "Cash, Card", "BK001", "20.00", "10.00"},
                      {bill("Sal_NetAmt").ToString(), bill("Paymodetxt").ToString(), bill("BankID").ToString(), bill("Sal_GivenAmt").ToString(), bill("Sal_BalanceAmt").ToString()})
         Assert.Equal("1:10.00,2:11.20", Scalar("SELECT GROUP_CONCAT(CONCAT(PMO_ID, ':', Amount) ORDER BY PMO_ID) FROM SalesPayment WHERE Sal_ID = " & bill("Sal_ID")))
+        ' The printed bill shows what each pay mode paid, then the cash given and the change.
+        Assert.Matches("Net +21\.20\r?\nCash +10\.00\r?\nCard +11\.20\r?\nGiven +20\.00\r?\nChange +10\.00", DevExpress.XtraPrinting.TextPrinter.LastPrintedText)
+        sale.Close()
+    End Sub
+
+    ''' <summary>F6 on a line of a held bill opened again asks the admin password; without it the line stays.</summary>
+    <Fact>
+    Public Sub Deleting_a_recalled_line_asks_the_admin_password()
+        LoggedIn()
+        Soap()
+        Dim sale = OpenSale()
+        Scan(sale, "POSB01")
+        sale.barbtnBillHold.PerformClick()
+        sale.GridViewhold.PerformRowClick(0)
+        Dim asked = False
+        Dialogs(AddressOf sale.btnDeleteitem.PerformClick, Sub(f) asked = TypeOf f Is frmAdminPass)
+        Assert.True(asked)
+        Assert.Equal(1, Lines(sale).Rows.Count)
+        sale.Close()
+    End Sub
+
+    ''' <summary>A customer saved without a mobile number is put on the bill with an empty mobile and no error.</summary>
+    <Fact>
+    Public Sub A_customer_without_a_mobile_number_is_chosen_for_the_bill()
+        LoggedIn()
+        Dim code = Scalar("SELECT CU_Code FROM M_Customer WHERE CU_CustomerName = 'POS NO MOBILE'")
+        If code Is Nothing Then code = Scalar("CALL Customer_Insert(NULL, 'POS NO MOBILE', NULL, NULL, NULL, NULL, NULL, NULL, NULL, 'A', NULL, NULL, NULL, NULL, NULL, NULL, 0, 'DR', 0, NULL, 1)")
+        Dim sale = OpenSale()
+        Assert.Empty(Dialogs(AddressOf sale.barbtncustomerSelection.PerformClick,
+                             Sub(f)
+                                 Dim pick = DirectCast(f, frmcustomer)
+                                 pick.cmbaccountname.EditValue = code
+                                 pick.btnLogin.PerformClick()
+                             End Sub))
+        Assert.Equal({"POS NO MOBILE", ""}, {sale.txtcustomerName.Text, sale.txtmobileno.Text})
         sale.Close()
     End Sub
 

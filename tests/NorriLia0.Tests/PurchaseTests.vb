@@ -278,6 +278,28 @@ Public Class PurchaseTests
         f.Close()
     End Sub
 
+    ''' <summary>A discount typed as 5 in its cell is 5 %: 10 at 10.00 comes to 95.00, the cell shows 5 %, and 5 is saved.</summary>
+    <Fact>
+    Public Sub A_discount_typed_in_its_cell_is_a_percent_kept_as_typed()
+        LoggedIn()
+        Dim f = Opened(New frmGRN3)
+        Layout(f)
+        Dim grnNo = CStr(Scalar("CALL GetBillNoFormate('GRN', 0, 0)"))
+        WithDialogs(AddressOf f.barbtnNewGRN.PerformClick, GRNEntry(SupplierID(), "PB-3005", 95D))
+        f.GridViewGRN.FocusedRowHandle = 0
+        Line3(f, "TP1002", "NO TAX", 1, 10D, 0D, 10D, 0D, 0D)
+        f.GridViewGRN.FocusedColumn = f.ColumnPDis
+        f.GridViewGRN.ShowEditor()
+        Dim editor = DirectCast(f.GridViewGRN.ActiveEditor, DevExpress.XtraEditors.TextEdit)
+        editor.Text = "5"
+        Invoke(editor, "OnKeyUp", New KeyEventArgs(Keys.D5))
+        Press(editor, Keys.Enter)
+        Assert.Equal(95D, Cell(f, "TP1002", "TotalPurchase"))
+        AlertsOf(Sub() MessagesOf(AddressOf f.barbtnsaveGRN.PerformClick, DialogResult.Yes))
+        Assert.Equal(5D, CDec(Scalar("SELECT e.PDis FROM PurchaseEntry e JOIN PurchaseMaster p ON p.PM_ID = e.PM_ID WHERE p.GRNNo = '" & grnNo & "'")))
+        f.Close()
+    End Sub
+
     <Fact>
     Public Sub Discount_scheme_and_tax_are_taken_in_the_order_the_menus_set()
         LoggedIn()
@@ -313,7 +335,7 @@ Public Class PurchaseTests
         CObj(basic).EditValue = 1000D
         f.RepositoryItemTextEditBasicamt.RaiseKeyUp(basic, New KeyEventArgs(Keys.D0))
         f.VGridControlGRNDetails.SetCellValue(f.rowBasicamt, 0, 1000D)
-        CObj(per).EditValue = 0.05D
+        CObj(per).EditValue = 5D
         f.RepositoryItemTextEditdisper.RaiseKeyUp(per, New KeyEventArgs(Keys.D5))
         Assert.Equal({50D, 950D}, {CDec(f.VGridControlGRNDetails.GetCellValue(f.rowdiscamt, 0)), CDec(f.VGridControlGRNDetails.GetCellValue(f.EditorRowBillAmount, 0))})
         ' Get Material Schema: the discount and scheme the soap was last bought at from this supplier.

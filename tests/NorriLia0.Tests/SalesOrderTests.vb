@@ -127,6 +127,26 @@ Public Class SalesOrderTests
         sale.Close()
     End Sub
 
+    ''' <summary>3 + 1.5 + 1: the quotation's total quantity is 5.500 on the screen and when saved.</summary>
+    <Fact>
+    Public Sub A_quotation_keeps_the_fractions_of_its_total_quantity()
+        LoggedIn()
+        Material("SOQ01", "SO TEST PEN", 10D) : Material("SOQ02", "SO TEST INK", 25D) : Material("SOQ03", "SO TEST WIRE", 6D)
+        Dim main = Forms.MDIForm
+        Invoke(main, "RightMenu", "")
+        If Forms.SalesOrder.Visible Then Forms.SalesOrder.Close()
+        MessagesOf(AddressOf main.barbtnSalesOrder.PerformClick)
+        Dim quote = Forms.SalesOrder
+        Dim quoteNo = CStr(quote.VGridControl1.GetCellValue(quote.editorRowInvoiceNumber, 1))
+        For Each code In {"3*SOQ01", "1.5*SOQ03", "SOQ02"}
+            Assert.Empty(Scan(quote.cmbMaterialSearch, code))
+        Next
+        Assert.Equal(5.5D, CDec(quote.VGridControl1.GetCellValue(quote.editorRowTotalQty, 13)))
+        Assert.Empty(Dialogs(AddressOf quote.btnSave.PerformClick, Sub(f) Answer(f, 0)))
+        Assert.Equal(5.5D, CDec(Scalar("SELECT Sal_Qty FROM SalesQuoteMaster WHERE Sal_BillNo = '" & quoteNo & "'")))
+        quote.Close()
+    End Sub
+
     ''' <summary>
     ''' The screen takes its search mode (0 starts with, 1 contains, 2 ends with) from the POS
     ''' settings' SearchMode row at load.
