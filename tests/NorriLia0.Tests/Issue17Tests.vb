@@ -94,6 +94,13 @@ Public Class Issue17Tests
         Return DirectCast(grid.DataSource, DataTable).Rows.Cast(Of DataRow)().Where(Function(r) column Is Nothing OrElse r(column).ToString().StartsWith(prefix)).ToArray()
     End Function
 
+    ''' <summary>The trial balance up to toDate: the rows of the heads whose name starts with prefix, as "debit/credit".</summary>
+    Private Shared Function DebitCredit(f As frmtrailbalance, toDate As Date, prefix As String) As IEnumerable(Of String)
+        f.bartodate.EditValue = toDate
+        Search(f, f.barbtnsearch)
+        Return Rows(f.GridControl1, "HEAD_NAME", prefix).Select(Function(r) CDec(r("Debit")).ToString("0.00") & "/" & CDec(r("Credit")).ToString("0.00"))
+    End Function
+
     Private Shared Function Total(column As DevExpress.XtraGrid.Columns.GridColumn) As Decimal
         Return CDec(column.Summary(0).SummaryValue)
     End Function
@@ -152,9 +159,7 @@ Public Class Issue17Tests
         End Try
         Dim t = Opened(Of frmtrailbalance)(Function(m) m.barbtntrailbalance)
         Try
-            t.bartodate.EditValue = d2
-            Search(t, t.barbtnsearch)
-            Assert.Equal({"75.00/55.00"}, Rows(t.GridControl1, "HEAD_NAME", "R22 Credit Buyer").Select(Function(r) CDec(r("Debit")).ToString("0.00") & "/" & CDec(r("Credit")).ToString("0.00")))
+            Assert.Equal({"75.00/55.00"}, DebitCredit(t, d2, "R22 Credit Buyer"))
         Finally
             t.Close()
         End Try
@@ -193,17 +198,12 @@ Public Class Issue17Tests
     Public Sub Trial_balance_totals_each_heads_debits_and_credits_up_to_the_date()
         Dim f = Opened(Of frmtrailbalance)(Function(m) m.barbtntrailbalance)
         Try
-            f.bartodate.EditValue = Day
-            Search(f, f.barbtnsearch)
-            Dim mine = Rows(f.GridControl1, "HEAD_NAME", "R17 Customer")
-            Assert.Equal({"150.00/30.00", "0.00/50.00"}, mine.Select(Function(r) CDec(r("Debit")).ToString("0.00") & "/" & CDec(r("Credit")).ToString("0.00")))
+            Assert.Equal({"150.00/30.00", "0.00/50.00"}, DebitCredit(f, Day, "R17 Customer"))
             Dim all = Rows(f.GridControl1)
             Assert.Equal(all.Sum(Function(r) CDec(r("Debit"))), Total(f.GridColumn3))
             Assert.Equal(all.Sum(Function(r) CDec(r("Credit"))), Total(f.GridColumn4))
             ' The day before: only the opening balance.
-            f.bartodate.EditValue = Day.AddDays(-1)
-            Search(f, f.barbtnsearch)
-            Assert.Equal({"100.00/0.00"}, Rows(f.GridControl1, "HEAD_NAME", "R17 Customer").Select(Function(r) CDec(r("Debit")).ToString("0.00") & "/" & CDec(r("Credit")).ToString("0.00")))
+            Assert.Equal({"100.00/0.00"}, DebitCredit(f, Day.AddDays(-1), "R17 Customer"))
         Finally
             f.Close()
         End Try

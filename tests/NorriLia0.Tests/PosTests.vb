@@ -229,6 +229,16 @@ Public Class PosTests
         sale.Close()
     End Sub
 
+    ''' <summary>Chooses the bill's customer in the customer selection window; the messages shown.</summary>
+    Private Shared Function ChooseCustomer(sale As Sale, code As Object) As List(Of String)
+        Return Dialogs(AddressOf sale.barbtncustomerSelection.PerformClick,
+                       Sub(f)
+                           Dim pick = DirectCast(f, frmcustomer)
+                           pick.cmbaccountname.EditValue = code
+                           pick.btnLogin.PerformClick()
+                       End Sub)
+    End Function
+
     ''' <summary>F6 on a line of a held bill opened again asks the admin password; without it the line stays.</summary>
     <Fact>
     Public Sub Deleting_a_recalled_line_asks_the_admin_password()
@@ -252,12 +262,7 @@ Public Class PosTests
         Dim code = Scalar("SELECT CU_Code FROM M_Customer WHERE CU_CustomerName = 'POS NO MOBILE'")
         If code Is Nothing Then code = Scalar("CALL Customer_Insert(NULL, 'POS NO MOBILE', NULL, NULL, NULL, NULL, NULL, NULL, NULL, 'A', NULL, NULL, NULL, NULL, NULL, NULL, 0, 'DR', 0, NULL, 1)")
         Dim sale = OpenSale()
-        Assert.Empty(Dialogs(AddressOf sale.barbtncustomerSelection.PerformClick,
-                             Sub(f)
-                                 Dim pick = DirectCast(f, frmcustomer)
-                                 pick.cmbaccountname.EditValue = code
-                                 pick.btnLogin.PerformClick()
-                             End Sub))
+        Assert.Empty(ChooseCustomer(sale, code))
         Assert.Equal({"POS NO MOBILE", ""}, {sale.txtcustomerName.Text, sale.txtmobileno.Text})
         sale.Close()
     End Sub
@@ -663,12 +668,7 @@ Public Class PosTests
         Query("CALL CustomerScheme_Insert('PP', 1, 10, 'A')")
         Dim points = CDec(Scalar("SELECT IFNULL(SUM(Points - PointsUsed), 0) FROM CustomerPoint WHERE CU_Code = '" & code & "'"))
         Dim sale = OpenSale()
-        Assert.Empty(Dialogs(AddressOf sale.barbtncustomerSelection.PerformClick,
-                             Sub(f)
-                                 Dim pick = DirectCast(f, frmcustomer)
-                                 pick.cmbaccountname.EditValue = code
-                                 pick.btnLogin.PerformClick()
-                             End Sub))
+        Assert.Empty(ChooseCustomer(sale, code))
         Assert.Equal("POS TEST CUSTOMER", sale.txtcustomerName.Text)
         Assert.Equal("0123456789", sale.txtmobileno.Text)
         Assert.EndsWith("Dr", sale.txtbalance.Text)
