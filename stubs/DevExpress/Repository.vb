@@ -169,11 +169,18 @@ Namespace DevExpress.XtraEditors.Repository
             End Get
         End Property
 
+        ''' <summary>True when the mask formats the value shown (it then comes before a grid column's display format).</summary>
+        Public ReadOnly Property MaskIsDisplayFormat As Boolean
+            Get
+                Return Mask.UseMaskAsDisplayFormat AndAlso Not String.IsNullOrEmpty(Mask.EditMask) AndAlso
+                       (Mask.MaskType = MaskType.Numeric OrElse Mask.MaskType = MaskType.DateTime OrElse Mask.MaskType = MaskType.DateTimeAdvancingCaret)
+            End Get
+        End Property
+
         ''' <summary>The value as text: through the mask when it is the display format, else the display format.</summary>
         Public Overrides Function GetDisplayText(value As Object) As String
             If EditorValues.IsEmpty(value) Then Return ""
-            If Mask.UseMaskAsDisplayFormat AndAlso Not String.IsNullOrEmpty(Mask.EditMask) AndAlso
-               (Mask.MaskType = MaskType.Numeric OrElse Mask.MaskType = MaskType.DateTime OrElse Mask.MaskType = MaskType.DateTimeAdvancingCaret) Then
+            If MaskIsDisplayFormat Then
                 ' The mask "P" shows the value as it is with a percent sign (5 is "5.00 %"), where .NET's P format multiplies by 100.
                 If IsNumericMask AndAlso Mask.EditMask.StartsWith("P", StringComparison.Ordinal) AndAlso IsNumeric(value) Then value = CDec(value) / 100D
                 Return FormatInfo.FormatValue(value, Mask.EditMask)

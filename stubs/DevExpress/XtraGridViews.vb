@@ -1406,11 +1406,12 @@ Namespace DevExpress.XtraGrid.Views.Grid
             Return GridControl.Table.Columns.Cast(Of DataGridViewColumn)().FirstOrDefault(Function(c) c.Tag Is column)
         End Function
 
-        ''' <summary>The text a cell shows: the column's display format, else its editor's text for the value.</summary>
+        ''' <summary>The text a cell shows: its editor's mask when that is the display format, else the column's display format, else its editor's text.</summary>
         Private Function DisplayText(column As GridColumn, value As Object) As String
             If value Is Nothing OrElse IsDBNull(value) Then Return ""
             Dim fmt = If(column.DisplayFormat.FormatType = FormatType.None, "", column.DisplayFormat.FormatString)
-            If fmt = "" AndAlso column.ColumnEdit IsNot Nothing Then
+            Dim edit = TryCast(column.ColumnEdit, RepositoryItemTextEdit)
+            If column.ColumnEdit IsNot Nothing AndAlso (fmt = "" OrElse (edit IsNot Nothing AndAlso edit.MaskIsDisplayFormat)) Then
                 Try
                     Return column.ColumnEdit.GetDisplayText(value)
                 Catch ex As Exception When TypeOf ex Is FormatException OrElse TypeOf ex Is InvalidCastException
