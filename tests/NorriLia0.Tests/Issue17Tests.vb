@@ -65,13 +65,7 @@ Public Class Issue17Tests
     ''' <summary>Logs in (when the main window is not open) and opens a report screen by its main menu item.</summary>
     Private Shared Function Opened(Of T As Form)(item As Func(Of MDIForm, DevExpress.XtraBars.BarItem)) As T
         Saved()
-        If Not Application.OpenForms.OfType(Of MDIForm)().Any() Then
-            Dim login As New LoginScreen
-            Invoke(login, "LoadMethod", "", Nothing)
-            login.txtUserID.EditValue = "admin"
-            login.txtPassword.EditValue = "admin"
-            MessagesOf(Sub() Invoke(login, "btnLogin_Click", Nothing, EventArgs.Empty))
-        End If
+        If Not Application.OpenForms.OfType(Of MDIForm)().Any() Then LogIn("admin", "admin")
         item(NorriLia._0.My.MyProject.Forms.MDIForm).PerformClick()
         Application.DoEvents()
         Return Application.OpenForms.OfType(Of T)().Last()

@@ -15,12 +15,7 @@ Public Class Issue21Tests
         For Each f In Application.OpenForms.Cast(Of Form)().ToList()
             f.Dispose()
         Next
-        Dim login As New LoginScreen
-        Invoke(login, "LoadMethod", "", Nothing)
-        login.txtUserID.EditValue = "admin"
-        login.txtPassword.EditValue = "admin"
-        MessagesOf(Sub() Invoke(login, "btnLogin_Click", Nothing, EventArgs.Empty))
-        Dim main = Forms.MDIForm
+        Dim main = LogIn("admin", "admin")
         Dim free As Boolean? = Nothing
         AddHandler main.FormClosing, Sub(s, e) free = Task.Run(Function()
                                                                    If Not Threading.Monitor.TryEnter(Application.OpenForms, 2000) Then Return False

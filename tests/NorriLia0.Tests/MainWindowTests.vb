@@ -7,12 +7,7 @@ Public Class MainWindowTests
     <Fact>
     Public Sub Every_ribbon_item_opens_its_screen()
         Install("1")
-        Dim login As New LoginScreen
-        Invoke(login, "LoadMethod", "", Nothing)
-        login.txtUserID.EditValue = "admin"
-        login.txtPassword.EditValue = "admin"
-        MessagesOf(Sub() Invoke(login, "btnLogin_Click", Nothing, EventArgs.Empty))
-        Dim main = NorriLia._0.My.MyProject.Forms.MDIForm
+        Dim main = LogIn("admin", "admin")
         ' Screens other tests left open would not open again.
         MessagesOf(Sub()
                        For Each f In Application.OpenForms.Cast(Of Form).Where(Function(x) x IsNot main AndAlso Not TypeOf x Is LoginScreen).ToList()

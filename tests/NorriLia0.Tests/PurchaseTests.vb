@@ -278,7 +278,7 @@ Public Class PurchaseTests
         f.Close()
     End Sub
 
-    ''' <summary>A discount typed as 5 in its cell is 5 %: 10 at 10.00 comes to 95.00, the cell shows 5 %, and 5 is saved.</summary>
+    ''' <summary>A discount typed as 5 in its cell is 5 %: 10 at 10.00 comes to 95.00, and 5 is saved.</summary>
     <Fact>
     Public Sub A_discount_typed_in_its_cell_is_a_percent_kept_as_typed()
         LoggedIn()

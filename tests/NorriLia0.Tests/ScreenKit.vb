@@ -50,6 +50,16 @@ Friend Module ScreenKit
                                                      End Sub), answer)
     End Function
 
+    ''' <summary>Logs in through LoginScreen as a user does; the main window it shows.</summary>
+    Public Function LogIn(user As String, password As String) As NorriLia._0.MDIForm
+        Dim screen As New NorriLia._0.LoginScreen
+        Invoke(screen, "LoadMethod", "", Nothing)
+        screen.txtUserID.EditValue = user
+        screen.txtPassword.EditValue = password
+        MessagesOf(Sub() Invoke(screen, "btnLogin_Click", Nothing, EventArgs.Empty))
+        Return Forms.MDIForm
+    End Function
+
     ''' <summary>The first value of the first row sql returns, or Nothing.</summary>
     Public Function Scalar(sql As String) As Object
         Dim t = Query(sql)

@@ -28,12 +28,7 @@ Public Class SettingsTests
 
     ''' <summary>Logs in through LoginScreen; the main window's load (settings, rights, menu rights) runs for this user.</summary>
     Private Shared Function LogIn(user As String, password As String) As MDIForm
-        Dim screen As New LoginScreen
-        Invoke(screen, "LoadMethod", "", Nothing)
-        screen.txtUserID.EditValue = user
-        screen.txtPassword.EditValue = password
-        MessagesOf(Sub() Invoke(screen, "btnLogin_Click", Nothing, EventArgs.Empty))
-        Dim main = Forms.MDIForm
+        Dim main = ScreenKit.LogIn(user, password)
         ' A main window an earlier login opened loads again, as the new one of this login would.
         MessagesOf(Sub() Invoke(main, "MDIForm_Load", main, EventArgs.Empty))
         Return main
