@@ -58,7 +58,9 @@ BEGIN
 END //
 
 -- 002 frmtrailbalance: each ledger head's debit and credit totals up to todate (its opening AMOUNT
--- on its side and its lines, V_AccLine); heads with neither are left out.
+-- on its side and its lines, V_AccLine); heads with neither are left out. The other side of the
+-- credit bills counted on the parties' heads stands on one row each: Credit Sales (credit, a return
+-- debit) and Credit Purchases (debit, a return credit).
 DROP PROCEDURE IF EXISTS TrialBalance_rpt //
 CREATE PROCEDURE TrialBalance_rpt(IN todate DATETIME, IN COID INT)
 BEGIN
@@ -71,7 +73,12 @@ BEGIN
     WHERE COID IS NULL OR h.COID = COID
     GROUP BY h.HEAD_ID, h.HEAD_NAME, h.HEAD_GROUP, h.AMOUNT, h.DR_CR
     HAVING Debit <> 0 OR Credit <> 0
-    ORDER BY h.HEAD_NAME, h.HEAD_ID;
+    UNION ALL
+    SELECT NULL, IF(j.VoucherType = 'Sales', 'Credit Sales', 'Credit Purchases'), '', SUM(j.CR), SUM(j.DR)
+    FROM V_AccLine j
+    WHERE j.Kind = 0 AND j.ENTRY_DATE <= DATE(IFNULL(todate, CURDATE())) AND (COID IS NULL OR j.COID = COID)
+    GROUP BY j.VoucherType
+    ORDER BY HEAD_NAME, HEAD_ID;
 END //
 
 -- 002 frmSalesDetail_rpt: the lines of the active bills dated frmdate to todate at the location.

@@ -43,6 +43,23 @@ Public Class frmGRNEntry
         If cmbsupplier.EditValue Is Nothing Then cmbsupplier.Focus() Else txtbillno.Focus()
     End Sub
 
+    ''' <summary>
+    ''' The amounts follow each other as the GRN details' rows do: a percent gives the discount
+    ''' amount, an amount (or a new basic) gives the percent, and the bill amount is the basic less
+    ''' the discount: 145 at 5% gives 7.25 and 137.75.
+    ''' </summary>
+    Private Sub txtbasicrate_KeyUp(sender As Object, e As KeyEventArgs) Handles txtbasicrate.KeyUp, txtdiscountpercentage.KeyUp, txtdiscountamt.KeyUp
+        Dim basic = MCaluation.ConvertDecimal(txtbasicrate.EditValue)
+        Dim discount = MCaluation.ConvertDecimal(txtdiscountamt.EditValue)
+        If sender Is txtdiscountpercentage Then
+            discount = Math.Round(basic * MCaluation.ConvertDecimal(txtdiscountpercentage.EditValue) / 100, 2)
+            txtdiscountamt.EditValue = discount
+        Else
+            txtdiscountpercentage.EditValue = If(basic = 0, 0D, Math.Round(discount * 100 / basic, 2))
+        End If
+        txttotalbillamount.EditValue = basic - discount
+    End Sub
+
     Private Sub btnOk_Click(sender As Object, e As EventArgs) Handles btnOk.Click
         If cmbsupplier.EditValue Is Nothing OrElse IsDBNull(cmbsupplier.EditValue) Then
             XtraMessageBox.Show("Kindly Select the Supplier.", MGeneral.Version, MessageBoxButtons.OK, MessageBoxIcon.Information)

@@ -47,6 +47,19 @@ Namespace DevExpress.XtraEditors
             AddHandler Appearance.Changed, Sub() Appearance.ApplyTo(Me)
             ExitPending = False
         End Sub
+
+        ''' <summary>
+        ''' Mono's Application.Exit raises FormClosing holding the lock on the open forms, which a
+        ''' form's finalizer takes too: an End in a handler (Environment.Exit waits for the
+        ''' finalizers) would wait for ever. The lock is let go once the process is ending.
+        ''' </summary>
+        Shared Sub New()
+            AddHandler AppDomain.CurrentDomain.ProcessExit, Sub()
+                                                                Do While Threading.Monitor.IsEntered(Application.OpenForms)
+                                                                    Threading.Monitor.Exit(Application.OpenForms)
+                                                                Loop
+                                                            End Sub
+        End Sub
         Public ReadOnly Property Appearance As New AppearanceObject
         Public ReadOnly Property LookAndFeel As New Global.DevExpress.LookAndFeel.UserLookAndFeel
         Public Property AllowFormSkin As Boolean = True
@@ -64,26 +77,15 @@ Namespace DevExpress.XtraEditors
         End Sub
         ''' <summary>
         ''' A form that ends the application from its own FormClosing (Application.Exit) is closed
-        ''' again by Exit; that second close doesn't raise FormClosing once more. Mono's Exit raises
-        ''' FormClosing holding the lock on the open forms, which a form's finalizer takes too: an End
-        ''' in a handler (Environment.Exit waits for the finalizers) would wait for ever, so the lock
-        ''' is let go while the handlers run.
+        ''' again by Exit; that second close doesn't raise FormClosing once more.
         ''' </summary>
         Protected Overrides Sub OnFormClosing(e As FormClosingEventArgs)
             If e.CloseReason = CloseReason.ApplicationExitCall Then _exitCalled = True
             If _closing Then Return
             _closing = True
-            Dim held = 0
-            Do While e.CloseReason = CloseReason.ApplicationExitCall AndAlso Threading.Monitor.IsEntered(Application.OpenForms)
-                Threading.Monitor.Exit(Application.OpenForms)
-                held += 1
-            Loop
             Try
                 MyBase.OnFormClosing(e)
             Finally
-                For i = 1 To held
-                    Threading.Monitor.Enter(Application.OpenForms)
-                Next
                 _closing = False
             End Try
             _closeRaised = Not e.Cancel

@@ -209,10 +209,12 @@ Namespace DevExpress.XtraVerticalGrid
             Return Rows.ToList()
         End Function
 
+        ''' <summary>The text a cell shows: its editor's mask when that is the display format, else the row's format, else its editor's text.</summary>
         Private Function DisplayText(row As BaseRow, value As Object) As String
             If value Is Nothing OrElse IsDBNull(value) Then Return ""
             Dim fmt = If(row.Properties.Format.FormatType = FormatType.None, "", row.Properties.Format.FormatString)
-            If fmt = "" AndAlso row.Properties.RowEdit IsNot Nothing Then
+            Dim edit = TryCast(row.Properties.RowEdit, RepositoryItemTextEdit)
+            If row.Properties.RowEdit IsNot Nothing AndAlso (fmt = "" OrElse (edit IsNot Nothing AndAlso edit.MaskIsDisplayFormat)) Then
                 Try
                     Return row.Properties.RowEdit.GetDisplayText(value)
                 Catch ex As Exception When TypeOf ex Is FormatException OrElse TypeOf ex Is InvalidCastException

@@ -203,6 +203,48 @@ Public Class Issue17Tests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' A credit sale of 74.50, a receipt of 30.00 from that customer into cash and a credit purchase of
+    ''' 40.00 on one day leave the trial balance's totals as far apart as the day before: the bills'
+    ''' other sides stand on the Credit Sales and Credit Purchases rows.
+    ''' </summary>
+    <Fact>
+    Public Sub Trial_balance_totals_stay_level_over_credit_bills_and_a_receipt()
+        Dim t = Opened(Of frmtrailbalance)(Function(m) m.barbtntrailbalance)
+        Dim d3 = Day.AddYears(2), d = "'" & d3.ToString("yyyy-MM-dd") & "'"
+        Query("DELETE a, j, v FROM JOUR_VOUCHER v LEFT JOIN JOUR_ENTRY j ON j.RefId = v.RefId LEFT JOIN JOUR_ADJ a ON a.RefId = v.RefId WHERE v.ENTRY_DATE = " & d)
+        Query("DELETE m, p FROM SalesMaster m LEFT JOIN SalesPayment p ON p.Sal_ID = m.Sal_ID WHERE DATE(m.Sal_Date) = " & d)
+        Query("DELETE p, e, m FROM PurchaseMaster p LEFT JOIN PurchaseEntry e ON e.PM_ID = p.PM_ID LEFT JOIN PurchasePaymode m ON m.PM_ID = p.PM_ID WHERE p.GRNNo = 'R25GRN1'")
+        Query("DELETE h, c FROM M_Customer c LEFT JOIN M_Header h ON h.HEAD_ID = c.HEAD_ID WHERE c.CU_Code = 'R25C1'")
+        Query("DELETE h, s FROM M_Supplier s LEFT JOIN M_Header h ON h.HEAD_TYPE = 'SU' AND h.REF_ID = s.S_ID WHERE s.S_Code = 'R25S1'")
+        Query("INSERT INTO M_Supplier (S_Code, C_CompanyName, S_SupplierName, COID) VALUES ('R25S1', 'R25 Supplier', 'R25 Supplier', 1); " &
+              "INSERT INTO M_Header (HEAD_Code, HEAD_NAME, HEAD_TYPE, AMOUNT, DR_CR, COID, REF_ID) VALUES ('R25S1', 'R25 Supplier', 'SU', 0, 'CR', 1, LAST_INSERT_ID())")
+        Query("DELETE s, t, m FROM M_Material m LEFT JOIN M_MaterialTR t ON t.M_ID = m.M_ID LEFT JOIN M_Stock s ON s.M_TRID = t.M_TRID WHERE m.MaterialName = 'TEST R25 CUP'")
+        Query("INSERT INTO M_Material (MaterialName, ShortName, MC_ID, UID, THID) VALUES ('TEST R25 CUP', 'CUP', 1, 1, 1); " &
+              "INSERT INTO M_MaterialTR (M_ID, MBarcode, BatchCode, PurchaseRate, SalesRate, MRPRate) VALUES (LAST_INSERT_ID(), 'R25CUP', '', 4, 74.5, 74.5)")
+        Dim cup = Scalar("SELECT M_TRID FROM M_MaterialTR WHERE MBarcode = 'R25CUP'")
+        Dim db As New dbClass
+        Dim err = ""
+        db._sqlDataAdapter("[Customer_Insert]", P("@CU_Code", "R25C1", "@CU_CustomerName", "R25 Credit Buyer", "@AMOUNT", 0D, "@DR_CR", "DR", "@COID", 1))
+        db._sqlDataAdapter("[Sales_Insert]", P("@Sal_BillNo", "R25-1", "@Sal_TotAmt", 74.5D, "@Sal_NetAmt", 74.5D, "@HEADCode", "R25C1", "@Sal_UserID", 1,
+            "@Sal_Date", d3.AddHours(9), "@Sal_LID", 1, "@COID", 1, "@Customer", cup & ":1:74.5:74.5:0:0:0:1:74.5:AP:0:TEST R25 CUP:]", "@Sa_NoItem", 1, "@Sal_Qty", 1,
+            "@Paymodetxt", "3:74.5:]", "@PaymodeString", "Credit"))
+        Assert.True(db._ExecuteNonQuery("[journalPayment]", P("@Customer", Scalar("SELECT HEAD_ID FROM M_Customer WHERE CU_Code = 'R25C1'") & ":received:30:0:0:]",
+            "@ENTRY_DATE", d3, "@COID", 1, "@HEAD_ID", 7, "@JStatus", 1, "@USERName", "admin", "@Adjustmenttxt", ""), err), err)
+        Assert.True(db._ExecuteNonQuery("[Purchase_Insert]", P("@GRNNo", "R25GRN1", "@BillNo", "SUP-25", "@PurchaseDate", d3, "@SID", Scalar("SELECT S_ID FROM M_Supplier WHERE S_Code = 'R25S1'"),
+            "@Customer", cup & ":4:1:0:0:4:0:1:0:0:0:40:10:4:0.00/0.00:]", "@Paymodetxt", "2:40:]", "@totAmount", 40D, "@COID", 1, "@BillAmount", 40D,
+            "@GivenTotal", 40D, "@GRNDate", d3, "@USID", 1), err), err)
+        Try
+            DebitCredit(t, d3.AddDays(-1), "")
+            Dim apart = Total(t.GridColumn3) - Total(t.GridColumn4)
+            Assert.Equal({"74.50/30.00", "0.00/40.00"}, DebitCredit(t, d3, "R25"))
+            Assert.Equal(apart, Total(t.GridColumn3) - Total(t.GridColumn4))
+            Assert.Equal(2, Rows(t.GridControl1, "HEAD_NAME", "Credit ").Length)
+        Finally
+            t.Close()
+        End Try
+    End Sub
+
     <Fact>
     Public Sub Sales_report_lists_the_bill_lines_of_the_days()
         Dim f = Opened(Of frmSalesDetail_rpt)(Function(m) m.barbtnsalesreport)

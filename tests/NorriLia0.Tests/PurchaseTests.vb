@@ -300,6 +300,27 @@ Public Class PurchaseTests
         f.Close()
     End Sub
 
+    ''' <summary>The new purchase dialog works out its bill as typed: 145 at 5% is 7.25 off, 137.75 due, which the GRN details show.</summary>
+    <Fact>
+    Public Sub The_new_purchase_dialog_works_out_the_discount_and_the_bill_amount()
+        LoggedIn()
+        Dim f = Opened(New frmGRN3)
+        WithDialogs(AddressOf f.barbtnNewGRN.PerformClick, Once(Sub(d)
+                                                                    Dim g = DirectCast(d, frmGRNEntry)
+                                                                    g.cmbsupplier.EditValue = SupplierID()
+                                                                    g.txtbillno.EditValue = "PB-3006"
+                                                                    For Each typed In {(g.txtbasicrate, "145"), (g.txtdiscountpercentage, "5")}
+                                                                        typed.Item1.Text = typed.Item2
+                                                                        Invoke(typed.Item1, "OnKeyUp", New KeyEventArgs(Keys.D5))
+                                                                    Next
+                                                                    Assert.Equal({7.25D, 137.75D}, {g.txtdiscountamt.EditValue, g.txttotalbillamount.EditValue})
+                                                                    g.btnOk.PerformClick()
+                                                                End Sub))
+        Assert.Equal(137.75D, CDec(f.VGridControlGRNDetails.GetCellValue(f.EditorRowBillAmount, 0)))
+        Assert.Equal("5.00 %", f.VGridControlGRNDetails.GetCellDisplayText(f.rowdiscper, 0))
+        MessagesOf(AddressOf f.Close, DialogResult.Yes)
+    End Sub
+
     <Fact>
     Public Sub Discount_scheme_and_tax_are_taken_in_the_order_the_menus_set()
         LoggedIn()

@@ -14,17 +14,42 @@ Public Class StartTests
         Return login
     End Function
 
+    Private Const LicenceKey As String = "SOFTWARE\ralnovia\v2"
+
+    ''' <summary>Runs test without this user's licence values, which are put back after it.</summary>
+    Private Shared Sub WithoutLicence(test As Action)
+        Dim kept As New Dictionary(Of String, Object)
+        Using key = Registry.CurrentUser.OpenSubKey(LicenceKey)
+            If key IsNot Nothing Then
+                For Each name In key.GetValueNames()
+                    kept(name) = key.GetValue(name)
+                Next
+                Registry.CurrentUser.DeleteSubKeyTree(LicenceKey)
+            End If
+        End Using
+        Try
+            test()
+        Finally
+            If kept.Count > 0 Then
+                Using key = Registry.CurrentUser.CreateSubKey(LicenceKey)
+                    For Each value In kept
+                        key.SetValue(value.Key, value.Value)
+                    Next
+                End Using
+            End If
+        End Try
+    End Sub
+
     <Fact>
     Public Sub Missing_licence_opens_the_activation_wizard()
         Install("1")
-        If Registry.CurrentUser.OpenSubKey("SOFTWARE\ralnovia\v2") IsNot Nothing Then Registry.CurrentUser.DeleteSubKeyTree("SOFTWARE\ralnovia\v2")
         Dim login As New LoginScreen
         Dim opened As New List(Of String)
         Dim check As Action = Sub() WithDialogs(AddressOf login.chkRegistryKey, Sub(f)
                                                                                   opened.Add(f.GetType().Name)
                                                                                   f.Hide()
                                                                               End Sub)
-        MessagesOf(check)
+        WithoutLicence(Sub() MessagesOf(check))
         Assert.Equal({"frmActivation"}, opened)
         ' Closing the wizard ends the application (Application.Exit); a window's loop takes up that
         ' quit here, so the next test's dialogs open.
@@ -42,7 +67,6 @@ Public Class StartTests
     <Fact>
     Public Sub Cancelling_the_activation_wizard_ends_the_start_without_a_message()
         Install("1")
-        If Registry.CurrentUser.OpenSubKey("SOFTWARE\ralnovia\v2") IsNot Nothing Then Registry.CurrentUser.DeleteSubKeyTree("SOFTWARE\ralnovia\v2")
         ' Windows earlier tests left open would ask before the exit closes them.
         For Each f In Application.OpenForms.Cast(Of Form)().ToList()
             f.Dispose()
@@ -50,10 +74,11 @@ Public Class StartTests
         Dim login As New LoginScreen
         ' A window left open keeps this process: the stand-in's form ends a program whose windows are all gone.
         Dim keeper As New Form With {.ShowInTaskbar = False}
-        Dim shown = MessagesOf(Sub() WithDialogs(AddressOf login.Show, Sub(f)
-                                                                         DirectCast(f, frmActivation).WizardControl1.CancelButton.PerformClick()
-                                                                         keeper.Show()
-                                                                     End Sub))
+        Dim shown As List(Of String) = Nothing
+        WithoutLicence(Sub() shown = MessagesOf(Sub() WithDialogs(AddressOf login.Show, Sub(f)
+                                                                                          DirectCast(f, frmActivation).WizardControl1.CancelButton.PerformClick()
+                                                                                          keeper.Show()
+                                                                                      End Sub)))
         keeper.Close()
         Assert.Empty(shown)
         Assert.True(login.IsDisposed)
