@@ -50,15 +50,25 @@ Namespace DevExpress.XtraEditors
 
         ''' <summary>
         ''' Mono's Application.Exit raises FormClosing holding the lock on the open forms, which a
-        ''' form's finalizer takes too: an End in a handler (Environment.Exit waits for the
-        ''' finalizers) would wait for ever. The lock is let go once the process is ending.
+        ''' form's finalizer takes too: an End in a handler waits for the finalizers (System.Drawing's
+        ''' ProcessExit handler does) and would wait for ever. The lock is let go once the process is
+        ''' ending, before System.Drawing's handler runs.
         ''' </summary>
         Shared Sub New()
+            Dim gdi = GetType(Drawing.Image).Assembly.GetType("System.Drawing.GDIPlus")
+            Dim waits As EventHandler = Nothing
+            If gdi IsNot Nothing Then
+                ' Its static constructor adds its handler; it is moved behind this one.
+                Runtime.CompilerServices.RuntimeHelpers.RunClassConstructor(gdi.TypeHandle)
+                waits = DirectCast([Delegate].CreateDelegate(GetType(EventHandler), gdi.GetMethod("ProcessExit", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static)), EventHandler)
+                RemoveHandler AppDomain.CurrentDomain.ProcessExit, waits
+            End If
             AddHandler AppDomain.CurrentDomain.ProcessExit, Sub()
                                                                 Do While Threading.Monitor.IsEntered(Application.OpenForms)
                                                                     Threading.Monitor.Exit(Application.OpenForms)
                                                                 Loop
                                                             End Sub
+            AddHandler AppDomain.CurrentDomain.ProcessExit, waits
         End Sub
         Public ReadOnly Property Appearance As New AppearanceObject
         Public ReadOnly Property LookAndFeel As New Global.DevExpress.LookAndFeel.UserLookAndFeel
