@@ -213,7 +213,7 @@ Public Class Issue17Tests
         Dim t = Opened(Of frmtrailbalance)(Function(m) m.barbtntrailbalance)
         Dim d3 = Day.AddYears(2), d = "'" & d3.ToString("yyyy-MM-dd") & "'"
         Query("DELETE a, j, v FROM JOUR_VOUCHER v LEFT JOIN JOUR_ENTRY j ON j.RefId = v.RefId LEFT JOIN JOUR_ADJ a ON a.RefId = v.RefId WHERE v.ENTRY_DATE = " & d)
-        Query("DELETE m, p FROM SalesMaster m LEFT JOIN SalesPayment p ON p.Sal_ID = m.Sal_ID WHERE DATE(m.Sal_Date) = " & d)
+        Query("DELETE m, p FROM SalesMaster m LEFT JOIN SalesPayment p ON p.Sal_ID = m.Sal_ID WHERE m.H_Code = 'R25C1'")
         Query("DELETE p, e, m FROM PurchaseMaster p LEFT JOIN PurchaseEntry e ON e.PM_ID = p.PM_ID LEFT JOIN PurchasePaymode m ON m.PM_ID = p.PM_ID WHERE p.GRNNo = 'R25GRN1'")
         Query("DELETE h, c FROM M_Customer c LEFT JOIN M_Header h ON h.HEAD_ID = c.HEAD_ID WHERE c.CU_Code = 'R25C1'")
         Query("DELETE h, s FROM M_Supplier s LEFT JOIN M_Header h ON h.HEAD_TYPE = 'SU' AND h.REF_ID = s.S_ID WHERE s.S_Code = 'R25S1'")
