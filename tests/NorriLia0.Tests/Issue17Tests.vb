@@ -115,27 +115,38 @@ Public Class Issue17Tests
     End Sub
 
     ''' <summary>
+    ''' A customer (tag & "C1", tag & " Credit Buyer") and a material (barcode tag & item) made anew,
+    ''' and a credit bill (tag & "-1", pay mode 3) of one of it at amount on day, whose vouchers are
+    ''' removed; their HEAD_ID and M_TRID.
+    ''' </summary>
+    Private Shared Function CreditSale(tag As String, item As String, amount As Decimal, day As Date) As (Head As Integer, Item As Object)
+        Dim code = tag & "C1", name = "TEST " & tag & " " & item
+        Query("DELETE a, j, v FROM JOUR_VOUCHER v LEFT JOIN JOUR_ENTRY j ON j.RefId = v.RefId LEFT JOIN JOUR_ADJ a ON a.RefId = v.RefId WHERE v.ENTRY_DATE = '" & day.ToString("yyyy-MM-dd") & "'")
+        Query("DELETE m, p FROM SalesMaster m LEFT JOIN SalesPayment p ON p.Sal_ID = m.Sal_ID WHERE m.H_Code = '" & code & "'")
+        Query("DELETE h, c FROM M_Customer c LEFT JOIN M_Header h ON h.HEAD_ID = c.HEAD_ID WHERE c.CU_Code = '" & code & "'")
+        Query("DELETE s, t, m FROM M_Material m LEFT JOIN M_MaterialTR t ON t.M_ID = m.M_ID LEFT JOIN M_Stock s ON s.M_TRID = t.M_TRID WHERE m.MaterialName = '" & name & "'")
+        Query("INSERT INTO M_Material (MaterialName, ShortName, MC_ID, UID, THID) VALUES ('" & name & "', '" & item & "', 1, 1, 1); " &
+              "INSERT INTO M_MaterialTR (M_ID, MBarcode, BatchCode, PurchaseRate, SalesRate, MRPRate) VALUES (LAST_INSERT_ID(), '" & tag & item & "', '', 4, " & amount & ", " & amount & ")")
+        Dim id = Scalar("SELECT M_TRID FROM M_MaterialTR WHERE MBarcode = '" & tag & item & "'")
+        Dim db As New dbClass
+        db._sqlDataAdapter("[Customer_Insert]", P("@CU_Code", code, "@CU_CustomerName", tag & " Credit Buyer", "@AMOUNT", 0D, "@DR_CR", "DR", "@COID", 1))
+        db._sqlDataAdapter("[Sales_Insert]", P("@Sal_BillNo", tag & "-1", "@Sal_TotAmt", amount, "@Sal_NetAmt", amount, "@HEADCode", code, "@Sal_UserID", 1,
+            "@Sal_Date", day.AddHours(9), "@Sal_LID", 1, "@COID", 1, "@Customer", id & ":1:" & amount & ":" & amount & ":0:0:0:1:" & amount & ":AP:0:" & name & ":]",
+            "@Sa_NoItem", 1, "@Sal_Qty", 1, "@Paymodetxt", "3:" & amount & ":]", "@PaymodeString", "Credit"))
+        Return (CInt(Scalar("SELECT HEAD_ID FROM M_Customer WHERE CU_Code = '" & code & "'")), id)
+    End Function
+
+    ''' <summary>
     ''' A customer's credit bill of 75.00 and receipts of 30.00 and 25.00: the ledger report closes at
     ''' the 20.00 Dr that Ledger Entry shows (LedgerClosingBal), and the trial balance gives 75.00/55.00.
     ''' </summary>
     <Fact>
     Public Sub Ledger_report_and_trial_balance_count_the_credit_bills_as_the_balance_does()
         Dim f = Opened(Of frmLedgerReport)(Function(m) m.barbtnLedgerReport)
-        Dim d2 = Day.AddYears(1), d = "'" & d2.ToString("yyyy-MM-dd") & "'"
-        Query("DELETE a, j, v FROM JOUR_VOUCHER v LEFT JOIN JOUR_ENTRY j ON j.RefId = v.RefId LEFT JOIN JOUR_ADJ a ON a.RefId = v.RefId WHERE v.ENTRY_DATE = " & d)
-        Query("DELETE m, p FROM SalesMaster m LEFT JOIN SalesPayment p ON p.Sal_ID = m.Sal_ID WHERE DATE(m.Sal_Date) = " & d)
-        Query("DELETE h, c FROM M_Customer c LEFT JOIN M_Header h ON h.HEAD_ID = c.HEAD_ID WHERE c.CU_Code = 'R22C1'")
-        Query("DELETE s, t, m FROM M_Material m LEFT JOIN M_MaterialTR t ON t.M_ID = m.M_ID LEFT JOIN M_Stock s ON s.M_TRID = t.M_TRID WHERE m.MaterialName = 'TEST R22 BAG'")
-        Query("INSERT INTO M_Material (MaterialName, ShortName, MC_ID, UID, THID) VALUES ('TEST R22 BAG', 'BAG', 1, 1, 1); " &
-              "INSERT INTO M_MaterialTR (M_ID, MBarcode, BatchCode, PurchaseRate, SalesRate, MRPRate) VALUES (LAST_INSERT_ID(), 'R22BAG', '', 50, 75, 75)")
-        Dim bag = Scalar("SELECT M_TRID FROM M_MaterialTR WHERE MBarcode = 'R22BAG'")
+        Dim d2 = Day.AddYears(1)
+        Dim head = CreditSale("R22", "BAG", 75D, d2).Head
         Dim db As New dbClass
         Dim err = ""
-        db._sqlDataAdapter("[Customer_Insert]", P("@CU_Code", "R22C1", "@CU_CustomerName", "R22 Credit Buyer", "@AMOUNT", 0D, "@DR_CR", "DR", "@COID", 1))
-        Dim head = CInt(Scalar("SELECT HEAD_ID FROM M_Customer WHERE CU_Code = 'R22C1'"))
-        db._sqlDataAdapter("[Sales_Insert]", P("@Sal_BillNo", "R22-1", "@Sal_TotAmt", 75D, "@Sal_NetAmt", 75D, "@HEADCode", "R22C1", "@Sal_UserID", 1,
-            "@Sal_Date", d2.AddHours(9), "@Sal_LID", 1, "@COID", 1, "@Customer", bag & ":1:75:75:0:0:0:1:75:AP:0:TEST R22 BAG:]", "@Sa_NoItem", 1, "@Sal_Qty", 1,
-            "@Paymodetxt", "3:75:]", "@PaymodeString", "Credit"))
         For Each amount In {30, 25}
             Assert.True(db._ExecuteNonQuery("[journalPayment]", P("@Customer", head & ":received:" & amount & ":0:0:]", "@ENTRY_DATE", d2, "@COID", 1, "@HEAD_ID", 7,
                 "@JStatus", 1, "@USERName", "admin", "@Adjustmenttxt", ""), err), err)
@@ -211,28 +222,18 @@ Public Class Issue17Tests
     <Fact>
     Public Sub Trial_balance_totals_stay_level_over_credit_bills_and_a_receipt()
         Dim t = Opened(Of frmtrailbalance)(Function(m) m.barbtntrailbalance)
-        Dim d3 = Day.AddYears(2), d = "'" & d3.ToString("yyyy-MM-dd") & "'"
-        Query("DELETE a, j, v FROM JOUR_VOUCHER v LEFT JOIN JOUR_ENTRY j ON j.RefId = v.RefId LEFT JOIN JOUR_ADJ a ON a.RefId = v.RefId WHERE v.ENTRY_DATE = " & d)
-        Query("DELETE m, p FROM SalesMaster m LEFT JOIN SalesPayment p ON p.Sal_ID = m.Sal_ID WHERE m.H_Code = 'R25C1'")
+        Dim d3 = Day.AddYears(2)
         Query("DELETE p, e, m FROM PurchaseMaster p LEFT JOIN PurchaseEntry e ON e.PM_ID = p.PM_ID LEFT JOIN PurchasePaymode m ON m.PM_ID = p.PM_ID WHERE p.GRNNo = 'R25GRN1'")
-        Query("DELETE h, c FROM M_Customer c LEFT JOIN M_Header h ON h.HEAD_ID = c.HEAD_ID WHERE c.CU_Code = 'R25C1'")
         Query("DELETE h, s FROM M_Supplier s LEFT JOIN M_Header h ON h.HEAD_TYPE = 'SU' AND h.REF_ID = s.S_ID WHERE s.S_Code = 'R25S1'")
         Query("INSERT INTO M_Supplier (S_Code, C_CompanyName, S_SupplierName, COID) VALUES ('R25S1', 'R25 Supplier', 'R25 Supplier', 1); " &
               "INSERT INTO M_Header (HEAD_Code, HEAD_NAME, HEAD_TYPE, AMOUNT, DR_CR, COID, REF_ID) VALUES ('R25S1', 'R25 Supplier', 'SU', 0, 'CR', 1, LAST_INSERT_ID())")
-        Query("DELETE s, t, m FROM M_Material m LEFT JOIN M_MaterialTR t ON t.M_ID = m.M_ID LEFT JOIN M_Stock s ON s.M_TRID = t.M_TRID WHERE m.MaterialName = 'TEST R25 CUP'")
-        Query("INSERT INTO M_Material (MaterialName, ShortName, MC_ID, UID, THID) VALUES ('TEST R25 CUP', 'CUP', 1, 1, 1); " &
-              "INSERT INTO M_MaterialTR (M_ID, MBarcode, BatchCode, PurchaseRate, SalesRate, MRPRate) VALUES (LAST_INSERT_ID(), 'R25CUP', '', 4, 74.5, 74.5)")
-        Dim cup = Scalar("SELECT M_TRID FROM M_MaterialTR WHERE MBarcode = 'R25CUP'")
+        Dim sale = CreditSale("R25", "CUP", 74.5D, d3)
         Dim db As New dbClass
         Dim err = ""
-        db._sqlDataAdapter("[Customer_Insert]", P("@CU_Code", "R25C1", "@CU_CustomerName", "R25 Credit Buyer", "@AMOUNT", 0D, "@DR_CR", "DR", "@COID", 1))
-        db._sqlDataAdapter("[Sales_Insert]", P("@Sal_BillNo", "R25-1", "@Sal_TotAmt", 74.5D, "@Sal_NetAmt", 74.5D, "@HEADCode", "R25C1", "@Sal_UserID", 1,
-            "@Sal_Date", d3.AddHours(9), "@Sal_LID", 1, "@COID", 1, "@Customer", cup & ":1:74.5:74.5:0:0:0:1:74.5:AP:0:TEST R25 CUP:]", "@Sa_NoItem", 1, "@Sal_Qty", 1,
-            "@Paymodetxt", "3:74.5:]", "@PaymodeString", "Credit"))
-        Assert.True(db._ExecuteNonQuery("[journalPayment]", P("@Customer", Scalar("SELECT HEAD_ID FROM M_Customer WHERE CU_Code = 'R25C1'") & ":received:30:0:0:]",
+        Assert.True(db._ExecuteNonQuery("[journalPayment]", P("@Customer", sale.Head & ":received:30:0:0:]",
             "@ENTRY_DATE", d3, "@COID", 1, "@HEAD_ID", 7, "@JStatus", 1, "@USERName", "admin", "@Adjustmenttxt", ""), err), err)
         Assert.True(db._ExecuteNonQuery("[Purchase_Insert]", P("@GRNNo", "R25GRN1", "@BillNo", "SUP-25", "@PurchaseDate", d3, "@SID", Scalar("SELECT S_ID FROM M_Supplier WHERE S_Code = 'R25S1'"),
-            "@Customer", cup & ":4:1:0:0:4:0:1:0:0:0:40:10:4:0.00/0.00:]", "@Paymodetxt", "2:40:]", "@totAmount", 40D, "@COID", 1, "@BillAmount", 40D,
+            "@Customer", sale.Item & ":4:1:0:0:4:0:1:0:0:0:40:10:4:0.00/0.00:]", "@Paymodetxt", "2:40:]", "@totAmount", 40D, "@COID", 1, "@BillAmount", 40D,
             "@GivenTotal", 40D, "@GRNDate", d3, "@USID", 1), err), err)
         Try
             DebitCredit(t, d3.AddDays(-1), "")
