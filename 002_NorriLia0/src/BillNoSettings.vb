@@ -33,7 +33,7 @@ Public Class BillNoSettings
             ' "0000", alpha "M" and number 12 give "M0012".
             txtMsampleTxt.EditValue = txtMAlpha.EditValue & TxtMNo.EditValue.ToString.PadLeft(txtMPadLeft.EditValue.ToString.Length, "0"c)
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, caption, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
