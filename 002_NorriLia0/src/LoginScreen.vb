@@ -171,7 +171,7 @@ Public Class LoginScreen
             Dim captionText As String = String.Empty
             ' A failed settings or admin step is only reported; the credential check still runs.
             If Not TableCreation() Then
-                MDIForm.AlertControl1.Show(Me, Version, String.Format("Calc Setting is Corrupted Please Set Again", MDIForm.ImageCollection1.Images(0)))
+                MDIForm.AlertControl1.Show(Me, Version, "Calc Setting is Corrupted Please Set Again", MDIForm.ImageCollection1.Images(0))
             Else
                 If Not AdmApply(Me.ErrorMessage) Then XtraMessageBox.Show(Me.ErrorMessage, Version, MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
