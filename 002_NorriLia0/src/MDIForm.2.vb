@@ -59,7 +59,7 @@ Partial Public Class MDIForm
             frmstaffcreation.Text = "Stafff Profile"
             frmstaffcreation.Show()
         Catch ex As Exception
-
+            XtraMessageBox.Show(ex.Message, Version, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 End Class
