@@ -15,7 +15,7 @@ Partial Public Class MDIForm
             frmUserRights.Text = "Stafff Menu Rights"
             frmUserRights.Show()
         Catch ex As Exception
-
+            XtraMessageBox.Show(ex.Message, Version, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -52,14 +52,14 @@ Partial Public Class MDIForm
 
     ''' <summary>
     ''' Opens as a modal dialog, so the ribbon is blocked until it closes. Any exception while
-    ''' opening is dropped without a message.
+    ''' opening is shown in a message box.
     ''' </summary>
     Private Sub bbtnCountry_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles bbtnCountry.ItemClick
         Try
             frmCountry.Text = "Country"
             frmCountry.ShowDialog()
         Catch ex As Exception
-
+            XtraMessageBox.Show(ex.Message, Version, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -68,7 +68,7 @@ Partial Public Class MDIForm
             frmState.Text = "State"
             frmState.ShowDialog()
         Catch ex As Exception
-
+            XtraMessageBox.Show(ex.Message, Version, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -77,7 +77,7 @@ Partial Public Class MDIForm
             frmRoute.Text = "Location"
             frmRoute.ShowDialog()
         Catch ex As Exception
-
+            XtraMessageBox.Show(ex.Message, Version, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -86,7 +86,7 @@ Partial Public Class MDIForm
             UnitMaster.Text = "Unit Master"
             UnitMaster.ShowDialog()
         Catch ex As Exception
-
+            XtraMessageBox.Show(ex.Message, Version, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -95,7 +95,7 @@ Partial Public Class MDIForm
             frmM_Taxmaster.Text = "Tax Master"
             frmM_Taxmaster.ShowDialog()
         Catch ex As Exception
-
+            XtraMessageBox.Show(ex.Message, Version, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -104,7 +104,7 @@ Partial Public Class MDIForm
             LocationMaster.Text = "Location Master"
             LocationMaster.ShowDialog()
         Catch ex As Exception
-
+            XtraMessageBox.Show(ex.Message, Version, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
     End Sub
@@ -114,7 +114,7 @@ Partial Public Class MDIForm
             frmCompanyprofile.Text = "Company Master"
             frmCompanyprofile.ShowDialog()
         Catch ex As Exception
-
+            XtraMessageBox.Show(ex.Message, Version, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -123,7 +123,7 @@ Partial Public Class MDIForm
             BrandName.Text = "Brand Master"
             BrandName.ShowDialog()
         Catch ex As Exception
-
+            XtraMessageBox.Show(ex.Message, Version, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -132,7 +132,7 @@ Partial Public Class MDIForm
             Category.Text = "Category Master"
             Category.ShowDialog()
         Catch ex As Exception
-
+            XtraMessageBox.Show(ex.Message, Version, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -141,7 +141,7 @@ Partial Public Class MDIForm
             frmCustomerProfile.Text = "Customer Master"
             frmCustomerProfile.ShowDialog()
         Catch ex As Exception
-
+            XtraMessageBox.Show(ex.Message, Version, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -150,7 +150,7 @@ Partial Public Class MDIForm
             frmSupplierProfile.Text = "Supplier Master"
             frmSupplierProfile.ShowDialog()
         Catch ex As Exception
-
+            XtraMessageBox.Show(ex.Message, Version, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -163,7 +163,7 @@ Partial Public Class MDIForm
             MaterialMaster.Text = "Product Master"
             MaterialMaster.Show()
         Catch ex As Exception
-
+            XtraMessageBox.Show(ex.Message, Version, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -172,7 +172,7 @@ Partial Public Class MDIForm
             frmCustomerPlan.Text = "Customer Point"
             frmCustomerPlan.ShowDialog()
         Catch ex As Exception
-
+            XtraMessageBox.Show(ex.Message, Version, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -181,7 +181,7 @@ Partial Public Class MDIForm
             BillNoSettings.Text = "Purchase Bill Settings"
             BillNoSettings.ShowDialog()
         Catch ex As Exception
-
+            XtraMessageBox.Show(ex.Message, Version, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -191,7 +191,7 @@ Partial Public Class MDIForm
             frmGRN2.MdiParent = Me
             frmGRN2.Show()
         Catch ex As Exception
-
+            XtraMessageBox.Show(ex.Message, Version, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -231,10 +231,10 @@ Partial Public Class MDIForm
             Dim tax As String = ""
             ' These last two failures only raise an alert, so the form still loads.
             If TableCreate(tax) = False Then
-                AlertControl1.Show(Me, Version, String.Format("Calc Setting is Corrupted Please Set Again", ImageCollection1.Images(0)))
+                AlertControl1.Show(Me, Version, "Calc Setting is Corrupted Please Set Again", ImageCollection1.Images(0))
             End If
             If RightMenu(Description) = False Then
-                AlertControl1.Show(Me, Version, String.Format("Menu Rights Setting is Corrupted Please Set Again", ImageCollection1.Images(0)))
+                AlertControl1.Show(Me, Version, "Menu Rights Setting is Corrupted Please Set Again", ImageCollection1.Images(0))
             End If
 
         Catch ex As Exception
