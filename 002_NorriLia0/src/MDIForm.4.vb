@@ -187,6 +187,7 @@ Partial Public Class MDIForm
             Next
             Return True
         Catch ex As Exception
+            ErrorMsg = ex.Message
             Return False
         End Try
     End Function
