@@ -19,8 +19,8 @@ Partial Public Class MDIForm
 
     ''' <summary>
     ''' Fills the location list from the first table of the result and the company list from the
-    ''' second, so both tables must come back in that order. Any exception is caught with no
-    ''' message, leaving whatever was filled before it.
+    ''' second, so both tables must come back in that order. Any exception is caught and shown
+    ''' in a message box, leaving whatever was filled before it.
     ''' </summary>
     Private Sub LoadMethod()
         Try
@@ -57,6 +57,7 @@ Partial Public Class MDIForm
             End If
 
         Catch ex As Exception
+            XtraMessageBox.Show(ex.Message, Version, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -225,7 +226,7 @@ Partial Public Class MDIForm
             frmGRN3.MdiParent = Me
             frmGRN3.Show()
         Catch ex As Exception
-
+            XtraMessageBox.Show(ex.Message, Version, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -238,7 +239,7 @@ Partial Public Class MDIForm
             frmSalesMasterrpt.MdiParent = Me
             frmSalesMasterrpt.Show()
         Catch ex As Exception
-
+            XtraMessageBox.Show(ex.Message, Version, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -247,7 +248,7 @@ Partial Public Class MDIForm
             frmSalesDetail_rpt.MdiParent = Me
             frmSalesDetail_rpt.Show()
         Catch ex As Exception
-
+            XtraMessageBox.Show(ex.Message, Version, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -256,7 +257,7 @@ Partial Public Class MDIForm
             frmSalesstocksummarys.MdiParent = Me
             frmSalesstocksummarys.Show()
         Catch ex As Exception
-
+            XtraMessageBox.Show(ex.Message, Version, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -265,7 +266,7 @@ Partial Public Class MDIForm
             frmSalesProfitReport.MdiParent = Me
             frmSalesProfitReport.Show()
         Catch ex As Exception
-
+            XtraMessageBox.Show(ex.Message, Version, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -274,7 +275,7 @@ Partial Public Class MDIForm
             frmpaymode_rpt.MdiParent = Me
             frmpaymode_rpt.Show()
         Catch ex As Exception
-
+            XtraMessageBox.Show(ex.Message, Version, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -333,7 +334,7 @@ Partial Public Class MDIForm
             frmcollectionpayment.MdiParent = Me
             frmcollectionpayment.Show()
         Catch ex As Exception
-
+            XtraMessageBox.Show(ex.Message, Version, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -370,7 +371,7 @@ Partial Public Class MDIForm
             frmCurrentOutstanding.MdiParent = Me
             frmCurrentOutstanding.Show()
         Catch ex As Exception
-
+            XtraMessageBox.Show(ex.Message, Version, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 End Class
