@@ -199,6 +199,7 @@ Partial Public Class Sale
             ' The caller closes the popup even after a failed lookup.
             Return True
         Catch ex As Exception
+            ErrorMsg = "OnSearch Method." & Environment.NewLine & ex.Message
             Return False
         End Try
     End Function
@@ -261,6 +262,7 @@ Partial Public Class Sale
             End If
             Return True
         Catch ex As Exception
+            ErrorMsg = "Get_product_info Method." & Environment.NewLine & ex.Message
             Return False
         End Try
     End Function
@@ -330,8 +332,7 @@ Partial Public Class Sale
             ' A zero rate, whether stored or left after the wholesale and weight checks, opens the
             ' keypad. An accepted positive amount becomes both the selling and MRP rate. An
             ' accepted amount of zero or less keeps the zero rate. Cancelling clears the search
-            ' text, and Exit Try then skips every Return, so the function falls through and
-            ' returns False with ErrorMsg unchanged.
+            ' text and returns True without adding a line.
             If MCaluation.ConvertDecimal(SalesRate) = 0 Then
                 frmKeypad.ShowDialog()
                 If _functionKey.mkeynostatus Then
@@ -342,7 +343,7 @@ Partial Public Class Sale
 
                 Else
                     cmbMaterialSearch.Text = ""
-                    Exit Try
+                    Return True
                 End If
 
 
