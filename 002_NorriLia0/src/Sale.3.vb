@@ -126,6 +126,7 @@ Partial Public Class Sale
                 If POSUserRights.SalesReturn = False Then
                     XtraMessageBox.Show("You dont have a Sales Return Rights." & Environment.NewLine & "Kindly Contact the Administrator.", Version, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                     ErrorMsg = "Bill Canceled"
+                    waitDialog.Close()
                     Return False
                 End If
                 If XtraMessageBox.Show("Are you sure to accept the sales return in this bill", caption, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.No Then
@@ -141,6 +142,7 @@ retry:
                     ' ErrorMsg.
                     If String.IsNullOrWhiteSpace(frmReturnBill.TextEdit1.Text) Then
                         ReturnbillNolist = Nothing
+                        waitDialog.Close()
                         Exit Function
                     End If
                     ReturnbillNolist = frmReturnBill.TextEdit1.EditValue
