@@ -179,6 +179,7 @@ lb:
                 If MGeneral.POSUserRights.SalesReturn = 0 Then
                     XtraMessageBox.Show("You dont have a Sales Return Rights." & Environment.NewLine & "Kindly Contact the Administrator.", Version, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                     ErrorMsg = "Bill Canceled"
+                    Waitfrm.Close()
                     Return False
                 End If
                 If XtraMessageBox.Show("Are you sure to accept the sales return in this bill", caption, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.No Then
