@@ -125,10 +125,14 @@ Partial Public Class Sale
                     Return False
                 End If
                 Dim ds As New DataSet
+                ErrorMsg = ""
                 If MGeneral._GlobalSettings._SalesMethod = "SS" Then
-                    ds = GetBill(MGeneral.G_SalID, "[Get_Bill]")
+                    ds = GetBill(MGeneral.G_SalID, "[Get_Bill]", ErrorMsg)
                 Else
-                    ds = GetBill(MGeneral.G_SalID, "[Get_BillQuote]")
+                    ds = GetBill(MGeneral.G_SalID, "[Get_BillQuote]", ErrorMsg)
+                End If
+                If ds Is Nothing AndAlso ErrorMsg <> "" Then
+                    Return False
                 End If
                 If Not ds Is Nothing Then
                     setTrno = ds.Tables(0).Rows(0).Item("Trno")
