@@ -219,8 +219,8 @@ Partial Public Class Sale
                 If POSUserRights.OpenBill = 0 Then
                     XtraMessageBox.Show("You dont have a Rights to open the bill." & Environment.NewLine & "Kindly Contact the Administrator.", Version, MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 Else
-                    Dim ds As New DataSet
-                    ds = GetBill(MGeneral.G_SalID, "[Get_BillQuote]", "")
+                    Dim ds As New DataSet, GetErr As String = ""
+                    ds = GetBill(MGeneral.G_SalID, "[Get_BillQuote]", GetErr)
                     If Not ds Is Nothing Then
                         ' Only the first header row of the result is read.
                         SalesOrderNo = ds.Tables(0).Rows(0)("Sal_Billno")
@@ -287,6 +287,8 @@ Partial Public Class Sale
                         ' save makes a new bill of them.
                         btnSave.Caption = "Cash F12"
                         cmbMaterialSearch.Focus()
+                    ElseIf GetErr <> "" Then
+                        XtraMessageBox.Show(GetErr, Version, MessageBoxButtons.OK, MessageBoxIcon.Error)
                     Else
                         AlertControlPOSGift.Show(Me, caption, "No Record Found.", ImageCollectionGift.Images(0))
 
@@ -294,7 +296,7 @@ Partial Public Class Sale
                 End If
             End If
         Catch ex As Exception
-
+            XtraMessageBox.Show(ex.Message, Version, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
