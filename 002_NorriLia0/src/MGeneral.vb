@@ -384,4 +384,20 @@ Module MGeneral
             Return False
         End Try
     End Function
+
+    ''' <summary>The text as a literal inside a DataView RowFilter LIKE pattern: wildcards and brackets bracketed, single quotes doubled.</summary>
+    Public Function EscapeLikeValue(ByVal value As Object) As String
+        Dim sb As New System.Text.StringBuilder()
+        For Each c As Char In Convert.ToString(value)
+            Select Case c
+                Case "["c, "]"c, "*"c, "%"c
+                    sb.Append("[").Append(c).Append("]")
+                Case "'"c
+                    sb.Append("''")
+                Case Else
+                    sb.Append(c)
+            End Select
+        Next
+        Return sb.ToString()
+    End Function
 End Module

@@ -274,6 +274,7 @@ Partial Public Class Sale
                     cmbMaterialSearch.EditValue = txtsearch2.EditValue
                 End If
                 If cmbMaterialSearch.Text <> "" Then
+                    Dim searchText As String = EscapeLikeValue(cmbMaterialSearch.EditValue)
                     ' ProductCodeVSName 0 also matches barcodes. Any other value matches only the
                     ' name and MN_ID.
                     If POSSettings.ProductCodeVSName = 0 Then
@@ -282,31 +283,31 @@ Partial Public Class Sale
                         ' hidden, the search matches anywhere and leaves out MN_ID.
                         If POSSettings.POSFindMode = 0 Then
                             If GridColumnProductCode.Visible = True Then
-                                dtview.RowFilter = "MaterialName like '" & cmbMaterialSearch.EditValue & "%' OR MBarcode like '" & cmbMaterialSearch.EditValue & "%' OR MN_ID like '" & cmbMaterialSearch.EditValue & "%' "
+                                dtview.RowFilter = "MaterialName like '" & searchText & "%' OR MBarcode like '" & searchText & "%' OR MN_ID like '" & searchText & "%' "
                             Else
-                                dtview.RowFilter = "MaterialName like '%" & cmbMaterialSearch.EditValue & "%' OR MBarcode like '%" & cmbMaterialSearch.EditValue & "%' "
+                                dtview.RowFilter = "MaterialName like '%" & searchText & "%' OR MBarcode like '%" & searchText & "%' "
                             End If
                         ElseIf POSSettings.POSFindMode = 1 Then
                             If GridColumnProductCode.Visible = True Then
-                                dtview.RowFilter = "MaterialName like '%" & cmbMaterialSearch.EditValue & "%' OR MBarcode like '%" & cmbMaterialSearch.EditValue & "%' OR MN_ID like '%" & cmbMaterialSearch.EditValue & "%' "
+                                dtview.RowFilter = "MaterialName like '%" & searchText & "%' OR MBarcode like '%" & searchText & "%' OR MN_ID like '%" & searchText & "%' "
                             Else
-                                dtview.RowFilter = "MaterialName like '%" & cmbMaterialSearch.EditValue & "%' OR MBarcode like '%" & cmbMaterialSearch.EditValue & "%' "
+                                dtview.RowFilter = "MaterialName like '%" & searchText & "%' OR MBarcode like '%" & searchText & "%' "
                             End If
                         ElseIf POSSettings.POSFindMode = 2 Then
-                            If GridColumnProduct.Visible = True Then
-                                dtview.RowFilter = "MaterialName like '%" & cmbMaterialSearch.EditValue & "' OR MBarcode like '%" & cmbMaterialSearch.EditValue & "' OR MN_ID like '%" & cmbMaterialSearch.EditValue & "' "
+                            If GridColumnProductCode.Visible = True Then
+                                dtview.RowFilter = "MaterialName like '%" & searchText & "' OR MBarcode like '%" & searchText & "' OR MN_ID like '%" & searchText & "' "
                             Else
-                                dtview.RowFilter = "MaterialName like '%" & cmbMaterialSearch.EditValue & "' OR MBarcode like '%" & cmbMaterialSearch.EditValue & "' "
+                                dtview.RowFilter = "MaterialName like '%" & searchText & "' OR MBarcode like '%" & searchText & "' "
                             End If
                         End If
                         GridControl2.DataSource = dtview
                     Else
                         If POSSettings.POSFindMode = 0 Then
-                            dtview.RowFilter = "MaterialName like '" & cmbMaterialSearch.EditValue & "%' OR MN_ID like '" & cmbMaterialSearch.EditValue & "%' "
+                            dtview.RowFilter = "MaterialName like '" & searchText & "%' OR MN_ID like '" & searchText & "%' "
                         ElseIf POSSettings.POSFindMode = 1 Then
-                            dtview.RowFilter = "MaterialName like '%" & cmbMaterialSearch.EditValue & "%' OR MN_ID like '%" & cmbMaterialSearch.EditValue & "%' "
+                            dtview.RowFilter = "MaterialName like '%" & searchText & "%' OR MN_ID like '%" & searchText & "%' "
                         ElseIf POSSettings.POSFindMode = 2 Then
-                            dtview.RowFilter = "MaterialName like '%" & cmbMaterialSearch.EditValue & "' OR MN_ID like '%" & cmbMaterialSearch.EditValue & "' "
+                            dtview.RowFilter = "MaterialName like '%" & searchText & "' OR MN_ID like '%" & searchText & "' "
                         End If
                         GridControl2.DataSource = dtview
                     End If
@@ -381,7 +382,7 @@ Partial Public Class Sale
                 ' The row is already gone at this point, so the deletion stands whatever this call
                 ' returns.
                 If clsdb._ExecuteNonQuery("sp_itemdelete_save", _Param) = False Then
-
+                    XtraMessageBox.Show("The item deletion could not be logged.", Version, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End If
                 If SalesGrandtotal(Errstr) = False Then
                     XtraMessageBox.Show(Errstr, Version, MessageBoxButtons.OK, MessageBoxIcon.Error)
