@@ -17,8 +17,8 @@ Partial Public Class Sale
             MCaluation.CalPercentage(Total, discountamt, DiscValue, MCaluation.Tax.Tax1_Value, MCaluation.RoundType.Round, "")
 
             ' The branch follows the sign of the net amount already shown, before it is recomputed
-            ' here. The negative branch adds the discount and writes only the percentage row,
-            ' negated. The other branch writes the percentage, amount, net and final rows.
+            ' here. The negative branch adds the discount and writes the percentage row negated.
+            ' Both branches write the percentage, amount, net and final rows.
             If txtNetAmount.EditValue < 0 Then
                 If MGeneral.POSSettings.RoundOff = 0 Then
                     txtNetAmount.EditValue = mCal._RoundOff((Total + (discountamt)))
@@ -26,6 +26,9 @@ Partial Public Class Sale
                     txtNetAmount.EditValue = mCal._RoundOff((Total + (discountamt)))
                 End If
                 VGridControl1.SetCellValue(editorRowCashDiscP, 8, DiscValue * (-1))
+                VGridControl1.SetCellValue(editorRowCashDiscAmt, 9, Format(discountamt, "0.00"))
+                VGridControl1.SetCellValue(editorRowTotalNetAmt, 10, txtNetAmount.EditValue)
+                VGridControl1.SetCellValue(editorRowAfterDiscFinalAmt, 12, txtNetAmount.EditValue)
             Else
                 If MGeneral.POSSettings.RoundOff = 1 Then
                     txtNetAmount.EditValue = mCal._RoundOff((Total - discountamt))
@@ -175,7 +178,10 @@ Partial Public Class Sale
                 Exit Sub
             End If
 
+            Errstr = ""
             If Not SaveBill(Errstr) Then
+                ' A cancel has already said why; any other failure is shown.
+                If Errstr <> "" AndAlso Not Errstr.Contains("Cancel") Then XtraMessageBox.Show(Errstr, MGeneral.Version, MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
 
             Qtytot = GetQtyTot()
