@@ -54,6 +54,7 @@ Partial Public Class SalesOrder
                     If MGeneral.POSSettings.ProductCodeVSName = 1 Then
                         MGeneral.SplitManualQty(tt, Q, Barcode)
                         If Not Get_product_info(Barcode, Q, "ItemCode", Rcode) Then
+                            If Rcode <> "" Then XtraMessageBox.Show(Rcode, MGeneral.Version, MessageBoxButtons.OK, MessageBoxIcon.Error)
                             Exit Sub
                         Else
                             cmbMaterialSearch.Text = ""
@@ -69,6 +70,7 @@ Partial Public Class SalesOrder
                             ' and then clears it.
                             MGeneral.SplitManualWeight(tt, Q, Barcode, BRate)
                             If Not Get_product_info(Barcode, Q, "BarcodeSplitQty", Rcode) Then
+                                If Rcode <> "" Then XtraMessageBox.Show(Rcode, MGeneral.Version, MessageBoxButtons.OK, MessageBoxIcon.Error)
                                 Exit Sub
                             Else
                                 cmbMaterialSearch.Text = ""
@@ -78,6 +80,7 @@ Partial Public Class SalesOrder
                         Else
                             MGeneral.SplitManualQty(tt, Q, Barcode)
                             If Not Get_product_info(Barcode, Q, "BarcodeSplitQty", Rcode) Then
+                                If Rcode <> "" Then XtraMessageBox.Show(Rcode, MGeneral.Version, MessageBoxButtons.OK, MessageBoxIcon.Error)
                                 Exit Sub
                             Else
                                 cmbMaterialSearch.Text = ""
@@ -118,6 +121,7 @@ Partial Public Class SalesOrder
                 itemID = CInt(GridView2.GetRowCellValue(GridView2.FocusedRowHandle, "MN_ID"))
                 If MGeneral.POSSettings.ProductCodeVSName = 1 Then
                     If Not Get_product_info(itemID, 1, "ItemCode", ErrorMsg) Then
+                        If ErrorMsg <> "" Then XtraMessageBox.Show(ErrorMsg, MGeneral.Version, MessageBoxButtons.OK, MessageBoxIcon.Error)
                         Exit Sub
                     Else
                         cmbMaterialSearch.Text = ""
@@ -229,6 +233,7 @@ Partial Public Class SalesOrder
             End If
             Return True
         Catch ex As Exception
+            ErrorMsg = "Get_product_info Method." & Environment.NewLine & ex.Message
             Return False
         End Try
     End Function
@@ -292,8 +297,8 @@ Partial Public Class SalesOrder
             PurchaseRate = _dsM.Tables(0).Rows(0).Item("PurchaseRate")
             MRPRate = _dsM.Tables(0).Rows(0).Item("MRPRate")
 
-            ' A zero rate asks for a price on the keypad. Cancelling leaves by Exit Function,
-            ' which returns False without setting ErrorMsg. An entered amount of 0 or less keeps
+            ' A zero rate asks for a price on the keypad. Cancelling returns True without adding
+            ' a line. An entered amount of 0 or less keeps
             ' the rate at 0 and the item is still added.
             If MCaluation.ConvertDecimal(SalesRate) = 0 Then
                 frmKeypad.ShowDialog()
@@ -304,7 +309,7 @@ Partial Public Class SalesOrder
                     End If
                 Else
                     cmbMaterialSearch.Text = ""
-                    Exit Function
+                    Return True
                 End If
             End If
             Dis = _dsM.Tables(0).Rows(0).Item("Discountno")

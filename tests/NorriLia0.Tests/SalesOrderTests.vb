@@ -79,9 +79,9 @@ Public Class SalesOrderTests
 
         Assert.Empty(Scan(quote.cmbMaterialSearch, "SOQ01"))
         Assert.Empty(Scan(quote.cmbMaterialSearch, "SOQ01"))
-        ' An unknown barcode is not found in the screen's item list: nothing is added (the screen
-        ' keeps the lookup's message to itself).
-        Assert.Empty(Scan(quote.cmbMaterialSearch, "NO-SUCH-CODE"))
+        ' An unknown barcode is not found in the screen's item list: nothing is added, and the
+        ' lookup's message is shown.
+        Assert.Equal({"This Barcode is not Exists" & Environment.NewLine & "Kindly Refresh(F5) the Windows and Try Again."}, Scan(quote.cmbMaterialSearch, "NO-SUCH-CODE"))
         Assert.Equal(1, DirectCast(quote.GridControlBilling.DataSource, DataTable).Rows.Count)
         Assert.Empty(Scan(quote.cmbMaterialSearch, "SOQ02"))
         Assert.Equal(45D, CDec(quote.txtNetAmount.EditValue))
