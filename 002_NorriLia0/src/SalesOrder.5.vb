@@ -119,10 +119,11 @@ Partial Public Class SalesOrder
             Dim CashdisPer As Object = VGridControl1.GetCellValue(editorRowCashDiscP, 8)
 
 
-            If CashdisPer = 0.0 OrElse CashdisPer = 0.0 Then
+            If CashdisPer = 0.0 OrElse CashDisAmount = 0.0 Then
 
                 VGridControl1.SetCellValue(editorRowCashDiscP, 8, "0.00")
                 VGridControl1.SetCellValue(editorRowCashDiscAmt, 9, "0.00")
+                CashDisAmount = 0D
 
             End If
 
