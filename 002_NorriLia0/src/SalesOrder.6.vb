@@ -26,8 +26,7 @@ Partial Public Class SalesOrder
             MCaluation.CalPercentage(GrossAmt, discountamt, dispercent, MCaluation.Tax.Cash, MCaluation.RoundType.W2, "")
             ' A negative net total adds the discount and stores the percentage negated. For
             ' example, a base of -1000 with a discount of 50 gives _RoundOff(-950). This branch
-            ' writes only the percentage cell, so the discount amount, net and after-discount
-            ' cells keep their earlier values.
+            ' also writes the percentage, discount amount, net and after-discount cells.
             If txtNetAmount.EditValue < 0 Then
                 If MGeneral.POSSettings.RoundOff = 0 Then
                     txtNetAmount.EditValue = mCal._RoundOff(GrossAmt + discountamt)
@@ -35,6 +34,9 @@ Partial Public Class SalesOrder
                     txtNetAmount.EditValue = mCal._RoundOff(GrossAmt + discountamt)
                 End If
                 VGridControl1.SetCellValue(editorRowCashDiscP, 8, dispercent * -1)
+                VGridControl1.SetCellValue(editorRowCashDiscAmt, 9, Format((discountamt), "0.00"))
+                VGridControl1.SetCellValue(editorRowTotalNetAmt, 10, txtNetAmount.EditValue)
+                VGridControl1.SetCellValue(editorRowAfterDiscFinalAmt, 12, txtNetAmount.EditValue)
             Else
                 ' A zero or positive net subtracts the discount. For example, a base of 1000 with
                 ' a discount of 50 gives _RoundOff(950), and all four summary cells are written.
@@ -156,7 +158,10 @@ Partial Public Class SalesOrder
                 XtraMessageBox.Show(ErrMsg, MGeneral.Version, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Exit Sub
             End If
+            Errstr = ""
             If Not SaveBill(Errstr) Then
+                ' A cancel has already said why; any other failure is shown.
+                If Errstr <> "" AndAlso Not Errstr.Contains("Cancel") Then XtraMessageBox.Show(Errstr, MGeneral.Version, MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
             Qtytot = GetQtyTot()
         Catch ex As Exception
