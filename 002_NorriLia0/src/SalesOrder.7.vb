@@ -141,6 +141,7 @@ Partial Public Class SalesOrder
                 If POSUserRights.SalesReturn = False Then
                     XtraMessageBox.Show("You dont have a Sales Return Rights." & Environment.NewLine & "Kindly Contact the Administrator.", Version, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                     ErrorMsg = "Bill Canceled"
+                    pfilw.Close()
                     Return False
                 End If
 
@@ -162,6 +163,7 @@ Partial Public Class SalesOrder
                                 ' Exit Function returns the default False and leaves ErrorMsg
                                 ' unchanged, so a blank return bill number drops the save with no
                                 ' message.
+                                pfilw.Close()
                                 Exit Function
                             Else
                                 retbillnostring = frmReturnBill.TextEdit1.EditValue
