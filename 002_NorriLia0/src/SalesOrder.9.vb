@@ -171,7 +171,8 @@ Partial Public Class SalesOrder
                     Return False
                 End If
                 Dim Ds As New DataSet
-                Ds = GetBill(G_SalID, "[Get_BillQuote]")
+                Dim GetErr As String = ""
+                Ds = GetBill(G_SalID, "[Get_BillQuote]", GetErr)
                 If Not Ds Is Nothing Then
                     ' Row 0 of table 0 is the bill header. An empty header table throws, and the
                     ' message is returned through ErrorMsg.
@@ -237,6 +238,10 @@ Partial Public Class SalesOrder
 
                     cmbMaterialSearch.Focus()
                 Else
+                    If GetErr <> "" Then
+                        ErrorMsg = GetErr
+                        Return False
+                    End If
                     AlertControlPOSGift.Show(Me, caption, "No Record Found.", ImageCollectionGift.Images(0))
                 End If
             End If
@@ -256,7 +261,7 @@ Partial Public Class SalesOrder
             Return ds
         Catch ex As Exception
             ErrorMsg = ex.Message
-            ' Returns Nothing on failure, and BillSelectorload then shows "No Record Found."
+            ' Returns Nothing on failure, with the message in ErrorMsg.
             Return Nothing
         End Try
 
