@@ -28,7 +28,9 @@ Module BarcodePrint
                 Return False
             End If
             IO.File.WriteAllText(clsDotMatrixPrinter.ReportFile("BarcodeLabels"), labels.ToString())
-            Return _cashdraw.RawPrinter.PrintRaw(printerName, labels.ToString())
+            If _cashdraw.RawPrinter.PrintRaw(printerName, labels.ToString()) Then Return True
+            ErrorMsg = "Printing failed on " & printerName
+            Return False
         Catch ex As Exception
             ErrorMsg = ex.Message
             Return False

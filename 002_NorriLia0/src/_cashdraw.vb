@@ -111,17 +111,20 @@ Module _cashdraw
             Try
                 ' The calls run open, start document, start page, write, then end page, end
                 ' document and close, each End closing its Start in reverse order.
-                OpenPrinter(printerName, hPrinter, 0)
-                StartDocPrinter(hPrinter, 1, pd)
-                StartPagePrinter(hPrinter)
-                'Tulis Data ke Printer
-                WritePrinter(hPrinter, pBytes, derpOutLenght, dwCount)
-                EndPagePrinter(hPrinter)
+                If Not OpenPrinter(printerName, hPrinter, 0) Then Return False
+                Dim ok As Boolean = False
+                If StartDocPrinter(hPrinter, 1, pd) Then
+                    If StartPagePrinter(hPrinter) Then
+                        'Tulis Data ke Printer
+                        ok = WritePrinter(hPrinter, pBytes, derpOutLenght, dwCount)
+                        ok = EndPagePrinter(hPrinter) AndAlso ok
+                    End If
 
-                EndDocPrinter(hPrinter)
+                    ok = EndDocPrinter(hPrinter) AndAlso ok
+                End If
                 ' Jangan Lupa Untuk Menutup Koneksi Printer
                 ClosePrinter(hPrinter)
-                Return True
+                Return ok
             Catch ex As Exception
                 ' Memory is still freed after this, because Finally runs on both return paths.
                 MsgBox("Error occurred: " & ex.ToString)
