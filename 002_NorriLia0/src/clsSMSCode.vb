@@ -53,11 +53,14 @@ Public Class clsSMSCode
     Public Function SMSSending(ByRef ErrorMsg As String, ByRef URL As String) As Boolean
         Try
             Dim myBrowserRequest As WebRequest = HttpWebRequest.Create("http://sms.busihunt.com/pushsms.php?username=SMS_USERNAME&api_password=SMS_API_PASSWORD&sender=SENDERID&to=0000000000&message=Hello")
-            Dim myBrowserResponse As WebResponse = myBrowserRequest.GetResponse()
+            Using myBrowserResponse As WebResponse = myBrowserRequest.GetResponse()
 
-            Dim myReceiveStream As Stream = myBrowserResponse.GetResponseStream()
-            Dim myStreamSearch As New StreamReader(myReceiveStream)
-            Dim myResponseData As String = myStreamSearch.ReadToEnd()
+                Using myReceiveStream As Stream = myBrowserResponse.GetResponseStream()
+                    Using myStreamSearch As New StreamReader(myReceiveStream)
+                        Dim myResponseData As String = myStreamSearch.ReadToEnd()
+                    End Using
+                End Using
+            End Using
             Return True
         Catch ex As Exception
             ErrorMsg = ex.Message
@@ -71,10 +74,10 @@ Public Class clsSMSCode
         ' "&". Each value is URL-encoded so that spaces or "&" in the message cannot split the
         ' query; "Hi & bye" is sent as "Hi+%26+bye".
         Dim myHttpURL As String = "" & URL & "username=" & WebUtility.UrlEncode(UserName) & "&api_password=" & WebUtility.UrlEncode(Pwd) & "&sender=" & WebUtility.UrlEncode(SenderID) & "&to=" & WebUtility.UrlEncode(MobileNo) & "&message=" & WebUtility.UrlEncode(MSG) & "&priority=11"
-        ' The request is created outside the Try, so an invalid URL throws to the caller instead
-        ' of setting ErrorMsg.
-        myHttp = HttpWebRequest.Create(myHttpURL)
+        ' The request is created inside the Try, so an invalid URL sets ErrorMsg instead of
+        ' throwing to the caller.
         Try
+            myHttp = HttpWebRequest.Create(myHttpURL)
             'Respose bit start here
             Dim QueryStringResponse As HttpWebResponse = CType(myHttp.GetResponse(), HttpWebResponse)
 
