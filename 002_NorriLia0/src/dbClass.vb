@@ -13,6 +13,10 @@ Public Class dbClass
     ''' and close it on exit.
     ''' </summary>
     Private conn As New SqlConnection(SCsrdr.ReadLine)
+
+    Public Sub New()
+        SCsrdr.Dispose()
+    End Sub
     Dim cmd As New SqlCommand
     Dim ds As DataSet
     Dim da As New SqlDataAdapter
