@@ -237,6 +237,7 @@ Public Class frmCounterDenamnation
             ' button does.
             If btnsave.Text = "Open" Then
                 If CounterOpen(Errstr) = False Then
+                    ClientPosMdi.AlertControlClient.Show(Me, MGeneral.Version, Errstr, ClientPosMdi.ImageCollectionClient.Images(0))
                     Return
                 Else
                     ClientPosMdi.AlertControlClient.Show(Me, MGeneral.Version, "Counter Opened Successfully.", ClientPosMdi.ImageCollectionClient.Images(1))
@@ -256,6 +257,7 @@ Public Class frmCounterDenamnation
             ElseIf btnsave.Text = "Close" Then
                 If DevExpress.XtraEditors.XtraMessageBox.Show("Are you Sure to Close the Counter?", MGeneral.Version, MessageBoxButtons.YesNo) = Windows.Forms.DialogResult.Yes Then
                     If CounterClose(Errstr) = False Then
+                        ClientPosMdi.AlertControlClient.Show(Me, MGeneral.Version, Errstr, ClientPosMdi.ImageCollectionClient.Images(0))
                         Return
                     Else
                         ClientPosMdi.AlertControlClient.Show(Me, MGeneral.Version, "Counter Closed Successfully.", ClientPosMdi.ImageCollectionClient.Images(1))
@@ -350,14 +352,14 @@ Public Class frmCounterDenamnation
 
     Private Sub txtR_CloseCount_EditValueChanged(sender As Object, e As EventArgs) Handles txtR_CloseCount.EditValueChanged
         Try
-            ' Errors in this handler are swallowed with no alert, so a bad entry leaves the
-            ' earlier totals on screen.
+            ' An empty or non-numeric entry throws into the catch and shows an alert.
             count = CType(sender, DevExpress.XtraEditors.TextEdit).EditValue
             amt = BandedGridView1.GetRowCellValue(BandedGridView1.FocusedRowHandle, "ClosingRupees")
             BandedGridView1.SetFocusedRowCellValue("CTotal", amt * count)
             ddt.AcceptChanges()
             txtclosingbalance.EditValue = Sumtot(True)
         Catch ex As Exception
+            ClientPosMdi.AlertControlClient.Show(Me, MGeneral.Version, ex.Message, ClientPosMdi.ImageCollectionClient.Images(0))
         End Try
     End Sub
     ''' <summary>
@@ -380,9 +382,10 @@ Public Class frmCounterDenamnation
         Try
             Dim rpt As New Counterdenomination_rpt
             Dim ds As New DataSet
-            ' If the fetch fails, ds stays empty and the renaming below throws into the catch.
+            ' If the fetch fails, its error is shown and nothing prints.
             If GetCounterID(Errstr, CountID, ds) = False Then
-
+                ClientPosMdi.AlertControlClient.Show(Me, MGeneral.Version, Errstr, ClientPosMdi.ImageCollectionClient.Images(0))
+                Return False
             End If
             ' The report layout binds to these table names, so GetDenomination_rpt must return at
             ' least four tables in this order.
