@@ -14,13 +14,10 @@ Public Class frmCurrentOutstanding
             ' fill the grid and footer sums.
             dsex = clsdb._sqlDataAdapter("[GetBillDetails]", routeparam)
 
-            ' An empty result leaves the grid bound to the previous search, so old rows stay
-            ' visible.
-            If dsex.Tables(0).Rows.Count > 0 Then
-                GridControl1.DataSource = dsex.Tables(0)
-            End If
+            ' An empty result rebinds the grid too, so rows from the previous search are cleared.
+            GridControl1.DataSource = dsex.Tables(0)
         Catch ex As Exception
-
+            DevExpress.XtraEditors.XtraMessageBox.Show(ex.Message, MGeneral.Version, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -28,7 +25,7 @@ Public Class frmCurrentOutstanding
         Try
             GridControl1.ShowRibbonPrintPreview()
         Catch ex As Exception
-
+            DevExpress.XtraEditors.XtraMessageBox.Show(ex.Message, MGeneral.Version, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 End Class
