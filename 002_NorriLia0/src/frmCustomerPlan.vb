@@ -39,7 +39,7 @@ Public Class frmCustomerPlan
         SaveMethod()
     End Sub
     Private Sub frmCustomerPlan_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        loadMethod()
+        btnSave.Enabled = loadMethod()
     End Sub
 
     Private Sub SaveMethod()
@@ -103,7 +103,8 @@ Public Class frmCustomerPlan
             End If
             Return True
         Catch ex As Exception
-            ' Errors are not shown, and the Load handler ignores this result.
+            ' The error is shown, and the Load handler allows saving only after a load that worked.
+            XtraMessageBox.Show(ex.Message, MGeneral.Version, MessageBoxButtons.OK, MessageBoxIcon.Error)
             Return False
         End Try
     End Function
