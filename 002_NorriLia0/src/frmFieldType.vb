@@ -38,6 +38,7 @@ Public Class frmFieldType
     Private Sub frmFieldType_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) _
         Handles MyBase.Load
         Try
+            Me.KeyPreview = True
             ' Preselects the last stored choice, using the same position mapping.
             ImageListBoxControl1.SelectedIndex = MGeneral.Columntype
         Catch ex As Exception
