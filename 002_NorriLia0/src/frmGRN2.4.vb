@@ -111,7 +111,7 @@ Partial Public Class frmGRN2
                 ' A zero discount skips the recalculation, so gross stays at the value last set
                 ' from quantity and rate.
                 If val <> 0.0 Then
-                    gridviewUpdateDiscAmt(val)
+                    gridviewUpdateDiscP(val)
                 End If
             End If
         Catch ex As Exception
@@ -201,7 +201,7 @@ Partial Public Class frmGRN2
         myCalcDisc = CDec(IDiscP / 100)
         Dim purAmt As Object
         purAmt = GridViewGRN.GetFocusedRowCellValue("PDTL_PURCHASEAMT")
-        Amt = purAmt * myCalcDisc
+        Amt = purAmt - (purAmt * myCalcDisc)
         GridViewGRN.SetFocusedRowCellValue("PDTL_GROSSAMT", Amt)
 
         gridviewUpdateTax()
@@ -248,7 +248,7 @@ Partial Public Class frmGRN2
             Else
                 GridViewGRN.SetFocusedRowCellValue("PDTL_NETAMT", Amt)
             End If
-            ' The focused row's tax type decides how the whole receipt total is built.
+            ' The receipt total is built from each row's own net amount.
             priceUpdate(TaxType)
             GridViewGRN.UpdateCurrentRow()
             GridControlGRN.Update()
@@ -290,11 +290,7 @@ Partial Public Class frmGRN2
             ExciseAmt = Convert.ToDecimal(Aggregate Rows In dtGRNDtl Into Sum(CDec(Rows!PDTL_EXCISEAMT)))
             DedAmt = Convert.ToDecimal(Aggregate Rows In dtGRNDtl Into Sum(CDec(Rows!PDTL_TRADEDED)))
 
-            If TaxType = 0 Then
-                ActualNet = CDec(GrossAmt + TaxAmt)
-            Else
-                ActualNet = CDec(GrossAmt)
-            End If
+            ActualNet = CDec(NetAmt)
             ' Roundoff is the gap to the rounded total. If _RoundOff returns 1046 for 1045.60,
             ' roundoff is 0.40 and payable is 1046.00.
             Roundoff = CDec(mCal._RoundOff(ActualNet) - ActualNet)
