@@ -190,8 +190,9 @@ Partial Public Class frmGRN2
 
             ' Only Nothing is caught here; an empty string is passed to GRNSelect.
             If Not bartxtGRN.EditValue Is Nothing Then
-                GRNSelect(CStr(bartxtGRN.EditValue))
-                If ItemStatus(True, Errstr) = False Then
+                If GRNSelect(CStr(bartxtGRN.EditValue), Errstr) = False Then
+                    XtraMessageBox.Show(Errstr, Version, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                ElseIf ItemStatus(True, Errstr) = False Then
                     XtraMessageBox.Show(Errstr, Version, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End If
             Else
@@ -237,12 +238,14 @@ Partial Public Class frmGRN2
             ' "Update" marks an existing GRN; clearing sets the caption back to "Save".
             barbtnsaveGRN.Caption = "Update"
             GridControlGRN.DataSource = dtGRNDtl
+            dtGRNDetails.Rows.Clear()
             For Each dr As DataRow In DSView.Tables(1).Rows
                 dtGRNDetails.Rows.Add(dr("PHDR_GRNNo"), dr("PHDR_GRNDATE"), dr("PHDR_BillNo"), dr("PHDR_PurchaseDate"), dr("PHDR_SupplierID"), dr("PHDR_GIVENAMT"), 0, dr("PHDR_BASICAMT"), dr("PHDR_BILLDISCPER"), dr("PHDR_BILLDISCAMT"))
             Next
             gridviewUpdateTax()
             Return True
         Catch ex As Exception
+            ErrorMsg = ex.Message
             Return False
         End Try
     End Function
