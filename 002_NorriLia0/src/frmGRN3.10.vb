@@ -112,6 +112,7 @@ Partial Public Class frmGRN3
             Next
             Return True
         Catch ex As Exception
+            ErrorMsg = ex.Message
             Return False
         End Try
 
