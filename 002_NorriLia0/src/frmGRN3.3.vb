@@ -232,8 +232,10 @@ Partial Public Class frmGRN3
                         v = p
                     End If
 
-                    GridViewGRN.SetFocusedRowCellValue("CostPrice", 0.0)
                 End If
+                ' Without a positive line total the cost is 0, as CalView and CalcPurchasePrice
+                ' set it.
+                GridViewGRN.SetFocusedRowCellValue("CostPrice", 0.0)
                
 
             End If
@@ -325,10 +327,12 @@ Partial Public Class frmGRN3
             GridView1.CloseEditor()
             If _Menudiscal.Checked = True Then
                 Gridlayout.DisCal = False
+                barchkDisapplied.Checked = True
                 Me.ColumnPDis.AppearanceCell.ForeColor = Color.Red
 
             Else
                 Gridlayout.DisCal = True
+                barchkDisapplied.Checked = False
                 Me.ColumnPDis.AppearanceCell.ForeColor = Color.Black
 
             End If
