@@ -191,8 +191,8 @@ Partial Public Class frmGRN3
                         If Me.DicountPerc(Netrate, PQty, SchDisc, Gridlayout.SchDis, Gridlayout.SchUnity, n1, Damount, ErrorMsg) = False Then
                             Return False
                         End If
+                        Netrate = n1
                     End If
-                    Netrate = n1
                 Else
                     If Gridlayout.SchDisCal = True Then
                         If Me.DicountPerc(PRate, PQty, SchDisc, Gridlayout.SchDis, Gridlayout.SchUnity, n1, Damount, ErrorMsg) = False Then
