@@ -92,6 +92,8 @@ Partial Public Class frmGRN3
                                 End If
                                 Me.GridViewGRN.FocusedColumn = Me.ColumnBarcode
                             End If
+                        ElseIf Errstr <> "Cancel" Then
+                            XtraMessageBox.Show(Errstr, MGeneral.Version, MessageBoxButtons.OK, MessageBoxIcon.Error)
                         End If
                     End If
                 End If
