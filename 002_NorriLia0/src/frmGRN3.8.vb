@@ -119,7 +119,7 @@ Partial Public Class frmGRN3
             Return True
         Catch ex As Exception
             ' Errors are shown as an alert and not rethrown.
-            My.Forms.MDIForm.AlertControl1.Show(Me, MGeneral.Version, (String.Format(ex.Message)), My.Forms.MDIForm.ImageCollection1.Images(0))
+            My.Forms.MDIForm.AlertControl1.Show(Me, MGeneral.Version, ex.Message, My.Forms.MDIForm.ImageCollection1.Images(0))
             Return False
         End Try
     End Function
