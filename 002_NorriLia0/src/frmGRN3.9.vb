@@ -121,7 +121,7 @@ Partial Public Class frmGRN3
                 Return True
             End With
         Catch ex As Exception
-            MDIForm.AlertControl1.Show(Me, Version, String.Format(ex.Message), MDIForm.ImageCollection1.Images(0))
+            MDIForm.AlertControl1.Show(Me, Version, ex.Message, MDIForm.ImageCollection1.Images(0))
             Return False
         End Try
 
@@ -138,7 +138,7 @@ Partial Public Class frmGRN3
             p_Para(0) = New SqlParameter("@GRNNo", GRNtxt)
             DS = clsdb._sqlDataAdapter("[Purchase_Select2]", p_Para)
             ' This reads row 0 before any count check. An empty header table throws, and the
-            ' method returns False with no message.
+            ' method returns False with the exception message in ErrorMsg.
             PM_ID = DS.Tables(1).Rows(0)("PM_ID")
             dtGRN.Rows.Clear()
             For Each dr As DataRow In DS.Tables(0).Rows
@@ -204,7 +204,10 @@ Partial Public Class frmGRN3
             End If
             Return True
         Catch ex As Exception
-            ' Exceptions return False without setting ErrorMsg.
+            ' Exceptions return False with the message in ErrorMsg and an alert, as the callers
+            ' pass no ErrorMsg.
+            ErrorMsg = ex.Message
+            MDIForm.AlertControl1.Show(Me, Version, ex.Message, MDIForm.ImageCollection1.Images(0))
             Return False
         End Try
     End Function
