@@ -9,7 +9,7 @@ Public Class frmGiveAmt
     Public Sub ShowDialog(ByVal BillAmt As Decimal)
         _billamt = BillAmt
         ' The balance is only recalculated when the given amount changes.
-        txtbalanceamt.EditValue = 0.0
+        txtbalanceamt.EditValue = -_billamt
         MyBase.ShowDialog()
     End Sub
 
@@ -23,7 +23,7 @@ Public Class frmGiveAmt
             LayoutControlGroup1.AppearanceGroup.BackColor2 = System.Windows.Forms.Control.DefaultBackColor
         Else
             LayoutControlGroup1.AppearanceGroup.BackColor = Color.FromArgb(0, 92, 0)
-            LayoutControlGroup1.AppearanceGroup.BackColor = Color.Green
+            LayoutControlGroup1.AppearanceGroup.BackColor2 = Color.Green
         End If
 
     End Sub
