@@ -322,7 +322,7 @@ Public Class frmLedgerEntry
                 XtraMessageBox.Show(errorstr, Version, MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
             If Createdatatable(errstr) = False Then
-                XtraMessageBox.Show(errorstr, Version, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                XtraMessageBox.Show(errstr, Version, MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
         Catch ex As Exception
             XtraMessageBox.Show(ex.Message, Version, MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -568,7 +568,7 @@ Public Class frmLedgerEntry
                         ' Keeps only the text between "(Notes :" and the closing ")" at the end.
                         ' For example, "Cash paid (Notes : rent)" becomes "rent".
                         Dim m As System.Text.RegularExpressions.Match = System.Text.RegularExpressions.Regex.Match(narration, "(\(Notes :)([^]]+)(\)$)")
-                        If m.Groups.Count > 3 Then
+                        If m.Success Then
                             drjournal("DESCRIP") = m.Groups(2).ToString().Trim()
                         End If
                         dtjournal.ImportRow(drjournal)
@@ -704,7 +704,7 @@ Public Class frmLedgerEntry
             End If
 
         Catch ex As Exception
-            XtraMessageBox.Show(errstr, Version, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            XtraMessageBox.Show(ex.Message, Version, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
     Private Sub RepositoryItemTextEditrefamt_EditValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RepositoryItemTextEditrefamt.EditValueChanged
