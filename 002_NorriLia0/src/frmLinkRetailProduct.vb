@@ -103,6 +103,7 @@ Public Class frmLinkRetailProduct
             End If
            
         Catch ex As Exception
+            XtraMessageBox.Show(ex.Message, Version, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -118,20 +119,21 @@ Public Class frmLinkRetailProduct
             If POSSettings.ProductCodeVSName = 1 Then
                 SplitManualQty(_Barcode, 1, Barcode)
                 If Not Get_product_info1(Barcode, 1, "ItemCode", Errstr) Then
-                    cmbMaterialSearch1.Text = ""
-                    cmbMaterialSearch1.Focus()
-                    cmbMaterialSearch1.EditValue = Nothing
+                    cmbMaterialSearch2.Text = ""
+                    cmbMaterialSearch2.Focus()
+                    cmbMaterialSearch2.EditValue = Nothing
                 End If
             Else
                 SplitManualQty(_Barcode, 1, Barcode)
                 If Not Get_product_info1(Barcode, 1, "BarcodeSplitQty", Errstr) Then
-                    cmbMaterialSearch1.Text = ""
-                    cmbMaterialSearch1.Focus()
-                    cmbMaterialSearch1.EditValue = Nothing
+                    cmbMaterialSearch2.Text = ""
+                    cmbMaterialSearch2.Focus()
+                    cmbMaterialSearch2.EditValue = Nothing
                 End If
             End If
 
         Catch ex As Exception
+            XtraMessageBox.Show(ex.Message, Version, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -168,6 +170,7 @@ Public Class frmLinkRetailProduct
                 If Not foundRows.Any Then
                     cmbMaterialSearch1.EditValue = Nothing
                     ErrorMsg = "This Barcode is not Exists" + Environment.NewLine + "Kindly Refresh(F5) the Windows and Try Again."
+                    XtraMessageBox.Show(ErrorMsg, Version, MessageBoxButtons.OK, MessageBoxIcon.Error)
                     Return False
                 End If
                 ' With duplicate matches, only the first row is used. _M_Trid is shared with
@@ -180,6 +183,7 @@ Public Class frmLinkRetailProduct
                 If Not foundRows.Any Then
                     cmbMaterialSearch1.EditValue = Nothing
                     ErrorMsg = "This Barcode is not Exists" + Environment.NewLine + "Kindly Refresh(F5) the Windows and Try Again."
+                    XtraMessageBox.Show(ErrorMsg, Version, MessageBoxButtons.OK, MessageBoxIcon.Error)
                     Return False
                 End If
                 _M_Trid = foundRows(0)("M_TRID")
@@ -262,8 +266,9 @@ Public Class frmLinkRetailProduct
                 foundRows = From dtrow In _DataSet.Tables(0)
                             Where String.Equals(CStr(dtrow("MBarcode")), js, StringComparison.CurrentCultureIgnoreCase)
                 If Not foundRows.Any Then
-                    cmbMaterialSearch1.EditValue = Nothing
+                    cmbMaterialSearch2.EditValue = Nothing
                     ErrorMsg = "This Barcode is not Exists" + Environment.NewLine + "Kindly Refresh(F5) the Windows and Try Again."
+                    XtraMessageBox.Show(ErrorMsg, Version, MessageBoxButtons.OK, MessageBoxIcon.Error)
                     Return False
                 End If
                 _M_Trid = foundRows(0)("M_TRID")
@@ -272,8 +277,9 @@ Public Class frmLinkRetailProduct
                 foundRows = From dtrow In _DataSet.Tables(0)
                             Where String.Equals(CStr(dtrow("MN_ID")), js, StringComparison.CurrentCultureIgnoreCase)
                 If Not foundRows.Any Then
-                    cmbMaterialSearch1.EditValue = Nothing
+                    cmbMaterialSearch2.EditValue = Nothing
                     ErrorMsg = "This Barcode is not Exists" + Environment.NewLine + "Kindly Refresh(F5) the Windows and Try Again."
+                    XtraMessageBox.Show(ErrorMsg, Version, MessageBoxButtons.OK, MessageBoxIcon.Error)
                     Return False
                 End If
                 _M_Trid = foundRows(0)("M_TRID")
@@ -329,6 +335,7 @@ Public Class frmLinkRetailProduct
             ' no save is attempted.
             If txtlinkcode.Text = String.Empty Then
                 Errstr = "Please Enter the Barcode Code"
+                XtraMessageBox.Show(Errstr, Version, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 cmbMaterialSearch2.Focus()
                 Exit Sub
             End If
@@ -336,8 +343,8 @@ Public Class frmLinkRetailProduct
             ' There are 13 parameters, at indices 0 to 12. Resize the array if one is added.
             Dim ArParms(12) As SqlClient.SqlParameter
             ArParms(0) = New SqlClient.SqlParameter("@mode", "U")
-            ' _M_Trid comes from the most recent lookup, main or link.
-            ArParms(1) = New SqlClient.SqlParameter("@M_TRID", _M_Trid)
+            ' The id of the link item whose details are shown in the link fields.
+            ArParms(1) = New SqlClient.SqlParameter("@M_TRID", CInt(txtlinkmaterialId.Text))
             ArParms(2) = New SqlClient.SqlParameter("@MN_ID", txtlinkcode.Text)
             ArParms(3) = New SqlClient.SqlParameter("@MBarcode", cmbMaterialSearch2.Text)
             ArParms(4) = New SqlClient.SqlParameter("@ItemName", txtlinkproduct.Text)
