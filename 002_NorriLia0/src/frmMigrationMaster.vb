@@ -23,7 +23,7 @@ Public Class frmMigrationMaster
         filedialog.InitialDirectory = "D:\"
 
         filedialog.Title = "Open Xls or Xlsx File"
-        filedialog.Filter = "*.xls|*.xlsx"
+        filedialog.Filter = "Xls or Xlsx Files|*.xls;*.xlsx"
         filedialog.ShowDialog()
 
         pathstring = filedialog.FileName
@@ -44,6 +44,7 @@ Public Class frmMigrationMaster
                 End If
 
             Next
+            xlwb.Close(False)
         End If
     
     End Sub
@@ -67,6 +68,7 @@ Public Class frmMigrationMaster
                     strsql = "SELECT * FROM [" & xlshname & "$]"
                     dbCommand = New OleDbCommand(strsql, dbcon)
                     dbcon.Open()
+                    Try
                     ad = New OleDbDataAdapter(dbCommand)
 
                     ' This replaces the passed _dataset locally, so the caller's DataSet stays
@@ -76,7 +78,9 @@ Public Class frmMigrationMaster
                     _dtablegrid = _dataset.Tables(0)
                     GridControl1.DataSource = _dataset.Tables(0)
 
-                    dbcon.Close()
+                    Finally
+                        dbcon.Close()
+                    End Try
                     Return True
 
                 ' "Sheet2" is accepted without loading, so it raises no error box and leaves the
@@ -96,7 +100,7 @@ Public Class frmMigrationMaster
     ''' <summary>
     ''' Sends the first six columns of each row, by position, to MIGRATIONMASTER and then
     ''' MIGRATIONMASTER2 with the same parameter array. Fewer than six columns, or no sheet loaded,
-    ''' throws, and the import ends at that row with no message.
+    ''' throws, and the import ends at that row with an error message.
     ''' </summary>
     Private Sub SimpleButton1_Click(sender As Object, e As EventArgs) Handles SimpleButton1.Click
         Try
@@ -142,7 +146,7 @@ Public Class frmMigrationMaster
                 ' row.
                 If Not cls._ExecuteNonQuery("MIGRATIONMASTER2", Params) Then
 
-                    MessageBox.Show(Me.ProductName, "DUPLICATE NAME FOUND", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                    MessageBox.Show("DUPLICATE NAME FOUND", Me.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Information)
                 End If
 
                 ProgressBarControl1.EditValue = i
@@ -151,12 +155,12 @@ Public Class frmMigrationMaster
 
                 ' With zero rows the loop never runs, so this box never appears.
                 If i = rowcount - 1 Then
-                    MessageBox.Show(Me.ProductName, "Imported Sucessfully", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                    MessageBox.Show("Imported Sucessfully", Me.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Information)
                 End If
 
             Next
         Catch ex As Exception
-
+            XtraMessageBox.Show(ex.Message, MGeneral.Version, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
     ''' <summary>
@@ -174,6 +178,7 @@ Public Class frmMigrationMaster
         End If
     End Sub
     Private Sub SimpleButton2_Click(sender As Object, e As EventArgs) Handles SimpleButton2.Click
+        Try
         Dim inamestring As String = String.Empty
         Dim mnamestring As String = String.Empty
         Dim mrdprice As Decimal = 0
@@ -193,8 +198,8 @@ Public Class frmMigrationMaster
         For i As Integer = 0 To rowcount - 1
             inamestring = dt.Rows(i).Item(0).ToString
             mnamestring = dt.Rows(i).Item(2).ToString
-            ' An empty or non-numeric cell fails the Decimal conversion, and with no Try here the
-            ' exception leaves the handler.
+            ' An empty or non-numeric cell fails the Decimal conversion, and the import ends at
+            ' that row with an error message.
             mrdprice = dt.Rows(i).Item(3).ToString
             mpprice = dt.Rows(i).Item(4).ToString
             msrate = dt.Rows(i).Item(5).ToString
@@ -211,21 +216,28 @@ Public Class frmMigrationMaster
 
             If Not cls._ExecuteNonQuery("[ImportMasterData]", Params) Then
 
-                MessageBox.Show(Me.ProductName, "DUPLICATE NAME FOUND", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                MessageBox.Show("DUPLICATE NAME FOUND", Me.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If
 
-            ' Rows 0 to 3 add 0+1+2+3 = 6 to the starting value.
-            ProgressBarControl1.EditValue += i
+            ' Shows the position of the current row.
+            ProgressBarControl1.EditValue = i
 
             ReceivedText("Total Record " & i & "/" & rowcount & " Imported")
 
 
             If i = rowcount - 1 Then
-                MessageBox.Show(Me.ProductName, "Imported Sucessfully", MessageBoxButtons.OK, MessageBoxIcon.Information)
+                MessageBox.Show("Imported Sucessfully", Me.ProductName, MessageBoxButtons.OK, MessageBoxIcon.Information)
             End If
 
 
         Next
+        Catch ex As Exception
+            XtraMessageBox.Show(ex.Message, MGeneral.Version, MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End Try
+    End Sub
 
+    Protected Overrides Sub OnFormClosed(e As FormClosedEventArgs)
+        xlApp.Quit()
+        MyBase.OnFormClosed(e)
     End Sub
 End Class

@@ -6,6 +6,10 @@ Namespace Global.Microsoft.Office.Interop.Excel
 
     Public Class Application
         Public ReadOnly Property Workbooks As New Workbooks
+
+        ''' <summary>Ends Excel. The stand-in holds no process or file, so there is nothing to end.</summary>
+        Public Sub Quit()
+        End Sub
     End Class
 
     Public Class Workbooks
@@ -21,6 +25,11 @@ Namespace Global.Microsoft.Office.Interop.Excel
             For Each table As DataTable In WorkbookReader.ReadSheets(fileName).Tables
                 Worksheets.Add(New Worksheet With {.Name = table.TableName})
             Next
+        End Sub
+
+        ''' <summary>Closes the workbook, saving it only when SaveChanges says so. The stand-in read the
+        ''' file when it opened and keeps it closed, so there is nothing to close or save.</summary>
+        Public Sub Close(Optional ByVal SaveChanges As Object = Nothing)
         End Sub
     End Class
 
