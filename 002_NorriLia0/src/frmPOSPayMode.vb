@@ -60,7 +60,7 @@ Public Class frmPOSPayMode
             ' "CU000" is the default account. The caller's value set just below overrides it.
             cmbaccountname.EditValue = "CU000"
             cmbBankName.EditValue = MGeneral.G_BankID
-            If cust = "" And IsNothing(cust) Then
+            If cust = "" OrElse IsNothing(cust) Then
                 cmbaccountname.EditValue = MGeneral.G_HeaderID
             Else
                 cmbaccountname.EditValue = cust
@@ -72,6 +72,7 @@ Public Class frmPOSPayMode
             GridViewPOSPaymode.FocusedRowHandle = 0
             GridViewPOSPaymode.FocusedColumn = GridViewPOSPaymode.Columns("Amt")
         Catch ex As Exception
+            XtraMessageBox.Show(ex.Message, MGeneral.Version, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
     Private Sub btnok_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnok.Click
@@ -184,7 +185,7 @@ Public Class frmPOSPayMode
                 Else
                     If (GridViewPOSPaymode.GetRowCellValue(i, "Amt")).ToString = "" Then
                         GridViewPOSPaymode.SetRowCellValue(i, "Amt", 0)
-                        txtbalanceamt.EditValue = 0
+                        txtbalanceamt.EditValue = Val(txtBillAmount.EditValue) - Val(txttotalamount.EditValue)
                     End If
                     j += GridViewPOSPaymode.GetRowCellValue(i, "Amt")
                 End If
