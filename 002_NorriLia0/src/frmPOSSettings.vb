@@ -83,6 +83,9 @@ Public Class frmPOSSettings
                 RadioCustomerAutocode.EditValue = MGeneral.POSSettings.CustomerAutoCode
                 RdoHomeDelivery.EditValue = MGeneral.POSSettings.HomeDeliveryPaymode
                 cmbcounterName.EditValue = MGeneral.POSSettings.CounterID
+                ChkSplitBarcodeEnable.EditValue = MGeneral.POSSettings.BarcodeSplit
+                txtSplitCharacter.EditValue = MGeneral.POSSettings.BarcodeSplitChar
+                RdoBarcodeSplitStartEnd.EditValue = MGeneral.POSSettings.BarcodeSplitStartEnd
             End If
             Return True
         Catch ex As Exception
@@ -190,10 +193,10 @@ Public Class frmPOSSettings
 
     Private Sub btnWeighing_Click(sender As System.Object, e As System.EventArgs) Handles btnWeighing.Click
         Try
-            ' Any exception from opening the dialog is discarded.
+            ' Any exception from opening the dialog is shown to the user.
             frmWeighingScale.ShowDialog()
         Catch ex As Exception
-
+            DevExpress.XtraEditors.XtraMessageBox.Show(ex.Message, MGeneral.Version, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
