@@ -262,8 +262,8 @@ Public Class frmPaymentReceipt
                 dateEntrydate.Focus()
                 Exit Sub
             End If
-            ' Only negative amounts are rejected, so a zero amount passes.
-            If txtopeningbalance.EditValue < 0 Then
+            ' Zero, empty and negative amounts are rejected.
+            If txtopeningbalance.EditValue <= 0 Then
                 MDIForm.AlertControl1.Show(Me, "Receipt Payment", "Kindly Enter The Amount", MDIForm.ImageCollection1.Images(0))
                 txtopeningbalance.Focus()
                 Exit Sub
@@ -284,6 +284,7 @@ Public Class frmPaymentReceipt
 
             ' "Update" is set by the grid double-click and "Save" by ClearData. Changing either
             ' caption breaks this branch.
+            Dim headerName As String = txtHeaderName.Text
             If btnSave.Text = "Update" Then
                 If UpdateMethod(errstr) = False Then
                     XtraMessageBox.Show(errstr, Version, MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -294,7 +295,7 @@ Public Class frmPaymentReceipt
                     If _LoadMethod(errstr) = False Then
                         XtraMessageBox.Show(errstr, Version, MessageBoxButtons.OK, MessageBoxIcon.Error)
                     End If
-                    MDIForm.AlertControl1.Show(Me, Version, "The " & txtHeaderName.Text & " Data Updated Sucessfully.", MDIForm.ImageCollection1.Images(1))
+                    MDIForm.AlertControl1.Show(Me, Version, "The " & headerName & " Data Updated Sucessfully.", MDIForm.ImageCollection1.Images(1))
                 End If
             ElseIf btnSave.Text = "Save" Then
                 If SaveMethod(errstr) = False Then
@@ -306,7 +307,7 @@ Public Class frmPaymentReceipt
                     If _LoadMethod(errstr) = False Then
                         XtraMessageBox.Show(errstr, Version, MessageBoxButtons.OK, MessageBoxIcon.Error)
                     End If
-                    MDIForm.AlertControl1.Show(Me, Version, "The " & txtHeaderName.Text & " Data Saved Sucessfully.", MDIForm.ImageCollection1.Images(1))
+                    MDIForm.AlertControl1.Show(Me, Version, "The " & headerName & " Data Saved Sucessfully.", MDIForm.ImageCollection1.Images(1))
 
                 End If
             End If
