@@ -408,8 +408,8 @@ Public Class frmPhysicalStock2
 
     Private Sub barbtnRecentData_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles barbtnRecentData.ItemClick
         Try
-            ' Rows from the file are added to what the grid already holds. Nothing is cleared
-            ' first.
+            ' The grid is cleared first, so the rows from the file replace what it held.
+            dtPOS.Rows.Clear()
             dtPOS.ReadXml(MGeneral.AppPath + "\Reports\PhysicalRecentData.xml")
         Catch ex As Exception
             MDIForm.AlertControl1.Show(Me, MGeneral.Version, ex.Message, MDIForm.ImageCollection1.Images(0))
