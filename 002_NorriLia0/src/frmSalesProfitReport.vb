@@ -22,9 +22,9 @@ Public Class frmSalesProfitReport
 
             _dataSet = clsdb._sqlDataAdapter("[SalesDetailProfit_rpt]", para)
             ' The procedure must return two tables in this order: table 0 is the tax list for the
-            ' lookup editor, table 1 the sold lines for the grid. This count checks the tax list;
-            ' an empty sales table is handled by the caller.
-            If _dataSet.Tables(0).Rows.Count > 0 Then
+            ' lookup editor, table 1 the sold lines for the grid. These counts check that either
+            ' table has rows; an empty sales table is handled by the caller.
+            If _dataSet.Tables(0).Rows.Count > 0 OrElse _dataSet.Tables(1).Rows.Count > 0 Then
                 ' The lookup maps each Sal_TaxID to its Taxheader text through THID, so it is
                 ' bound before the grid rows arrive.
                 RepositoryItemLookUpEdit1.DataSource = _dataSet.Tables(0)
@@ -80,7 +80,7 @@ Public Class frmSalesProfitReport
                 End If
             End If
         Catch ex As Exception
-            DevExpress.XtraEditors.XtraMessageBox.Show(Errstr, Version, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            DevExpress.XtraEditors.XtraMessageBox.Show(ex.Message, Version, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
