@@ -12,9 +12,10 @@ Public Class frmScanProduct
     Private Sub txtbarcode_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles txtbarcode.KeyDown
         Try
             If e.KeyCode = Keys.Enter Then
-                str = txtbarcode.EditValue
+                str = txtbarcode.Text
                 MGeneral.SplitManualQty(str, 1, Barcode)
                 If Not Get_product_info(Barcode, 1, "BarcodeSplitQty", Errstr) Then
+                    XtraMessageBox.Show(Errstr, MGeneral.Version, MessageBoxButtons.OK, MessageBoxIcon.Error)
 
                 End If
                 ' The box is cleared whether or not the lookup succeeded, so each scan starts
@@ -33,6 +34,7 @@ Public Class frmScanProduct
             End If
 
         Catch ex As Exception
+            XtraMessageBox.Show(ex.Message, MGeneral.Version, MessageBoxButtons.OK, MessageBoxIcon.Error)
 
         End Try
     End Sub
@@ -82,15 +84,18 @@ Public Class frmScanProduct
             If Not _dsM Is Nothing Then
                 If _dsM.Tables(0).Rows.Count > 0 Then
 
-                    ' Only this failure path shows a message box; the others only set ErrorMsg and
-                    ' return False.
+                    ' Every failure sets ErrorMsg and returns False; the caller shows it.
                     If Not GetMatDetails(Errstr, 0) Then
                         Errstr = " No BarCode Data Found"
-                        XtraMessageBox.Show(Errstr, MGeneral.Version, MessageBoxButtons.OK, MessageBoxIcon.Error)
 
                         Return False
                     End If
 
+                Else
+                    lblprice.Text = "0.00"
+                    lblproductname.Text = "Product Name "
+                    ErrorMsg = " No BarCode Data Found"
+                    Return False
                 End If
             Else
                 ErrorMsg = "Error Find on Error in OnSearch." & Environment.NewLine & "Please Check it."
@@ -99,6 +104,7 @@ Public Class frmScanProduct
 
             Return True
         Catch ex As Exception
+            ErrorMsg = ex.Message
             Return False
         End Try
     End Function
@@ -126,7 +132,9 @@ Public Class frmScanProduct
         Try
             ' A missing image file leaves the picture box empty.
             If IO.File.Exists(M_Details._appPath & "mypos.jpg") Then
-                pictbox.Image = Image.FromFile(M_Details._appPath & "mypos.jpg")
+                Using img As Image = Image.FromFile(M_Details._appPath & "mypos.jpg")
+                    pictbox.Image = New Bitmap(img)
+                End Using
             End If
             _DataSet = New DataSet
             Dim sParam1(1) As SqlParameter
@@ -134,8 +142,16 @@ Public Class frmScanProduct
             sParam1(1) = New SqlParameter("@LID", MGeneral.G_LID)
             _DataSet = clsdb._sqlDataAdapter("LoadPOS", sParam1)
         Catch ex As Exception
+            XtraMessageBox.Show(ex.Message, MGeneral.Version, MessageBoxButtons.OK, MessageBoxIcon.Error)
 
         End Try
+    End Sub
+
+    Private Sub frmScanProduct_Disposed(sender As Object, e As EventArgs) Handles Me.Disposed
+        If pictbox.Image IsNot Nothing Then
+            pictbox.Image.Dispose()
+            pictbox.Image = Nothing
+        End If
     End Sub
 
     Private Sub btnClose_Click(sender As Object, e As EventArgs) Handles btnClose.Click

@@ -202,9 +202,9 @@ Public Class MaterialTests
         f.txtbarcode.EditValue = "TM8001"
         Press(f.txtbarcode, Keys.Enter)
         Assert.Equal({"TEST MAT JUICE", "RM 5.50", ""}, {f.lblproductname.Text, f.lblprice.Text, f.txtbarcode.Text})
-        ' A barcode not on file changes nothing shown.
+        ' A barcode not on file changes nothing shown but says so.
         f.txtbarcode.EditValue = "TM8999"
-        Press(f.txtbarcode, Keys.Enter)
+        Assert.Equal({"This Barcode is not Exists" & Environment.NewLine & "Kindly Refresh(F5) the Windows and Try Again."}, MessagesOf(Sub() Press(f.txtbarcode, Keys.Enter)))
         Assert.Equal({"TEST MAT JUICE", "RM 5.50"}, {f.lblproductname.Text, f.lblprice.Text})
         f.Close()
     End Sub
