@@ -40,6 +40,7 @@ Public Class frmSetting
             MCaluation.RoundType_ProfitRate = cmbProfitRate.EditValue
             MCaluation.RoundType_SalesRate = cmbsalesprice.EditValue
         Catch ex As Exception
+            DevExpress.XtraEditors.XtraMessageBox.Show(ex.Message, MGeneral.Version, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 End Class
