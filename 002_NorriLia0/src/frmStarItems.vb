@@ -19,7 +19,7 @@ Public Class frmStarItems
 
             ' Single quotes are doubled so a name like O'Brien cannot end the filter string early.
             ' The trailing % gives a prefix match, so typing "SO" keeps "SOAP" and "SODA".
-            dtview.RowFilter = "MN_Name like '" & Me.cmbMaterialName.Text.Replace("'", "''") & "%'"
+            dtview.RowFilter = "MN_Name like '" & EscapeLikeValue(Me.cmbMaterialName.Text) & "%'"
 
             Me.GridControl1.DataSource = dtview
         Catch ex As Exception
