@@ -25,6 +25,7 @@ Public Class frmStockTransfer
     End Sub
 
     Private _datasetto As DataSet
+    Private _LIDFrom As Object = Nothing
     Private Sub btnNext_Click(sender As Object, e As EventArgs) Handles btnNext.Click
         ' The dialog is created before Try so that Finally closes it on every exit path.
         Dim wait As DevExpress.Utils.WaitDialogForm = New DevExpress.Utils.WaitDialogForm
@@ -37,10 +38,18 @@ Public Class frmStockTransfer
                 MDIForm.AlertControl1.Show(Me, MGeneral.Version, String.Format("Kindly Select the To Location"), MDIForm.ImageCollection1.Images(0))
                 Exit Sub
             End If
+            If Object.Equals(cmblocationto.EditValue, cmbLocationfrom.EditValue) Then
+                MDIForm.AlertControl1.Show(Me, MGeneral.Version, String.Format("From and To Location cannot be the same"), MDIForm.ImageCollection1.Images(0))
+                Exit Sub
+            End If
             If DevExpress.XtraEditors.XtraMessageBox.Show("Are you Sure to Transfer the Stock?", MGeneral.Version, MessageBoxButtons.YesNo) = Windows.Forms.DialogResult.Yes Then
                 ' If the source list was never loaded, answering Yes does nothing and shows no
                 ' message.
                 If Not _datasetfrom Is Nothing Then
+                    If Not Object.Equals(_LIDFrom, cmbLocationfrom.EditValue) Then
+                        MDIForm.AlertControl1.Show(Me, MGeneral.Version, String.Format("Kindly Search the From Location again"), MDIForm.ImageCollection1.Images(0))
+                        Exit Sub
+                    End If
                     ' The check editor stores 1 for ticked and 0 for unticked, so the filter tests
                     ' for 1. The query runs again each time lst.Count or lst.Any is read.
                     Dim lst = From dtrow In _datasetfrom.Tables(0) Where dtrow("chk") = 1
@@ -57,6 +66,10 @@ Public Class frmStockTransfer
                             ' left out.
                             If row("Qty") > 0 Then Customer = Customer & (row("M_TRID") & ":" & row("Qty") & ":]")
                         Next
+                        If Customer = "" Then
+                            MDIForm.AlertControl1.Show(Me, MGeneral.Version, String.Format("Kindly Enter the Quantity"), MDIForm.ImageCollection1.Images(0))
+                            Exit Sub
+                        End If
                         wait.Caption = "Inserting..."
                         Dim param(3) As SqlClient.SqlParameter
                         param(0) = New SqlClient.SqlParameter("@LIDTo", cmblocationto.EditValue)
@@ -64,6 +77,8 @@ Public Class frmStockTransfer
                         param(2) = New SqlClient.SqlParameter("@COID", G_COID)
                         param(3) = New SqlClient.SqlParameter("@Customer", Customer)
                         Call clsdb._ExecuteNonQuery("StockTransfer_Insert", param)
+                        ' Reloads the source list so the transferred rows are no longer ticked.
+                        btnsearchfrm_Click(Nothing, Nothing)
                         ' Reloads the destination list for the location currently selected in
                         ' cmblocationto.
                         btnsearchto_Click(Nothing, Nothing)
@@ -107,6 +122,7 @@ Public Class frmStockTransfer
                 MDIForm.AlertControl1.Show(Me, MGeneral.Version, String.Format(Errstr), MDIForm.ImageCollection1.Images(0))
                 Exit Sub
             Else
+                _LIDFrom = cmbLocationfrom.EditValue
                 GridControlfrom.DataSource = _datasetfrom.Tables(0)
                 GridView1.BestFitColumns()
             End If
