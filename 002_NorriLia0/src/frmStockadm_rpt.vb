@@ -163,8 +163,9 @@ Public Class frmStockadm_rpt
                 If CType(sender, ButtonEdit).EditValue Is Nothing = False Then
                     If Filter(CType(sender, ButtonEdit).EditValue, Errstr) = False Then
                         DevExpress.XtraEditors.XtraMessageBox.Show(Errstr, Version, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    Else
+                        MDIForm.AlertControl1.Show(Me, Version, "Completed.", MDIForm.ImageCollection1.Images(1))
                     End If
-                    MDIForm.AlertControl1.Show(Me, Version, "Completed.", MDIForm.ImageCollection1.Images(1))
                 End If
             Catch ex As Exception
                 DevExpress.XtraEditors.XtraMessageBox.Show(ex.Message, Version, MessageBoxButtons.OK, MessageBoxIcon.Error)
