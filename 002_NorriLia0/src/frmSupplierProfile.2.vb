@@ -279,7 +279,7 @@ Partial Public Class frmSupplierProfile
         Try
             filedialog.InitialDirectory = "D:\"
             filedialog.Title = "Open Xls or Xlsx File"
-            filedialog.Filter = "*.xls|*.xlsx"
+            filedialog.Filter = "Excel Files (*.xls;*.xlsx)|*.xls;*.xlsx"
             filedialog.ShowDialog()
             pathstring = filedialog.FileName()
             ' FileName is empty when the dialog is cancelled, so the import stops before any
@@ -298,18 +298,21 @@ Partial Public Class frmSupplierProfile
                     MessageBox.Show(xlshname, "Sheet Not Found", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End If
             Next
+            xlwb.Close(False)
             If Import_save() = False Then
                 MDIForm.AlertControl1.Show(Me, caption, String.Format("The {0} is Not  Saved Successfully", txtcompanyName.Text), MDIForm.ImageCollection1.Images(0))
             End If
         Catch ex As Exception
+            DevExpress.XtraEditors.XtraMessageBox.Show(ex.Message, MGeneral.Version, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
     'Read the Excel sheet data into the grid
     Public Function Get_Process(ByVal xlshname As String, ByVal _dataset As DataSet) As Boolean
+        Dim con As OleDbConnection = Nothing
         Try
             ' HDR=Yes makes the first sheet row the column headers, so supplier data is read from
             ' the second row on, and column 0 of the result is the first sheet column.
-            Dim con As OleDbConnection = New OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Data Source='" & pathstring & "';Extended Properties=""Excel 12.0 Xml;HDR=Yes""")
+            con = New OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Data Source='" & pathstring & "';Extended Properties=""Excel 12.0 Xml;HDR=Yes""")
             Dim cmd As OleDbCommand = New OleDbCommand()
             Dim Query As String = String.Empty
             Dim adp As New OleDbDataAdapter()
@@ -336,6 +339,7 @@ Partial Public Class frmSupplierProfile
                     Return False
             End Select
         Catch ex As Exception
+            If con IsNot Nothing Then con.Close()
             DevExpress.XtraEditors.XtraMessageBox.Show(ex.Message, MGeneral.Version, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
         Return False
@@ -398,6 +402,7 @@ Partial Public Class frmSupplierProfile
             Next
             Return True
         Catch ex As Exception
+            DevExpress.XtraEditors.XtraMessageBox.Show(ex.Message, MGeneral.Version, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Function
 #End Region
