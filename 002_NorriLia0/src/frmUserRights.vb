@@ -6,8 +6,7 @@ Public Class frmUserRights
 
     ''' <summary>
     ''' Tables(1) of the MenuRights_select result feeds the staff lookup, whose value member is
-    ''' St_ID. Failures return False rather than throwing, so the Load handler shows no alert for
-    ''' them.
+    ''' St_ID. Failures show an alert and return False rather than throwing.
     ''' </summary>
     Private Function LoadData() As Boolean
         Try
@@ -18,6 +17,7 @@ Public Class frmUserRights
             GridView1.ExpandAllGroups()
             Return True
         Catch ex As Exception
+            MDIForm.AlertControl1.Show(Me, caption, ex.Message, MDIForm.ImageCollection1.Images(0))
             Return False
         End Try
     End Function
