@@ -24,6 +24,8 @@ Partial Public Class frmcollectionpayment
                 ' then left unchanged.
                 If adjAmt > amt Then
                     GridViewRecieptPay.SetFocusedRowCellValue(GridAdjAmt, "0.00")
+                    GridViewRecieptPay.UpdateCurrentRow()
+                    amountAdjust()
                 Else
                     Dim restAmt As Decimal = Decimal.Zero
                     ' The balance after this receipt is the open balance minus the part applied,
@@ -43,6 +45,7 @@ Partial Public Class frmcollectionpayment
             End If
 
         Catch ex As Exception
+            XtraMessageBox.Show(ex.Message, MGeneral.Version, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -52,7 +55,7 @@ Partial Public Class frmcollectionpayment
                 GridAdjAmt.OptionsColumn.AllowFocus = True
                 GridAdjAmt.OptionsColumn.AllowEdit = True
                 GridViewRecieptPay.FocusedColumn = GridViewRecieptPay.Columns("GridAdjAmt")
-                Dim adjAmt As Decimal = CDec(DirectCast(sender, DevExpress.XtraEditors.TextEdit).EditValue)
+                Dim adjAmt As Decimal = CDec(GridViewRecieptPay.GetFocusedRowCellValue(GridAdjAmt))
                 GridViewRecieptPay.SetFocusedRowCellValue(GridAdjAmt, adjAmt)
             End If
         Catch ex As Exception
@@ -138,6 +141,7 @@ Partial Public Class frmcollectionpayment
             End If
 
         Catch ex As Exception
+            XtraMessageBox.Show(ex.Message, MGeneral.Version, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -190,6 +194,7 @@ Partial Public Class frmcollectionpayment
                 If billamt <= caseAmount Then
                     row.Item("Adjamt") = billamt
                     Casebalance = billamt - row.Item("Balamt")
+                    row.Item("Aftbal") = Casebalance
                     caseAmount = caseAmount - billamt
                 Else
                     row.Item("Adjamt") = CDec(caseAmount)
@@ -213,6 +218,7 @@ Partial Public Class frmcollectionpayment
             dtAccounts.AcceptChanges()
             amountAdjust()
         Catch ex As Exception
+            XtraMessageBox.Show(ex.Message, MGeneral.Version, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
@@ -365,6 +371,7 @@ Partial Public Class frmcollectionpayment
             ds = clsdb._sqlDataAdapter("[GetLastBill]", params)
             If Not Printbill(ds, Errstr) Then
                 Dim Merr = "Printing issue" + System.Environment.NewLine + Errstr
+                XtraMessageBox.Show(Merr, MGeneral.Version, MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
 
         Catch ex As Exception
