@@ -28,9 +28,10 @@ Partial Public Class frmcollectionpayment
             DS = clsdb._sqlDataAdapter("[GetLastBill]", Param)
             If Printbills(DS, Errstr) = False Then
                 Dim msg As String = "Printing issue" & Environment.NewLine & Errstr
+                DevExpress.XtraEditors.XtraMessageBox.Show(msg, MGeneral.Version, MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
         Catch ex As Exception
-
+            DevExpress.XtraEditors.XtraMessageBox.Show("Printing issue" & Environment.NewLine & ex.Message, MGeneral.Version, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
