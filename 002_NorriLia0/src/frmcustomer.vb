@@ -43,7 +43,7 @@ Public Class frmcustomer
                 ErrorMsg = "Kindly Enter the Customer Name"
                 txtCustomerName.Focus()
                 Return False
-            ElseIf txtPhoneNo.EditValue Is Nothing Then
+            ElseIf String.IsNullOrEmpty(txtPhoneNo.Text) Then
                 txtPhoneNo.Focus()
                 ErrorMsg = "Kindly Enter the Mobile Number"
                 Return False
@@ -193,9 +193,8 @@ Public Class frmcustomer
     Private Sub cmbaccountname_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles cmbaccountname.KeyDown
         Try
             If e.KeyCode = Windows.Forms.Keys.Enter Then
-                ' Enter passes the lookup's text. The Ok button passes EditValue, which is the
-                ' Code column.
-                G_HeaderID = Me.cmbaccountname.Text
+                ' Enter passes EditValue, which is the Code column, as the Ok button does.
+                G_HeaderID = CStr(Me.cmbaccountname.EditValue)
                 Me.DialogResult = Windows.Forms.DialogResult.OK
                 Me.Close()
             End If
