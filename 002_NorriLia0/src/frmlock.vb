@@ -21,8 +21,10 @@ Public Class frmlock
         ' Without mypos.jpg the designer picture stays; _appPath is joined directly, so it must
         ' end with a separator.
         If IO.File.Exists(MGeneral.M_Details._appPath & "mypos.jpg") Then
-            ' Image.FromFile keeps the file locked while the image is in use.
-            PictureEdit1.Image = Image.FromFile(MGeneral.M_Details._appPath & "mypos.jpg")
+            ' Image.FromFile keeps the file locked while the image is in use, so a copy is shown.
+            Using img As Image = Image.FromFile(MGeneral.M_Details._appPath & "mypos.jpg")
+                PictureEdit1.Image = New Bitmap(img)
+            End Using
         End If
 
     End Sub

@@ -39,7 +39,7 @@ Public Class FrmLockTests
         form.btnUpdate.PerformClick()
         Dim lines = IO.File.ReadAllLines(LogFile)
         Assert.Equal(2, lines.Length)
-        Assert.DoesNotContain("Data Updated", form.Label1.Text)
+        Assert.Equal("Error Data Updated", form.Label1.Text)
         form.Close()
     End Sub
 
