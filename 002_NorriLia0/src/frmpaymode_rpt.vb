@@ -59,6 +59,7 @@ Public Class frmpaymode_rpt
                 PivotGridControl1.DataSource = _dataSet.Tables(0)
                 Return True
             Else
+                PivotGridControl1.DataSource = Nothing
                 ErrorMsg = "No Record Found"
                 Return False
             End If
