@@ -13,9 +13,12 @@ Public Class eventlogs
                 IO.File.Create(IO.Path.Combine(MGeneral.M_Details._logpath & "\ErrorOnLog.txt")).Dispose()
             End If
             sw = New IO.StreamWriter(IO.Path.Combine(MGeneral.M_Details._logpath & "\ErrorOnLog.txt"), True)
-            sw.WriteLine(Date.Now.ToString & ":" & ex.Source.ToString.Trim & ";" & ex.Message.ToString.Trim)
-            sw.Flush()
-            sw.Close()
+            Try
+                sw.WriteLine(Date.Now.ToString & ":" & ex.Source.ToString.Trim & ";" & ex.Message.ToString.Trim)
+                sw.Flush()
+            Finally
+                sw.Close()
+            End Try
         Catch
         End Try
     End Sub
@@ -30,9 +33,12 @@ Public Class eventlogs
                 IO.File.Create(IO.Path.Combine(MGeneral.M_Details._logpath & "\ErrorOnLog.txt")).Dispose()
             End If
             sw = New IO.StreamWriter(IO.Path.Combine(MGeneral.M_Details._logpath & "\ErrorOnLog.txt"), True)
-            sw.WriteLine(Date.Now.ToString & ":" & ex.ToString.Trim)
-            sw.Flush()
-            sw.Close()
+            Try
+                sw.WriteLine(Date.Now.ToString & ":" & ex.ToString.Trim)
+                sw.Flush()
+            Finally
+                sw.Close()
+            End Try
         Catch
         End Try
     End Sub
