@@ -256,10 +256,13 @@ Public Class frmlock
         Try
             Dim HttpWReq As System.Net.WebRequest = System.Net.WebRequest.Create(_val)
             System.Net.ServicePointManager.SecurityProtocol = System.Net.SecurityProtocolType.Tls12
-            Dim HttpWResp As System.Net.WebResponse = HttpWReq.GetResponse()
-            Dim resStream As System.IO.Stream = HttpWResp.GetResponseStream()
-            Dim reader As New System.IO.StreamReader(resStream)
-            Dim strRes As String = reader.ReadToEnd
+            Dim strRes As String
+            Using HttpWResp As System.Net.WebResponse = HttpWReq.GetResponse()
+                Dim resStream As System.IO.Stream = HttpWResp.GetResponseStream()
+                Using reader As New System.IO.StreamReader(resStream)
+                    strRes = reader.ReadToEnd
+                End Using
+            End Using
             Dim str As String = strRes.Replace(vbNewLine, "")
             If LTrim(str) = "1" Then
                 Label1.Text = "Data Updated"
@@ -268,6 +271,7 @@ Public Class frmlock
             End If
         Catch ex As Exception
             eLog.WriteErroLog(ex.Message)
+            Label1.Text = "Error Data Updated"
         End Try
     End Sub
 End Class
