@@ -175,6 +175,7 @@ Partial Public Class SalesOrder
                     XtraMessageBox.Show("You dont have a Sales Return Rights." & Environment.NewLine & "Kindly Contact the Administrator.", MGeneral.Version, MessageBoxButtons.OK, MessageBoxIcon.Warning)
 
                     ErrorMsg = "Bill Canceled"
+                    wait.Close()
                     Return False
                 End If
 
