@@ -90,6 +90,7 @@ Partial Public Class Sale
             If (zcash = 0.0) OrElse (zcashper = 0.0) Then
                 VGridControl1.SetCellValue(editorRowCashDiscP, 8, "0.00")
                 VGridControl1.SetCellValue(editorRowCashDiscAmt, 9, "0.00")
+                zcash = 0D
             End If
 
             If MGeneral.POSSettings.RoundOff = RoundingType.Yes Then
