@@ -294,7 +294,7 @@ Partial Public Class Sale
             If barchkaccounttype.Checked = True Then
                 lblsalesacct.Text = "    Sales 2    "
                 LayoutControlGroup1.AppearanceGroup.BackColor = Color.FromArgb(&H0, &H5C, &H0)
-                LayoutControlGroup1.AppearanceGroup.BackColor = Color.Green
+                LayoutControlGroup1.AppearanceGroup.BackColor2 = Color.Green
             Else
                 lblsalesacct.Text = "   Sales 1     "
                 lblsalesacct.BackColor = Nothing

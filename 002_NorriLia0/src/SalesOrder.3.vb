@@ -111,7 +111,7 @@ Partial Public Class SalesOrder
                 lblsalesacct.Text = "   Sales Order    "
 
                 Me.LayoutControlGroup1.AppearanceGroup.BackColor = Color.FromArgb(0, 92, 0)
-                Me.LayoutControlGroup1.AppearanceGroup.BackColor = Color.Green
+                Me.LayoutControlGroup1.AppearanceGroup.BackColor2 = Color.Green
             Else
                 lblsalesacct.Text = "   Sales Order     "
                 lblsalesacct.BackColor = Nothing
@@ -152,7 +152,7 @@ Partial Public Class SalesOrder
                 Me.LayoutControlGroup1.AppearanceGroup.BackColor2 = Control.DefaultBackColor
             Else
                 Me.LayoutControlGroup1.AppearanceGroup.BackColor = Color.FromArgb(0, 92, 0)
-                Me.LayoutControlGroup1.AppearanceGroup.BackColor = Color.Green
+                Me.LayoutControlGroup1.AppearanceGroup.BackColor2 = Color.Green
 
             End If
         Catch ex As Exception

@@ -294,7 +294,7 @@ Partial Public Class SalesOrder
             If barchkaccounttype.Checked = True Then
                 lblsalesacct.Text = "   Sales Order    "
                 LayoutControlGroup1.AppearanceGroup.BackColor = Color.FromArgb(&H0, &H5C, &H0)
-                LayoutControlGroup1.AppearanceGroup.BackColor = Color.Green
+                LayoutControlGroup1.AppearanceGroup.BackColor2 = Color.Green
             Else
                 lblsalesacct.Text = "   Sales Order     "
                 lblsalesacct.BackColor = Nothing
