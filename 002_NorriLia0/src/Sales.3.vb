@@ -268,7 +268,7 @@ Partial Public Class Sale
             pParam(10) = New SqlParameter("@psdl_invoice_locid", G_LID)
             pParam(11) = New SqlParameter("@psdl_invoice_userid", G_StID)
             If Not clsdb._ExecuteNonQuery("sp_itemdelete_save", pParam) Then
-
+                XtraMessageBox.Show("The item deletion could not be logged.", MGeneral.Version, MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
             If Not SalesGrandtotal(Errstr) Then XtraMessageBox.Show(Errstr, MGeneral.Version, MessageBoxButtons.OK, MessageBoxIcon.Error)
 

@@ -273,9 +273,9 @@ Partial Public Class SalesOrder
 
                     cmbMaterialSearch.EditValue = txtsearch2.EditValue
                     If Not cmbMaterialSearch.Text = "" Then
-                        ' Single quotes are doubled because the value is inserted into a DataView
-                        ' RowFilter string literal.
-                        Dim searchValue As String = Replace(CStr(cmbMaterialSearch.EditValue), "'", "''")
+                        ' Single quotes are doubled and wildcards bracketed because the value is
+                        ' inserted into a DataView RowFilter LIKE literal.
+                        Dim searchValue As String = EscapeLikeValue(cmbMaterialSearch.EditValue)
 
                         If POSSettings.ProductCodeVSName = 0 Then
 
@@ -299,7 +299,7 @@ Partial Public Class SalesOrder
                                 End If
                             ElseIf POSSettings.POSFindMode = 2 Then
 
-                                If GridColumnProduct.Visible = True Then
+                                If GridColumnProductCode.Visible = True Then
                                     dtview.RowFilter = "MaterialName like '%" & searchValue & "' OR MBarcode like '%" & searchValue & "' OR MN_ID like '%" & searchValue & "' "
 
                                 Else
@@ -406,7 +406,7 @@ Partial Public Class SalesOrder
                 _sqlParams(10) = New SqlParameter("@psdl_invoice_locid", G_LID)
                 _sqlParams(11) = New SqlParameter("@psdl_invoice_userid", G_StID)
 
-                clsdb._ExecuteNonQuery("sp_itemdelete_save", _sqlParams)
+                If Not clsdb._ExecuteNonQuery("sp_itemdelete_save", _sqlParams) Then XtraMessageBox.Show("The item deletion could not be logged.", MGeneral.Version, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 If SalesGrandtotal(Errstr) = False Then
                     XtraMessageBox.Show(Errstr, MGeneral.Version, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End If

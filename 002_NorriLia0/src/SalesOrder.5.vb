@@ -347,9 +347,9 @@ Partial Public Class SalesOrder
             Params(9) = New SqlClient.SqlParameter("@psdl_invoice_comid", G_COID)
             Params(10) = New SqlClient.SqlParameter("@psdl_invoice_locid", G_LID)
             Params(11) = New SqlClient.SqlParameter("@psdl_invoice_userid", G_StID)
-            ' The result of the audit insert is ignored, so the item stays deleted even if no
-            ' record is saved.
+            ' The item stays deleted even if no audit record is saved; that failure is shown.
             If clsdb._ExecuteNonQuery("sp_itemdelete_save", Params) = False Then
+                XtraMessageBox.Show("The item deletion could not be logged.", MGeneral.Version, MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
 
 
