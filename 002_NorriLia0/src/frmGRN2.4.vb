@@ -54,7 +54,7 @@ Partial Public Class frmGRN2
                 ' Doubling each single quote keeps an apostrophe in a product name from ending the
                 ' filter literal early. The trailing % makes this a prefix match on either name or
                 ' barcode.
-                Dim searchText As String = Convert.ToString(txtsearch2.EditValue).Replace("'", "''")
+                Dim searchText As String = EscapeLikeValue(txtsearch2.EditValue)
                 dtview.RowFilter = "MaterialName like '" & searchText & "%' OR MBarcode like '" & searchText & "%'"
                 GridControl1.DataSource = dtview
             Catch ex As Exception

@@ -58,7 +58,7 @@ Partial Public Class frmGRN3
         Try
             ' Empty text leaves the previous filter and data source as they were.
             If txtSearchitems.Text <> "" Then
-                Dim searchText As String = Replace(CStr(txtSearchitems.EditValue), "'", "''")
+                Dim searchText As String = EscapeLikeValue(txtSearchitems.EditValue)
                 ' Single quotes are doubled so the text stays one literal inside the RowFilter
                 ' expression, e.g. O'Neil becomes O''Neil. The match is a prefix match on either
                 ' name or barcode.
