@@ -297,7 +297,7 @@ Partial Public Class frmGRN2
 
             Return True
         Catch ex As Exception
-            MDIForm.AlertControl1.Show(Me, Version, String.Format(ex.Message), MDIForm.ImageCollection1.Images(0))
+            MDIForm.AlertControl1.Show(Me, Version, ex.Message, MDIForm.ImageCollection1.Images(0))
             Return False
         End Try
 

@@ -118,7 +118,7 @@ Partial Public Class frmGRN2
 
             Return True
         Catch ex As Exception
-            MDIForm.AlertControl1.Show(Me, Version, String.Format(ex.Message), MDIForm.ImageCollection1.Images(0))
+            MDIForm.AlertControl1.Show(Me, Version, ex.Message, MDIForm.ImageCollection1.Images(0))
             Return False
         End Try
     End Function
@@ -256,7 +256,7 @@ Partial Public Class frmGRN2
         Try
             ' A failure to reset the draft file only raises an alert; the screen is still cleared.
             If REcentDataClear(Errstr) = False Then
-                MDIForm.AlertControl1.Show(Me, Version, String.Format(Errstr), MDIForm.ImageCollection1.Images(0))
+                MDIForm.AlertControl1.Show(Me, Version, Errstr, MDIForm.ImageCollection1.Images(0))
             End If
 
             barbtnsaveGRN.Caption = "Save"
@@ -272,7 +272,7 @@ Partial Public Class frmGRN2
             End If
 
         Catch ex As Exception
-            MDIForm.AlertControl1.Show(Me, Version, String.Format(ex.Message), MDIForm.ImageCollection1.Images(0))
+            MDIForm.AlertControl1.Show(Me, Version, ex.Message, MDIForm.ImageCollection1.Images(0))
         End Try
     End Sub
 

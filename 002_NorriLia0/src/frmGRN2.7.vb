@@ -105,7 +105,7 @@ Partial Public Class frmGRN2
             ' G_GRNNo is read only after the dialog returns OK.
             If frmSelectGRN.ShowDialog = Windows.Forms.DialogResult.OK Then GRNSelect(G_GRNNo, "")
         Catch ex As Exception
-            MDIForm.AlertControl1.Show(Me, Version, String.Format(ex.Message), MDIForm.ImageCollection1.Images(0))
+            MDIForm.AlertControl1.Show(Me, Version, ex.Message, MDIForm.ImageCollection1.Images(0))
         End Try
     End Sub
     Private Sub barbtnPrintbarcode_ItemClick(sender As System.Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles barbtnPrintbarcode.ItemClick

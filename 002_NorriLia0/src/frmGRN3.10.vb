@@ -284,7 +284,7 @@ Partial Public Class frmGRN3
             ' holds the current grid contents.
             dtGRN.WriteXml(MGeneral.AppPath & "\GRNRecent.xml", System.Data.XmlWriteMode.WriteSchema, True)
         Catch ex As Exception
-            MDIForm.AlertControl1.Show(Me, MGeneral.Version, String.Format(ex.Message), MDIForm.ImageCollection1.Images(0))
+            MDIForm.AlertControl1.Show(Me, MGeneral.Version, ex.Message, MDIForm.ImageCollection1.Images(0))
         End Try
     End Sub
 
@@ -320,7 +320,7 @@ Partial Public Class frmGRN3
                 GridViewGRN.BestFitColumns()
             End If
         Catch ex As Exception
-            MDIForm.AlertControl1.Show(Me, MGeneral.Version, String.Format(ex.Message), MDIForm.ImageCollection1.Images(0))
+            MDIForm.AlertControl1.Show(Me, MGeneral.Version, ex.Message, MDIForm.ImageCollection1.Images(0))
         End Try
     End Sub
     ''' <summary>

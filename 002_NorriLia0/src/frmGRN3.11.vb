@@ -114,11 +114,11 @@ Partial Public Class frmGRN3
             cmbheader.EditValue = Nothing
             txtotheramount.EditValue = Nothing
             If Sumtot(Errstr) = False Then
-                MDIForm.AlertControl1.Show(Me, version, String.Format(Errstr), MDIForm.ImageCollection1.Images(0))
+                MDIForm.AlertControl1.Show(Me, version, Errstr, MDIForm.ImageCollection1.Images(0))
             End If
 
         Catch ex As Exception
-            MDIForm.AlertControl1.Show(Me, version, String.Format(ex.Message), MDIForm.ImageCollection1.Images(0))
+            MDIForm.AlertControl1.Show(Me, version, ex.Message, MDIForm.ImageCollection1.Images(0))
         End Try
 
     End Sub
@@ -151,7 +151,7 @@ Partial Public Class frmGRN3
             txtotheramount.EditValue = 0.00
 
         Catch ex As Exception
-            MDIForm.AlertControl1.Show(Me, version, String.Format(ex.Message), MDIForm.ImageCollection1.Images(0))
+            MDIForm.AlertControl1.Show(Me, version, ex.Message, MDIForm.ImageCollection1.Images(0))
         End Try
     End Sub
 
@@ -173,7 +173,7 @@ Partial Public Class frmGRN3
             End If
 
         Catch ex As Exception
-            MDIForm.AlertControl1.Show(Me, version, String.Format(ex.Message), MDIForm.ImageCollection1.Images(0))
+            MDIForm.AlertControl1.Show(Me, version, ex.Message, MDIForm.ImageCollection1.Images(0))
         End Try
     End Sub
 
@@ -206,7 +206,7 @@ Partial Public Class frmGRN3
         Try
 
             If REcentDataClear(Errstr) = False Then
-                MDIForm.AlertControl1.Show(Me, version, String.Format(Errstr), MDIForm.ImageCollection1.Images(0))
+                MDIForm.AlertControl1.Show(Me, version, Errstr, MDIForm.ImageCollection1.Images(0))
             End If
             ' Resets the form to new-entry state: Save caption, empty grids and header lines, and
             ' header buttons back to Save.
@@ -219,7 +219,7 @@ Partial Public Class frmGRN3
             If ItemStatus(False, Errstr) = False Then XtraMessageBox.Show(Errstr, version, MessageBoxButtons.OK, MessageBoxIcon.Error) : Exit Sub
 
         Catch ex As Exception
-            MDIForm.AlertControl1.Show(Me, version, String.Format(ex.Message), MDIForm.ImageCollection1.Images(0))
+            MDIForm.AlertControl1.Show(Me, version, ex.Message, MDIForm.ImageCollection1.Images(0))
         End Try
 
     End Sub
@@ -248,7 +248,7 @@ Partial Public Class frmGRN3
             End If
 
         Catch ex As Exception
-            MDIForm.AlertControl1.Show(Me, version, String.Format(ex.Message), MDIForm.ImageCollection1.Images(0))
+            MDIForm.AlertControl1.Show(Me, version, ex.Message, MDIForm.ImageCollection1.Images(0))
         End Try
     End Sub
 

@@ -110,7 +110,7 @@ Public Class frmSalesMasterrpt
                 MDIForm.AlertControl1.Show(Me, caption, Errstr, MDIForm.ImageCollection1.Images(0))
             End If
         Catch ex As Exception
-            MDIForm.AlertControl1.Show(Me, caption, String.Format(ex.Message), MDIForm.ImageCollection1.Images(0))
+            MDIForm.AlertControl1.Show(Me, caption, ex.Message, MDIForm.ImageCollection1.Images(0))
         End Try
     End Sub
     'Bill getting
@@ -183,7 +183,7 @@ Public Class frmSalesMasterrpt
                 Exit Sub
             End If
             If Getdata(Errstr) = False Then
-                MDIForm.AlertControl1.Show(Me, caption, String.Format(Errstr), MDIForm.ImageCollection1.Images(0))
+                MDIForm.AlertControl1.Show(Me, caption, Errstr, MDIForm.ImageCollection1.Images(0))
             Else
                 If Not _dataSet Is Nothing Then
                     If _dataSet.Tables(0).Rows.Count <= 0 Then
@@ -196,7 +196,7 @@ Public Class frmSalesMasterrpt
                 End If
             End If
         Catch ex As Exception
-            MDIForm.AlertControl1.Show(Me, caption, String.Format(ex.Message), MDIForm.ImageCollection1.Images(0))
+            MDIForm.AlertControl1.Show(Me, caption, ex.Message, MDIForm.ImageCollection1.Images(0))
         End Try
     End Sub
 
@@ -208,7 +208,7 @@ Public Class frmSalesMasterrpt
             ' day.
             bartodate.EditValue = Now.Date.AddDays(1)
         Catch ex As Exception
-            MDIForm.AlertControl1.Show(Me, caption, String.Format(ex.Message), MDIForm.ImageCollection1.Images(0))
+            MDIForm.AlertControl1.Show(Me, caption, ex.Message, MDIForm.ImageCollection1.Images(0))
         End Try
     End Sub
     Private Sub GridViewPurchaseMaster_PopupMenuShowing(sender As Object, e As PopupMenuShowingEventArgs) Handles GridViewPurchaseMaster.PopupMenuShowing

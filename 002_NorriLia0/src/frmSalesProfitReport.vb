@@ -51,7 +51,7 @@ Public Class frmSalesProfitReport
             bartodate.EditValue = Now.Date.AddDays(1)
 
         Catch ex As Exception
-            MDIForm.AlertControl1.Show(Me, caption, String.Format(ex.Message), MDIForm.ImageCollection1.Images(0))
+            MDIForm.AlertControl1.Show(Me, caption, ex.Message, MDIForm.ImageCollection1.Images(0))
         End Try
     End Sub
 
@@ -66,7 +66,7 @@ Public Class frmSalesProfitReport
                 Exit Sub
             End If
             If Getdata(Errstr) = False Then
-                MDIForm.AlertControl1.Show(Me, caption, String.Format(Errstr), MDIForm.ImageCollection1.Images(0))
+                MDIForm.AlertControl1.Show(Me, caption, Errstr, MDIForm.ImageCollection1.Images(0))
             Else
                 If _dataSet IsNot Nothing Then
                     ' Getdata can succeed with no sold lines, so the grid is cleared here.

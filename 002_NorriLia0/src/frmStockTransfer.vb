@@ -20,7 +20,7 @@ Public Class frmStockTransfer
             cmblocationto.Properties.ValueMember = "LID"
             cmblocationto.Properties.DisplayMember = "LocationName"
         Catch ex As Exception
-            MDIForm.AlertControl1.Show(Me, MGeneral.Version, String.Format(ex.Message), MDIForm.ImageCollection1.Images(0))
+            MDIForm.AlertControl1.Show(Me, MGeneral.Version, ex.Message, MDIForm.ImageCollection1.Images(0))
         End Try
     End Sub
 
@@ -90,7 +90,7 @@ Public Class frmStockTransfer
 
             End If
         Catch ex As Exception
-            MDIForm.AlertControl1.Show(Me, MGeneral.Version, String.Format(ex.Message), MDIForm.ImageCollection1.Images(0))
+            MDIForm.AlertControl1.Show(Me, MGeneral.Version, ex.Message, MDIForm.ImageCollection1.Images(0))
         Finally
             wait.Close()
         End Try
@@ -119,7 +119,7 @@ Public Class frmStockTransfer
             ' With no location chosen, EditValue is an empty string. Converting it to Integer
             ' throws, and the Catch shows that message.
             If Not GetProductList(_datasetfrom, cmbLocationfrom.EditValue, Errstr) Then
-                MDIForm.AlertControl1.Show(Me, MGeneral.Version, String.Format(Errstr), MDIForm.ImageCollection1.Images(0))
+                MDIForm.AlertControl1.Show(Me, MGeneral.Version, Errstr, MDIForm.ImageCollection1.Images(0))
                 Exit Sub
             Else
                 _LIDFrom = cmbLocationfrom.EditValue
@@ -127,7 +127,7 @@ Public Class frmStockTransfer
                 GridView1.BestFitColumns()
             End If
         Catch ex As Exception
-            MDIForm.AlertControl1.Show(Me, MGeneral.Version, String.Format(ex.Message), MDIForm.ImageCollection1.Images(0))
+            MDIForm.AlertControl1.Show(Me, MGeneral.Version, ex.Message, MDIForm.ImageCollection1.Images(0))
         Finally
             wait.Close()
         End Try
@@ -138,14 +138,14 @@ Public Class frmStockTransfer
         Try
             wait.Caption = "Fetching...."
             If Not GetProductList(_datasetto, cmblocationto.EditValue, Errstr) Then
-                MDIForm.AlertControl1.Show(Me, MGeneral.Version, String.Format(Errstr), MDIForm.ImageCollection1.Images(0))
+                MDIForm.AlertControl1.Show(Me, MGeneral.Version, Errstr, MDIForm.ImageCollection1.Images(0))
                 Exit Sub
             Else
                 GridControlto.DataSource = _datasetto.Tables(0)
                 GridView2.BestFitColumns()
             End If
         Catch ex As Exception
-            MDIForm.AlertControl1.Show(Me, MGeneral.Version, String.Format(ex.Message), MDIForm.ImageCollection1.Images(0))
+            MDIForm.AlertControl1.Show(Me, MGeneral.Version, ex.Message, MDIForm.ImageCollection1.Images(0))
         Finally
             wait.Close()
         End Try

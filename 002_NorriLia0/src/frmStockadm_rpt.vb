@@ -46,7 +46,7 @@ Public Class frmStockadm_rpt
             wait.Caption = "Connecting to Server..."
             If Getdata(Errstr, ds) = False Then
                 ' Images(0) marks a failed or empty load, Images(1) a successful one.
-                MDIForm.AlertControl1.Show(Me, caption, String.Format(Errstr), MDIForm.ImageCollection1.Images(0))
+                MDIForm.AlertControl1.Show(Me, caption, Errstr, MDIForm.ImageCollection1.Images(0))
             Else
                 If ds Is Nothing = False Then
                     wait.Caption = "Searching..."

@@ -72,7 +72,7 @@ Partial Public Class frmcollectionpayment
                 XtraMessageBox.Show(Errstr, MGeneral.Version, MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
         Catch ex As Exception
-            ClientPosMdi.AlertControlClient.Show(Me, MGeneral.Version, String.Format(ex.Message), ClientPosMdi.ImageCollectionClient.Images(0))
+            ClientPosMdi.AlertControlClient.Show(Me, MGeneral.Version, ex.Message, ClientPosMdi.ImageCollectionClient.Images(0))
         End Try
     End Sub
     Private Function ClearData(ByRef ErrorMsg As String) As Boolean

@@ -83,7 +83,7 @@ Public Class frmpaymode_rpt
                 Return (False)
             End If
             If Not Getdata(Errstr) Then
-                MDIForm.AlertControl1.Show(Me, MGeneral.Version, String.Format(Errstr), MDIForm.ImageCollection1.Images(0))
+                MDIForm.AlertControl1.Show(Me, MGeneral.Version, Errstr, MDIForm.ImageCollection1.Images(0))
             Else
                 If Not _dataSet Is Nothing Then
                     If _dataSet.Tables(0).Rows.Count <= 0 Then
@@ -98,7 +98,7 @@ Public Class frmpaymode_rpt
             ' exception was raised.
             Return (True)
         Catch ex As Exception
-            MDIForm.AlertControl1.Show(Me, MGeneral.Version, String.Format(ex.Message), MDIForm.ImageCollection1.Images(0))
+            MDIForm.AlertControl1.Show(Me, MGeneral.Version, ex.Message, MDIForm.ImageCollection1.Images(0))
             Return (False)
         End Try
     End Function
@@ -111,7 +111,7 @@ Public Class frmpaymode_rpt
         Try
             MatHistory()
         Catch ex As Exception
-            MDIForm.AlertControl1.Show(Me, MGeneral.Version, String.Format(ex.Message), MDIForm.ImageCollection1.Images(0))
+            MDIForm.AlertControl1.Show(Me, MGeneral.Version, ex.Message, MDIForm.ImageCollection1.Images(0))
         End Try
     End Sub
 #End Region
@@ -127,7 +127,7 @@ Public Class frmpaymode_rpt
             barfromdate.EditValue = Now.Date
             bartodate.EditValue = Now.Date
         Catch ex As Exception
-            MDIForm.AlertControl1.Show(Me, MGeneral.Version, String.Format(ex.Message), MDIForm.ImageCollection1.Images(0))
+            MDIForm.AlertControl1.Show(Me, MGeneral.Version, ex.Message, MDIForm.ImageCollection1.Images(0))
         End Try
     End Sub
 #End Region

@@ -23,7 +23,7 @@ Public Class frmrptPurchaseMaster
             GridViewDetailsView.SaveLayoutToXml(AppPath & "\LayoutXML\GridViewDetailsView.xml")
 
         Catch ex As Exception
-            MDIForm.AlertControl1.Show(Me, caption, String.Format(ex.Message), MDIForm.ImageCollection1.Images(0))
+            MDIForm.AlertControl1.Show(Me, caption, ex.Message, MDIForm.ImageCollection1.Images(0))
         End Try
     End Sub
 
@@ -46,7 +46,7 @@ Public Class frmrptPurchaseMaster
             GridViewPaymode.BestFitColumns()
             Return True
         Catch ex As Exception
-            MDIForm.AlertControl1.Show(Me, caption, String.Format(ex.Message), MDIForm.ImageCollection1.Images(0))
+            MDIForm.AlertControl1.Show(Me, caption, ex.Message, MDIForm.ImageCollection1.Images(0))
             Return False
         Finally
             ' Closes the wait dialog whether the query succeeds or fails.
@@ -118,7 +118,7 @@ Public Class frmrptPurchaseMaster
             End If
 
         Catch ex As Exception
-            MDIForm.AlertControl1.Show(Me, caption, String.Format(ex.Message), MDIForm.ImageCollection1.Images(0))
+            MDIForm.AlertControl1.Show(Me, caption, ex.Message, MDIForm.ImageCollection1.Images(0))
         End Try
     End Sub
     Private Sub barDetailview_CheckedChanged(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles barDetailview.CheckedChanged
@@ -144,7 +144,7 @@ Public Class frmrptPurchaseMaster
                 GridControlPurchaseMasterrpt.MainView = GridViewPurchaseMaster
             End If
         Catch ex As Exception
-            MDIForm.AlertControl1.Show(Me, caption, String.Format(ex.Message), MDIForm.ImageCollection1.Images(0))
+            MDIForm.AlertControl1.Show(Me, caption, ex.Message, MDIForm.ImageCollection1.Images(0))
         End Try
     End Sub
     Private Sub GridViewDetailsView_PopupMenuShowing(ByVal sender As Object, ByVal e As DevExpress.XtraGrid.Views.Grid.PopupMenuShowingEventArgs) Handles GridViewDetailsView.PopupMenuShowing
@@ -158,7 +158,7 @@ Public Class frmrptPurchaseMaster
                 End If
             End If
         Catch ex As Exception
-            MDIForm.AlertControl1.Show(Me, caption, String.Format(ex.Message), MDIForm.ImageCollection1.Images(0))
+            MDIForm.AlertControl1.Show(Me, caption, ex.Message, MDIForm.ImageCollection1.Images(0))
         End Try
 
     End Sub
