@@ -103,7 +103,7 @@ Partial Public Class frmGRN2
         Try
 
             ' G_GRNNo is read only after the dialog returns OK.
-            If frmSelectGRN.ShowDialog = Windows.Forms.DialogResult.OK Then GRNSelect(G_GRNNo, "")
+            If frmSelectGRN.ShowDialog = Windows.Forms.DialogResult.OK AndAlso Not GRNSelect(G_GRNNo, Errstr) Then XtraMessageBox.Show(Errstr, Version, MessageBoxButtons.OK, MessageBoxIcon.Error)
         Catch ex As Exception
             MDIForm.AlertControl1.Show(Me, Version, ex.Message, MDIForm.ImageCollection1.Images(0))
         End Try
