@@ -179,6 +179,7 @@ Partial Public Class frmGRN2
             Next
             Return True
         Catch ex As Exception
+            ErrorMsg = ex.Message
             Return False
         End Try
     End Function
