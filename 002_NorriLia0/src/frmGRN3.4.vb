@@ -124,8 +124,8 @@ Partial Public Class frmGRN3
                         'sp6
                         If frmGRN3.Gridlayout.SchDisCal Then
                             If Not DicountPerc(PPNetValue, Quantity, SchDis, frmGRN3.Gridlayout.SchDis, frmGRN3.Gridlayout.SchUnity, tempValue, SchLess, ErrorMsg) Then Return False
+                            PPNetValue = tempValue
                         End If
-                        PPNetValue = tempValue
                     Else
                         If frmGRN3.Gridlayout.SchDisCal Then
                             If Not DicountPerc(PRate, Quantity, SchDis, frmGRN3.Gridlayout.SchDis, frmGRN3.Gridlayout.SchUnity, tempValue, SchLess, ErrorMsg) Then Return False
