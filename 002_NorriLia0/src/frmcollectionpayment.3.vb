@@ -269,7 +269,8 @@ Partial Public Class frmcollectionpayment
                 Exit Sub
             End If
             ' The button caption selects the mode. Only the exact texts "Update" and "Save" act,
-            ' and any other caption does nothing.
+            ' and any other caption does nothing. The name is kept before ClearData blanks it.
+            Dim headerName As String = txtHeaderName.Text
             If btnsave.Text = "Update" Then
                 If Not UpdateMethod(Errstr) Then
                     XtraMessageBox.Show(Errstr, MGeneral.Version, MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -280,7 +281,7 @@ Partial Public Class frmcollectionpayment
                     If Not _LoadMethod(Errstr) Then
                         XtraMessageBox.Show(Errstr, MGeneral.Version, MessageBoxButtons.OK, MessageBoxIcon.Error)
                     End If
-                    ClientPosMdi.AlertControlClient.Show(Me, MGeneral.Version, "The " & txtHeaderName.Text & " Data Updated Sucessfully.", ClientPosMdi.ImageCollectionClient.Images(1))
+                    ClientPosMdi.AlertControlClient.Show(Me, MGeneral.Version, "The " & headerName & " Data Updated Sucessfully.", ClientPosMdi.ImageCollectionClient.Images(1))
                 End If
             ElseIf btnsave.Text = "Save" Then
                 If Not SaveMethod(Errstr) Then
@@ -292,7 +293,7 @@ Partial Public Class frmcollectionpayment
                     If Not _LoadMethod(Errstr) Then
                         XtraMessageBox.Show(Errstr, MGeneral.Version, MessageBoxButtons.OK, MessageBoxIcon.Error)
                     End If
-                    ClientPosMdi.AlertControlClient.Show(Me, MGeneral.Version, "The " & txtHeaderName.Text & " Data Saved Sucessfully.", ClientPosMdi.ImageCollectionClient.Images(1))
+                    ClientPosMdi.AlertControlClient.Show(Me, MGeneral.Version, "The " & headerName & " Data Saved Sucessfully.", ClientPosMdi.ImageCollectionClient.Images(1))
                 End If
             End If
         Catch ex As Exception
@@ -375,6 +376,7 @@ Partial Public Class frmcollectionpayment
             End If
 
         Catch ex As Exception
+            XtraMessageBox.Show(ex.Message, MGeneral.Version, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
 
