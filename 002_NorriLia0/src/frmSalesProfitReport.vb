@@ -31,6 +31,7 @@ Public Class frmSalesProfitReport
                 GridControl1.DataSource = _dataSet.Tables(1)
                 Return True
             Else
+                GridControl1.DataSource = Nothing
                 ErrorMsg = "No Record Found"
                 Return False
 

@@ -20,6 +20,7 @@ Public Class frmStockadm_rpt
                 ErrorMsg = "Completed"
                 Return True
             Else
+                Me.PivotGridControl_Stock.DataSource = Nothing
                 ErrorMsg = "No Record Found"
                 Return False
             End If
