@@ -239,6 +239,27 @@ Public Class AccountTests
     End Sub
 
     <Fact>
+    Public Sub Collection_keeps_the_received_amount_when_a_typed_adjustment_is_over_a_bills_balance()
+        LoggedIn()
+        Dim cust = Customer("ACT05", "Acct Test Five")
+        CreditBill("ACT05", "ACT-F1", 500, 500, 2)
+        CreditBill("ACT05", "ACT-F2", 300, 300, 1)
+        Dim f = Opened(Forms.frmcollectionpayment)
+        f.cmbcustomerCode.EditValue = cust
+        f.btnfind.PerformClick()
+        ' 200 typed against the first bill, then 9999 against the second, which is refused.
+        For Each typed In {Tuple.Create(0, 200D), Tuple.Create(1, 9999D)}
+            f.GridViewRecieptPay.FocusedRowHandle = typed.Item1
+            Dim editor = f.RepositoryItemTextEdit1.CreateEditor()
+            CObj(editor).EditValue = typed.Item2
+            f.RepositoryItemTextEdit1.RaiseKeyDown(editor, New KeyEventArgs(Keys.Enter))
+        Next
+        Assert.Equal(0D, CDec(f.GridViewRecieptPay.GetRowCellValue(1, "Adjamt")))
+        Assert.Equal(200D, CDec(f.txtopeningbalance.EditValue))
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub Ledger_receipt_adjusted_against_a_bill_settles_it_but_not_beyond_its_balance()
         LoggedIn()
         Dim cust = Customer("ACT03", "Acct Test Three")

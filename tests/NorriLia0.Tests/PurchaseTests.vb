@@ -138,6 +138,41 @@ Public Class PurchaseTests
     End Sub
 
     <Fact>
+    Public Sub Purchase_entry_takes_a_discount_percent_off_the_line_and_updates_the_GRN_found_last()
+        LoggedIn()
+        Dim f = Opened(Forms.frmGRN2)
+        Dim first = CStr(Scalar("CALL GetBillNoFormate('GRN', 0, 0)"))
+        WithDialogs(AddressOf f.barbtnNewGRN.PerformClick, GRNEntry(SupplierID(), "PB-2101", 392.73D))
+        ' Soap: 5 at 80 less 10 %.
+        PickGRN2(f, "TP1001")
+        Type(f.GridViewGRN, f.colQty, 5D)
+        Type(f.GridViewGRN, f.colRate, 80D)
+        Type(f.GridViewGRN, f.colDiscPer, 10D)
+        Type(f.GridViewGRN, f.colSaleRate, 145D)
+        Assert.Equal(360D, CDec(f.GridViewGRN.GetFocusedRowCellValue("PDTL_GROSSAMT")))
+        Assert.Equal({"Successfully Saved."}, AlertsOf(Sub() MessagesOf(AddressOf f.barbtnsaveGRN.PerformClick, DialogResult.Yes)))
+        f.Close()
+        f = Opened(Forms.frmGRN2)
+        Dim second = CStr(Scalar("CALL GetBillNoFormate('GRN', 0, 0)"))
+        WithDialogs(AddressOf f.barbtnNewGRN.PerformClick, GRNEntry(SupplierID(), "PB-2102", 200D))
+        PickGRN2(f, "TP1002")
+        Type(f.GridViewGRN, f.colQty, 10D)
+        Type(f.GridViewGRN, f.colRate, 20D)
+        Type(f.GridViewGRN, f.colSaleRate, 26D)
+        Assert.Equal({"Successfully Saved."}, AlertsOf(Sub() MessagesOf(AddressOf f.barbtnsaveGRN.PerformClick, DialogResult.Yes)))
+
+        ' The first GRN found, then the second: the update keeps the second's own bill no.
+        For Each grn In {first, second}
+            f.bartxtGRN.EditValue = grn
+            f.barbtnfindgrn.PerformClick()
+        Next
+        Assert.Equal({"Successfully Updated."}, AlertsOf(Sub() MessagesOf(AddressOf f.barbtnsaveGRN.PerformClick, DialogResult.Yes)))
+        Assert.Equal("PB-2102", Scalar("SELECT BillNo FROM PurchaseMaster WHERE GRNNo = '" & second & "'"))
+        Query("DELETE e, p FROM PurchaseMaster p LEFT JOIN PurchaseEntry e ON e.PM_ID = p.PM_ID WHERE p.BillNo IN ('PB-2101', 'PB-2102')")
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub GRN_entry_refuses_a_missing_supplier_and_bill_no()
         LoggedIn()
         Dim shown As List(Of String) = Nothing, result = DialogResult.None
@@ -465,6 +500,9 @@ Public Class PurchaseTests
         Assert.Equal({6D, 0D, 4D, 6D}, {Stock("TP1001"), Stock("TP1002"), Stock("TP1001", store), Stock("TP1002", store)})
         ' The destination's list shows what arrived.
         Assert.Equal(4D, CDec(f.GridView2.GetRowCellValue(RowOf(f.GridView2, "MBarcode", "TP1001"), "S_Quantity")))
+        ' The source list is searched again, so Next once more moves nothing.
+        Assert.Equal({"Kindly Select the Record"}, AlertsOf(Sub() MessagesOf(AddressOf f.btnNext.PerformClick, DialogResult.Yes)))
+        Assert.Equal({6D, 0D, 4D, 6D}, {Stock("TP1001"), Stock("TP1002"), Stock("TP1001", store), Stock("TP1002", store)})
         f.Close()
     End Sub
 
