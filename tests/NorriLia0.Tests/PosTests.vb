@@ -213,13 +213,15 @@ Public Class PosTests
                     p.btnok.PerformClick()
                 ElseIf TypeOf f Is frmGiveAmt Then
                     Dim give = DirectCast(f, frmGiveAmt)
+                    ' Ok with no cash given, then with 5, is refused.
+                    give.btnOk.PerformClick()
                     give.txtgivenamt.EditValue = 5D
                     give.btnOk.PerformClick()
                     give.txtgivenamt.EditValue = 20D
                     give.btnOk.PerformClick()
                 End If
             End Sub)
-        Assert.Equal({"Please Check the amount", "Please Check the Amount"}, Drawer(shown))
+        Assert.Equal({"Please Check the amount", "Please Check the Amount", "Please Check the Amount"}, Drawer(shown))
         Dim bill = LastBill()
         Assert.Equal({"21.20", "Cash, Card", "BK001", "20.00", "10.00"},
                      {bill("Sal_NetAmt").ToString(), bill("Paymodetxt").ToString(), bill("BankID").ToString(), bill("Sal_GivenAmt").ToString(), bill("Sal_BalanceAmt").ToString()})
