@@ -1,4 +1,4 @@
--- Procedures of the 002 report jobs (N45-N49): sales profit (frmSalesProfitReport), overall stock
+-- Procedures of the 002 report jobs: sales profit (frmSalesProfitReport), overall stock
 -- (frmStockadm_rpt), pay mode report (frmpaymode_rpt) and the sales master report's home delivery
 -- action. SalesMaster_rpt/AddCustomerPoint/GetLastBill are in procedures_pos.sql, ProfileLoad in
 -- procedures_parties.sql, PurchaseMaster_rpt in procedures_purchase.sql.

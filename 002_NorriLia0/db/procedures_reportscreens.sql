@@ -1,4 +1,4 @@
--- Procedures of the 002 report screens the menus open (N56-N65): ledger report, day book, journal
+-- Procedures of the 002 report screens the menus open: ledger report, day book, journal
 -- report, trial balance, sales report, sales summary, customer bill report, stock report, purchase
 -- summary and ageing stock. They only read what the accounts, POS and purchase jobs save.
 SET sql_mode = '';

@@ -1,7 +1,7 @@
 Imports NorriLia._0
 
 ''' <summary>002's accounts: ledger entry (payment, receipt, journal), receipts against bills,
-''' credit sales collection and the current outstanding (N41 to N44).</summary>
+''' credit sales collection and the current outstanding.</summary>
 Public Class AccountTests
 
     ''' <summary>The state a login leaves: company, location, user, admin settings.</summary>

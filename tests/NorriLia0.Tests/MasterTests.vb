@@ -1,7 +1,7 @@
 Imports DevExpress.XtraGrid.Views.Grid
 Imports NorriLia._0
 
-''' <summary>002's masters: country, state, route, location and company profile (N13 to N17).</summary>
+''' <summary>002's masters: country, state, route, location and company profile.</summary>
 Public Class MasterTests
 
     <Fact>

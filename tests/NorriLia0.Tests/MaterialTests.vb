@@ -3,7 +3,7 @@ Imports DevExpress.XtraGrid.Views.Grid
 Imports NorriLia._0
 
 ''' <summary>002's material jobs: material master, material search, link retail product, star items,
-''' scan product and the migration from Excel (N23 to N28).</summary>
+''' scan product and the migration from Excel.</summary>
 Public Class MaterialTests
 
     ''' <summary>The state a login leaves (company, location, user), with the test materials of earlier runs removed.</summary>

@@ -4,7 +4,7 @@ Imports DevExpress.XtraGrid.Views.Grid
 Imports NorriLia._0
 
 ''' <summary>002's customers and suppliers: customer and supplier profiles (with the supplier import),
-''' the quick customer, the customer points plan and the search field type (N18 to N22).</summary>
+''' the quick customer, the customer points plan and the search field type.</summary>
 Public Class PartyTests
 
     ''' <summary>The state a login and the main window's load leave: company, location, user, settings, POS rights.</summary>

@@ -2,7 +2,7 @@ Imports System.Reflection
 Imports DevExpress.XtraGrid.Views.Grid
 Imports NorriLia._0
 
-''' <summary>002's point-of-sale jobs on the Sale form (N29 to N35): the bill, payment, hold and
+''' <summary>002's point-of-sale jobs on the Sale form: the bill, payment, hold and
 ''' recent bills, returns, printing, counter close, manual rate and quantity, the customer.</summary>
 Public Class PosTests
 
@@ -129,7 +129,7 @@ Public Class PosTests
     End Function
 
     ''' <summary>
-    ''' N29, N30, N32: the POS login opens the sale screen; one item is scanned, another picked in
+    ''' The POS login opens the sale screen; one item is scanned, another picked in
     ''' the search list, a quantity, a rate and a discount are changed with round off on; the cash
     ''' paid and the change are entered. The bill is stored with the totals the screen shows,
     ''' stock follows, the bill is printed (dot-matrix) and the screen starts a new bill.
@@ -191,7 +191,7 @@ Public Class PosTests
         sale.Close()
     End Sub
     ''' <summary>
-    ''' N30: the bill split over cash and card. A pay total short of the bill is refused by the pay
+    ''' The bill split over cash and card. A pay total short of the bill is refused by the pay
     ''' window, and cash given short of the cash part by the change window, as the code does.
     ''' </summary>
     <Fact>
@@ -281,7 +281,7 @@ Public Class PosTests
     End Function
 
     ''' <summary>
-    ''' N31: a bill is held and opened again from the held list, saved (the held bill goes), the
+    ''' A bill is held and opened again from the held list, saved (the held bill goes), the
     ''' last bill is loaded again (recent bill), changed and saved as an update (stock follows),
     ''' opened from the day's bill list, and the lines last on the screen come back (recent data).
     ''' </summary>
@@ -346,7 +346,7 @@ Public Class PosTests
         sale.Close()
     End Sub
     ''' <summary>
-    ''' N31: goods returned. With Sales Return on, the scanned item goes on the bill with a
+    ''' Goods returned. With Sales Return on, the scanned item goes on the bill with a
     ''' negative quantity. Saying No to the return leaves the bill unsaved; Yes asks for the bill
     ''' they were sold on, and a number that is no sales bill is asked again. The return is stored
     ''' against that bill and the stock comes back; the shift close counts both bills.
@@ -398,7 +398,7 @@ Public Class PosTests
     End Sub
 
     ''' <summary>
-    ''' N32: with a thermal printer set, the last bill is printed again through the bill report
+    ''' With a thermal printer set, the last bill is printed again through the bill report
     ''' (Billing_rpt); the day's bill list prints the bill chosen (SelectedBillPrint).
     ''' </summary>
     <Fact>
@@ -446,7 +446,7 @@ Public Class PosTests
     End Sub
 
     ''' <summary>
-    ''' N33: the counter is opened with its cash counted by denomination, a cash bill is taken, and
+    ''' The counter is opened with its cash counted by denomination, a cash bill is taken, and
     ''' the counter is closed with the cash counted: the counter and its denominations are stored,
     ''' the close shows what the counter took, and the counter report is printed.
     ''' </summary>
@@ -534,7 +534,7 @@ Public Class PosTests
     End Sub
 
     ''' <summary>
-    ''' N34: a double-click on a line opens the manual rate window with its cost price; the rate
+    ''' A double-click on a line opens the manual rate window with its cost price; the rate
     ''' and quantity given there go on the line. Weighing takes the newest line's quantity from the
     ''' quantity window (no scale is set to start). Without the manual rate right, the window is
     ''' refused.
@@ -583,7 +583,7 @@ Public Class PosTests
     End Sub
 
     ''' <summary>
-    ''' N29: wholesale takes the wholesale rate; Delete Item takes the newest line off and records
+    ''' Wholesale takes the wholesale rate; Delete Item takes the newest line off and records
     ''' it; a cash discount is given as a percentage; a new bill clears the screen. The settings
     ''' items (product code vs name, sales type, show double price) act and keep what they are set to.
     ''' </summary>
@@ -658,7 +658,7 @@ Public Class PosTests
     End Function
 
     ''' <summary>
-    ''' N35: the customer chosen for the bill is shown with its balance; its bill earns points by
+    ''' The customer chosen for the bill is shown with its balance; its bill earns points by
     ''' the points plan (1 point a full 10.00), its next bill is paid partly with points, and
     ''' points beyond what it has are refused (the bill is then paid in cash).
     ''' </summary>
@@ -718,7 +718,7 @@ Public Class PosTests
     End Sub
 
     ''' <summary>
-    ''' N35, SMS: clsSMSCode reads the gateway from the SMS settings (pointed here at a gateway
+    ''' SMS: clsSMSCode reads the gateway from the SMS settings (pointed here at a gateway
     ''' stand-in listening on 127.0.0.1), fills the message with the customer's name and points and
     ''' sends it; the gateway receives the number and the message.
     ''' </summary>

@@ -4,7 +4,7 @@ Imports DevExpress.XtraGrid.Views.Grid
 Imports NorriLia._0
 
 ''' <summary>002's purchase and stock jobs: purchase entry (frmGRN2), purchase entry with schemes and
-''' discounts (frmGRN3), stock transfer and physical stock (N37 to N40).</summary>
+''' discounts (frmGRN3), stock transfer and physical stock.</summary>
 Public Class PurchaseTests
 
     ''' <summary>
@@ -74,7 +74,7 @@ Public Class PurchaseTests
                     End Sub)
     End Function
 
-    ' ---------------------------------------------------------------- N37 frmGRN2
+    ' ---------------------------------------------------------------- frmGRN2
 
     ''' <summary>frmGRN2: picks a material in the search list as the screen does (Enter on its row).</summary>
     Private Shared Sub PickGRN2(f As frmGRN2, barcode As String)
@@ -207,7 +207,7 @@ Public Class PurchaseTests
         f.Close()
     End Sub
 
-    ' ---------------------------------------------------------------- N38 frmGRN3
+    ' ---------------------------------------------------------------- frmGRN3
 
     ''' <summary>Clicks a bar check item until it shows value (at least once, so its handler runs).</summary>
     Private Shared Sub Check(item As DevExpress.XtraBars.BarCheckItem, value As Boolean)
@@ -475,7 +475,7 @@ Public Class PurchaseTests
         f.Close()
     End Sub
 
-    ' ---------------------------------------------------------------- N39, N40
+    ' ----------------------------------------------------------------
 
     <Fact>
     Public Sub Stock_transfer_moves_the_ticked_quantities_to_the_other_location()

@@ -1,7 +1,7 @@
 Imports DevExpress.XtraPrinting
 Imports NorriLia._0
 
-''' <summary>002's report jobs (N45 to N49): sales master, sales profit, overall stock, pay mode and
+''' <summary>002's report jobs: sales master, sales profit, overall stock, pay mode and
 ''' purchase master reports, over a purchase and two bills saved by the purchase and POS procedures.</summary>
 Public Class ReportTests
 

@@ -1,7 +1,7 @@
 Imports System.Reflection
 Imports NorriLia._0
 
-''' <summary>002's sales order / quotation job (N36): the SalesOrder screen from the main window's
+''' <summary>002's sales order / quotation job: the SalesOrder screen from the main window's
 ''' Sales group, and a quotation taken into a bill by the POS's "Sales Order" item.</summary>
 Public Class SalesOrderTests
 
@@ -57,7 +57,7 @@ Public Class SalesOrderTests
     End Function
 
     ''' <summary>
-    ''' N36: the main window's Sales Order opens the quotation screen; two items are quoted (an
+    ''' The main window's Sales Order opens the quotation screen; two items are quoted (an
     ''' unknown barcode adds nothing), the quotation is saved and printed, opened again, changed and
     ''' saved as an update. The POS's Sales Order item takes it into a bill, which is saved; the
     ''' quotation is then released and no longer offered. Only the bill moves stock.

@@ -2,7 +2,7 @@ Imports DevExpress.XtraGrid.Views.Grid
 Imports NorriLia._0
 
 ''' <summary>002's settings: staff menu rights (N9, and what a login makes of them, N4), calc settings
-''' (N10), POS settings (N11) and bill numbers (N12).</summary>
+''', POS settings and bill numbers.</summary>
 Public Class SettingsTests
 
     ''' <summary>

@@ -1,8 +1,8 @@
 Imports NorriLia._0
 
-''' <summary>002's report screens that the menus open (N56 to N65), each opened by its main menu item,
+''' <summary>002's report screens that the menus open, each opened by its main menu item,
 ''' over what the accounts, purchase and POS procedures saved on one day.</summary>
-Public Class Issue17Tests
+Public Class ReportScreenTests
 
     Private Shared ReadOnly Day As New Date(2032, 7, 17)
     Private Shared _saved As Boolean

@@ -1,7 +1,7 @@
 Imports NorriLia._0
 
-''' <summary>Issue 21: the lock screen's Log Out ends the program as closing the main window does.</summary>
-Public Class Issue21Tests
+''' <summary>The lock screen's Log Out ends the program as closing the main window does.</summary>
+Public Class LogOutTests
 
     ''' <summary>
     ''' Lock, then Log Out: the main window asks "Are you to Exit?" while the application exits

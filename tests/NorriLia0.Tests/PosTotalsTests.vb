@@ -1,9 +1,9 @@
 Imports System.Reflection
 Imports NorriLia._0
 
-''' <summary>Issue 15: the POS, quotation and stock adjustment totals, the admin password, the
+''' <summary>The POS, quotation and stock adjustment totals, the admin password, the
 ''' screens joined to the main window and the printed till bill.</summary>
-Public Class Issue15Tests
+Public Class PosTotalsTests
 
     ''' <summary>A test material (added on the first run), its rate and tax set again, no stock elsewhere, stock 100 at location 1.</summary>
     Private Shared Function Material(barcode As String, rate As Decimal, taxId As Integer) As Integer

@@ -1,8 +1,8 @@
 Imports DevExpress.XtraGrid.Views.Grid
 Imports NorriLia._0
 
-''' <summary>The master screens the main menu opens: unit, brand, category, tax, ledger head and staff (N50 to N55).</summary>
-Public Class Issue16Tests
+''' <summary>The master screens the main menu opens: unit, brand, category, tax, ledger head and staff.</summary>
+Public Class MasterScreenTests
 
     Private Shared Sub LoggedIn()
         Install("1")

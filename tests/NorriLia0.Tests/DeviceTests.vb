@@ -1,9 +1,8 @@
 Imports System.Reflection
 Imports NorriLia._0
 
-''' <summary>002's device and shop-floor windows: the weighing scale and customer pole settings (N66,
-''' N67), Price Stock Update (N68), Print Barcode (N69) and the till's raw printer (N70).</summary>
-Public Class Issue18Tests
+''' <summary>002's device and shop-floor windows: the weighing scale and customer pole settings, Price Stock Update, Print Barcode and the till's raw printer.</summary>
+Public Class DeviceTests
 
     ''' <summary>The state a login leaves, and a test material (added on the first run) at 10.00, no tax, 100 in stock; its M_TRID.</summary>
     Private Shared Function LoggedIn(barcode As String, name As String) As Integer
@@ -53,7 +52,7 @@ Public Class Issue18Tests
     End Function
 
     ''' <summary>
-    ''' N66, N67: POS Settings' weighing scale window saves start mode "A" and the scale's port, the
+    ''' POS Settings' weighing scale window saves start mode "A" and the scale's port, the
     ''' POS's pole settings the pole's port. The sale screen reads them: a weight sent on the scale's
     ''' line becomes the quantity of the line, and the pole shows the item and the total.
     ''' </summary>
@@ -117,7 +116,7 @@ Public Class Issue18Tests
     End Sub
 
     ''' <summary>
-    ''' N68: the POS's Price Stock Update finds a material by part of its name, saves a new selling
+    ''' The POS's Price Stock Update finds a material by part of its name, saves a new selling
     ''' rate, MRP and stock; the next line of a bill takes the new rate.
     ''' </summary>
     <Fact>
@@ -145,7 +144,7 @@ Public Class Issue18Tests
     End Sub
 
     ''' <summary>
-    ''' N69: Print Barcode lists two materials with their label counts; Print asks the packing and
+    ''' Print Barcode lists two materials with their label counts; Print asks the packing and
     ''' expiry dates and the printer, and the labels' text is kept in Reports\BarcodeLabels.txt.
     ''' </summary>
     <Fact>
@@ -176,7 +175,7 @@ Public Class Issue18Tests
         f.Close()
     End Sub
 
-    ''' <summary>N70: a bill saved in cash opens the drawer and cuts the paper on the raw printer's stand-in, with no message.</summary>
+    ''' <summary>A bill saved in cash opens the drawer and cuts the paper on the raw printer's stand-in, with no message.</summary>
     <Fact>
     Public Sub A_bill_is_saved_with_no_error_box()
         LoggedIn("I18B01", "I18 TEST TEA")

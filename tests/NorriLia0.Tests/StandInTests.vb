@@ -1,8 +1,8 @@
 Imports DevExpress.XtraWizard
 Imports NorriLia._0
 
-''' <summary>Issue 14: the control stand-ins show what the library's controls show (a lookup's tax in frmGRN3 is in PurchaseTests).</summary>
-Public Class Issue14StandInTests
+''' <summary>The control stand-ins show what the library's controls show (a lookup's tax in frmGRN3 is in PurchaseTests).</summary>
+Public Class StandInTests
 
     <Fact>
     Public Sub The_activation_wizards_result_is_shown_whole()
