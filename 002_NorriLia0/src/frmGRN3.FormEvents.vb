@@ -10,7 +10,7 @@ Partial Public Class frmGRN3
     ''' row. If dtGRN was never created, the exception is shown and the close goes ahead, because
     ''' e.Cancel stays False.
     ''' </summary>
-    Private Sub frmGRN2_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmGRN3_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Try
             If dtGRN.Rows.Count > 0 Then
                 Dim result As DialogResult
@@ -46,7 +46,7 @@ Partial Public Class frmGRN3
         End Try
 
     End Function
-    Private Sub frmGRN2_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub frmGRN3_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Try
             ' Ctrl+NumPad2 only. Ctrl is read from the live keyboard state, not from e.
             If My.Computer.Keyboard.CtrlKeyDown = True And e.KeyCode = Keys.NumPad2 Then
@@ -58,7 +58,7 @@ Partial Public Class frmGRN3
             XtraMessageBox.Show(ex.Message, Version, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
-    Private Sub frmGRN2_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmGRN3_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             Dim txtbox As New TextBox
             ' The three tables must exist before the grids are bound to them below.
