@@ -13,7 +13,7 @@ Public Class dbClass
     ''' </summary>
     Private ReadOnly SCsrdr As New StreamReader(Application.StartupPath & "/M_CONNECT.dll")
 
-    Private conn As New SqlConnection(ReadConnectionLine())
+    Private conn As New SqlConnection(SCsrdr.ReadLine)
     Private cmd As New SqlCommand
     Dim ds As DataSet
     Private da As New SqlDataAdapter
@@ -21,13 +21,9 @@ Public Class dbClass
     Private _dataset As New DataSet
     Private errstr As String = String.Empty
 
-    Private Function ReadConnectionLine() As String
-        Try
-            Return SCsrdr.ReadLine
-        Finally
-            SCsrdr.Close()
-        End Try
-    End Function
+    Public Sub New()
+        SCsrdr.Dispose()
+    End Sub
 
     ''' <summary>
     ''' Closes only an open connection. ErrorMsg is written only when closing throws.

@@ -23,7 +23,7 @@ Public Module FormTestKit
             key.SetValue("WebId", If(webId, ""))
             key.SetValue("Conn", ConnectionString)
         End Using
-        ' dbClass keeps the file open, so it is written once.
+        ' Written only when it differs from the connection string.
         For Each folder In {Application.StartupPath, AppDomain.CurrentDomain.BaseDirectory}
             Dim file = IO.Path.Combine(folder, "M_CONNECT.dll")
             If Not IO.File.Exists(file) OrElse IO.File.ReadAllText(file).Trim() <> ConnectionString Then
