@@ -125,15 +125,13 @@ Partial Public Class Sale
                     Return False
                 End If
                 Dim ds As New DataSet
-                ErrorMsg = ""
                 If MGeneral._GlobalSettings._SalesMethod = "SS" Then
                     ds = GetBill(MGeneral.G_SalID, "[Get_Bill]", ErrorMsg)
                 Else
                     ds = GetBill(MGeneral.G_SalID, "[Get_BillQuote]", ErrorMsg)
                 End If
-                If ds Is Nothing AndAlso ErrorMsg <> "" Then
-                    Return False
-                End If
+                ' GetBill gives Nothing only when the call failed, with the reason in ErrorMsg.
+                If ds Is Nothing Then Return False
                 If Not ds Is Nothing Then
                     setTrno = ds.Tables(0).Rows(0).Item("Trno")
                     AccType = ds.Tables(0).Rows(0).Item("Actype")

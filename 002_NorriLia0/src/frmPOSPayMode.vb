@@ -60,7 +60,7 @@ Public Class frmPOSPayMode
             ' "CU000" is the default account. The caller's value set just below overrides it.
             cmbaccountname.EditValue = "CU000"
             cmbBankName.EditValue = MGeneral.G_BankID
-            If cust = "" OrElse IsNothing(cust) Then
+            If cust = "" Then
                 cmbaccountname.EditValue = MGeneral.G_HeaderID
             Else
                 cmbaccountname.EditValue = cust
