@@ -451,13 +451,13 @@ END //
 
 -- frmPaymentReceipt double-click (BillNo is the receipt's RefId): T0 its lines (HEAD_ID, DESCRIP,
 -- DR, CR, ENTRY_DATE: the cash or bank debited, the customer credited), T1 the cheque when it was
--- not cash (ChequeNo, ChequeDate, BankID, HEAD_NAME), T2 the bill number it was taken against.
+-- not cash (ChequeNo, ChequeDate, BankID, HEAD_NAME, ModeType), T2 the bill number it was taken against.
 DROP PROCEDURE IF EXISTS GetJournalEntry_RP //
 CREATE PROCEDURE GetJournalEntry_RP(IN BillNo VARCHAR(50))
 BEGIN
     DECLARE v_ref INT DEFAULT IF(TRIM(IFNULL(BillNo, '')) REGEXP '^[0-9]+$', CAST(TRIM(BillNo) AS UNSIGNED), 0);
     SELECT j.J_ID, j.HEAD_ID, j.DESCRIP, j.DR, j.CR, j.ENTRY_DATE FROM JOUR_ENTRY j WHERE j.RefId = v_ref ORDER BY j.J_ID;
-    SELECT v.ChequeNo, v.ChequeDate, v.BankID, h.HEAD_NAME
+    SELECT v.ChequeNo, v.ChequeDate, v.BankID, h.HEAD_NAME, v.ModeType
     FROM JOUR_VOUCHER v LEFT JOIN M_Header h ON h.HEAD_ID = v.BankID
     WHERE v.RefId = v_ref AND IFNULL(v.ModeType, 'CA') <> 'CA';
     SELECT v.Sal_BillNo AS BillNo FROM JOUR_VOUCHER v WHERE v.RefId = v_ref AND IFNULL(v.Sal_BillNo, '') <> '';

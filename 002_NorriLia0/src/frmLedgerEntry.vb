@@ -577,9 +577,9 @@ Public Class frmLedgerEntry
 
                     'adjustment
                     For Each drrefadj As DataRow In outputdt.Tables(2).Rows
-                        ' Every loaded adjustment is re-pointed to the AID of the first imported
-                        ' journal row, so all of them appear under that row.
-                        drrefadj("AID") = varautoid
+                        ' Each loaded adjustment is re-pointed to the AID of the imported journal
+                        ' row it was saved against (its JID), so it appears under that row.
+                        drrefadj("AID") = dtjournal.Select("J_ID = " & drrefadj("JID"))(0)("AID")
                         outputdt.Tables(2).AcceptChanges()
                         dtRefAdj.ImportRow(drrefadj)
                     Next

@@ -207,8 +207,7 @@ Public Class frmPaymentReceipt
             p(10) = New SqlParameter("@BillAmount", txtopeningbalance.EditValue)
             p(11) = New SqlParameter("@POSCounter", POSSettings.CounterName)
             p(12) = New SqlParameter("@ModeType", cmbpaymenttype.EditValue)
-            clsdb._ExecuteNonQuery("[LedgerReceiptUpdate]", p)
-            Return True
+            Return clsdb._ExecuteNonQuery("[LedgerReceiptUpdate]", p, ErrorMsg)
         Catch ex As Exception
             ErrorMsg = ex.Message
             Return False
@@ -241,8 +240,7 @@ Public Class frmPaymentReceipt
             p(9) = New SqlParameter("@BillAmount", txtopeningbalance.EditValue)
             p(10) = New SqlParameter("@POSCounter", POSSettings.CounterName)
             p(11) = New SqlParameter("@ModeType", cmbpaymenttype.EditValue)
-            clsdb._ExecuteNonQuery("[LedgerReceipt]", p)
-            Return True
+            Return clsdb._ExecuteNonQuery("[LedgerReceipt]", p, ErrorMsg)
         Catch ex As Exception
             ErrorMsg = ex.Message
             Return False
@@ -361,12 +359,12 @@ Public Class frmPaymentReceipt
                     Next dr1
                     dateEntrydate.EditValue = _DataSet.Tables(0).Rows(0).Item("ENTRY_DATE")
                 End If
-                ' Any row in the second table reloads the entry as a cheque, and none reloads it
-                ' as cash. RF and CC are not told apart here.
+                ' A row in the second table reloads the entry with its saved mode (cheque, RF or
+                ' card), and none reloads it as cash.
                 If _DataSet.Tables(1).Rows.Count > 0 Then
                     ' The payment type is set first because its change handler clears the cheque
                     ' number and resets the bank. The cheque fields are filled only after it.
-                    cmbpaymenttype.EditValue = "CH"
+                    cmbpaymenttype.EditValue = _DataSet.Tables(1).Rows(0).Item("ModeType")
                     txtchequeno.EditValue = _DataSet.Tables(1).Rows(0).Item("ChequeNo")
                     ExpDateCheque.EditValue = _DataSet.Tables(1).Rows(0).Item("ChequeDate")
                     bankid = _DataSet.Tables(1).Rows(0).Item("BankID")

@@ -168,8 +168,7 @@ Partial Public Class frmcollectionpayment
             params(10) = New SqlClient.SqlParameter("@BillAmount", txtopeningbalance.EditValue)
             params(11) = New SqlClient.SqlParameter("@POSCounter", POSSettings.CounterName)
             params(12) = New SqlClient.SqlParameter("@ModeType", cmbpaymenttype.EditValue)
-            clsdb._ExecuteNonQuery("[LedgerReceiptUpdate]", params)
-            Return True
+            Return clsdb._ExecuteNonQuery("[LedgerReceiptUpdate]", params, ErrorMsg)
         Catch ex As Exception
             ErrorMsg = ex.Message
             Return False
@@ -223,7 +222,7 @@ Partial Public Class frmcollectionpayment
             params(10) = New SqlClient.SqlParameter("@POSCounter", POSSettings.CounterName)
             params(11) = New SqlClient.SqlParameter("@ModeType", cmbpaymenttype.EditValue)
             params(12) = New SqlClient.SqlParameter("@SalesRow", msg)
-            Dim retval = clsdb._ExecuteNonQuery("[LedgerReceipt2]", params)
+            Dim retval = clsdb._ExecuteNonQuery("[LedgerReceipt2]", params, ErrorMsg)
             ' The print data is reloaded only after the receipt procedure reports success. @RefId
             ' "0" with mode "P" asks for entries on the entry date.
             If retval = True Then
@@ -240,7 +239,7 @@ Partial Public Class frmcollectionpayment
                 Dim billprint As New clsBillPrint()
 
                 ' The cash drawer opens only when the payment slip prints. Either way the save
-                ' still returns True.
+                ' returns the procedure's result.
                 If billprint.PaymentEntry(ds, "e", "e") = False Then
                 Else
                     With New _cashdraw.RawPrinter
@@ -248,7 +247,7 @@ Partial Public Class frmcollectionpayment
                     End With
                 End If
             End If
-            Return True
+            Return retval
         Catch ex As Exception
             ErrorMsg = ex.Message
             Return False

@@ -159,7 +159,7 @@ Public Class AccountTests
         Assert.Equal("Acct Test One:0.00:200.00|Cash:200.00:0.00", Lines(ref))
         Assert.Equal(600D, Balance(CStr(cust)))
 
-        ' The day's receipts are listed; a double-click loads one for an update, by cheque this time.
+        ' The day's receipts are listed; a double-click loads one for an update, by bank transfer (RFT) this time.
         Dim row = -1
         For i = 0 To f.GridViewRecieptPay.RowCount - 1
             If f.GridViewRecieptPay.GetRowCellValue(i, "BillNo").ToString() = ref.ToString() Then row = i
@@ -167,18 +167,18 @@ Public Class AccountTests
         f.GridViewRecieptPay.PerformDoubleClick(row)
         Assert.Equal({CStr(cust), "200.00", "part paid", "CA", "ACT-B1", "Update"},
                      {CStr(f.cmbcustomerCode.EditValue), CDec(f.txtopeningbalance.EditValue).ToString("0.00"), f.MemoEdit1.Text, CStr(f.cmbpaymenttype.EditValue), f.txtbillno.Text, f.btnSave.Text})
-        f.cmbpaymenttype.EditValue = "CH"
+        f.cmbpaymenttype.EditValue = "RF"
         f.txtchequeno.Text = "CHQ123"
         f.ExpDateCheque.EditValue = Today
         f.txtopeningbalance.EditValue = 450D
         AlertsOf(AddressOf f.btnSave.PerformClick)
         Assert.Equal("50.00", Due(cust, "ACT-B1"))
         Assert.Equal("Acct Test One:0.00:450.00|State Bank:450.00:0.00", Lines(ref))
-        Assert.Equal("CH:CHQ123:39", Scalar("SELECT CONCAT(ModeType, ':', ChequeNo, ':', BankID) FROM JOUR_VOUCHER WHERE RefId = " & ref))
+        Assert.Equal("RF:CHQ123:39", Scalar("SELECT CONCAT(ModeType, ':', ChequeNo, ':', BankID) FROM JOUR_VOUCHER WHERE RefId = " & ref))
 
         ' Delete takes the receipt back: the bill is due in full again.
         f.GridViewRecieptPay.PerformDoubleClick(row)
-        Assert.Equal("CH", CStr(f.cmbpaymenttype.EditValue))
+        Assert.Equal("RF", CStr(f.cmbpaymenttype.EditValue))
         Assert.Equal({"Are You Sure to Delete?"}, MessagesOf(Sub() AlertsOf(AddressOf f.btnDelete.PerformClick), DialogResult.Yes))
         Assert.Equal("500.00", Due(cust, "ACT-B1"))
         Assert.Null(Scalar("SELECT RefId FROM JOUR_VOUCHER WHERE RefId = " & ref))
@@ -186,7 +186,7 @@ Public Class AccountTests
     End Sub
 
     <Fact>
-    Public Sub Receipt_without_a_customer_or_with_a_colon_in_the_remarks_is_refused()
+    Public Sub Receipt_without_a_customer_or_a_cheques_bank_or_with_a_colon_in_the_remarks_is_refused()
         LoggedIn()
         Dim cust = Customer("ACT01", "Acct Test One")
         Dim before = Scalar("SELECT COUNT(*) FROM JOUR_VOUCHER")
@@ -197,6 +197,10 @@ Public Class AccountTests
         f.cmbcustomerCode.EditValue = cust
         f.MemoEdit1.Text = "note: cash"
         Assert.Equal({"This Character ':' is not Supported on Remarks. Kindly Check it."}, AlertsOf(AddressOf f.btnSave.PerformClick))
+        f.MemoEdit1.Text = "cheque"
+        f.cmbpaymenttype.EditValue = "CH"
+        f.cmbBankName.EditValue = Nothing
+        Assert.Equal({"Kindly Select the Bank."}, MessagesOf(Sub() AlertsOf(AddressOf f.btnSave.PerformClick)))
         Assert.Equal(before, Scalar("SELECT COUNT(*) FROM JOUR_VOUCHER"))
         f.Close()
     End Sub
@@ -221,6 +225,12 @@ Public Class AccountTests
         f.btnAutoAdjust.PerformClick()
         Assert.Equal({"500.00", "100.00", "200.00"}, {CDec(v.GetRowCellValue(0, "Adjamt")).ToString("0.00"), CDec(v.GetRowCellValue(1, "Adjamt")).ToString("0.00"), CDec(v.GetRowCellValue(1, "Aftbal")).ToString("0.00")})
         Assert.Equal("200.00", f.txtoutstanding.Text)
+        ' A cheque with no bank is refused by the save, and nothing is taken.
+        f.cmbpaymenttype.EditValue = "CH"
+        f.cmbBankName.EditValue = Nothing
+        Assert.Equal({"Kindly Select the Bank."}, MessagesOf(Sub() AlertsOf(AddressOf f.btnsave.PerformClick)))
+        Assert.Equal("500.00", Due(cust, "ACT-C1"))
+        f.cmbpaymenttype.EditValue = "CA"
         Assert.Empty(Drawer(MessagesOf(Sub() AlertsOf(AddressOf f.btnsave.PerformClick))))
         Assert.Equal("paid", Due(cust, "ACT-C1"))
         Assert.Equal("200.00", Due(cust, "ACT-C2"))
@@ -264,20 +274,21 @@ Public Class AccountTests
         LoggedIn()
         Dim cust = Customer("ACT03", "Acct Test Three")
         CreditBill("ACT03", "ACT-D1", 400, 400, 1)
+        CreditBill("ACT03", "ACT-D2", 100, 100, 1)
         Dim f = Opened(Forms.frmLedgerEntry)
         Assert.Equal({"Are you sure to change the Receipt Mode?"}, MessagesOf(AddressOf f.barbtnreceipt.PerformClick, DialogResult.Yes))
         TypeRow(f, 0, cust, "bill paid", 450)
         ' Adjustment: Agst Ref, then the bill; its balance (400) comes under the row.
-        Dim adjust As Action = Sub() WithDialogs(AddressOf f.barbtnmethodofadj.PerformClick,
+        Dim adjust As Action(Of String) = Sub(bill) WithDialogs(AddressOf f.barbtnmethodofadj.PerformClick,
                                                  Sub(d)
                                                      If TypeOf d Is frmmethodofadj Then
                                                          DirectCast(d, frmmethodofadj).rgMethod.EditValue = 1
                                                          DirectCast(d, frmmethodofadj).btnOk.PerformClick()
                                                      Else
-                                                         PickBill(d, "ACT-D1")
+                                                         PickBill(d, bill)
                                                      End If
                                                  End Sub)
-        adjust()
+        adjust("ACT-D1")
         ' The stand-in grid shows no detail rows: the adjustments are read (and an amount typed) in the table under the grid.
         Dim adj = DirectCast(f.GetType().GetField("dtRefAdj", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f), DataTable)
         Assert.Equal({"1", "ACT-D1", "400.00"}, {adj.Rows(0)("AdjID").ToString(), adj.Rows(0)("BillNo").ToString(), CDec(adj.Rows(0)("Amt")).ToString("0.00")})
@@ -286,16 +297,23 @@ Public Class AccountTests
         Assert.Equal("400.00", Due(cust, "ACT-D1"))
 
         adj.Rows(0)("Amt") = 400D
+        ' A second particular, adjusted against the second bill.
+        TypeRow(f, 1, cust, "second bill", 100)
+        adjust("ACT-D2")
         MessagesOf(Sub() AlertsOf(AddressOf f.barbtnsave.PerformClick))
         Assert.Equal("paid", Due(cust, "ACT-D1"))
+        Assert.Equal("paid", Due(cust, "ACT-D2"))
         Dim ref = Scalar("SELECT MAX(RefId) FROM JOUR_VOUCHER")
-        Assert.Equal("Acct Test Three:0.00:450.00|Cash:450.00:0.00", Lines(ref))
-        ' 400 on credit less 450 received: the customer is 50 in credit.
+        Assert.Equal("Acct Test Three:0.00:450.00|Cash:450.00:0.00|Acct Test Three:0.00:100.00|Cash:100.00:0.00", Lines(ref))
+        ' 500 on credit less 550 received: the customer is 50 in credit.
         Assert.Equal(-50D, Balance("ACT03", 1))
         OpenVoucher(f, ref)
         Assert.Equal("     Receipt     ", f.txtstatus.Text)
         adj = DirectCast(f.GetType().GetField("dtRefAdj", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f), DataTable)
         Assert.Equal("ACT-D1", adj.Rows(0)("BillNo").ToString())
+        ' Saved again, each bill stays settled by its own particular.
+        MessagesOf(Sub() AlertsOf(AddressOf f.barbtnsave.PerformClick))
+        Assert.Equal("bill paid:ACT-D1|second bill:ACT-D2", Scalar("SELECT GROUP_CONCAT(j.Narration, ':', a.BillNo ORDER BY a.BillNo SEPARATOR '|') FROM JOUR_ADJ a JOIN JOUR_ENTRY j ON j.J_ID = a.J_ID WHERE a.RefId = " & ref))
         f.Close()
     End Sub
 
