@@ -239,7 +239,7 @@ Partial Public Class frmcollectionpayment
                 Dim billprint As New clsBillPrint()
 
                 ' The cash drawer opens only when the payment slip prints. Either way the save
-                ' returns the procedure's result.
+                ' still returns True.
                 If billprint.PaymentEntry(ds, "e", "e") = False Then
                 Else
                     With New _cashdraw.RawPrinter
